@@ -1,0 +1,10 @@
+namespace FluidPropertiesCore
+{
+	/// <summary>
+	/// Exposes which phase kind an object represents.
+	/// </summary>
+	public interface IPhase
+	{
+		PhaseType PhaseType { get; }
+	}
+}

@@ -1,0 +1,10 @@
+namespace StartPageNewsFeed
+{
+    public interface INetworkVerifier
+    {
+        /// <summary>
+        /// Checks if the URL can be accessed.
+        /// </summary>
+        bool IsUrlAvailable(string url);
+    }
+}
