@@ -126,8 +126,8 @@ namespace FluidPropertiesCore
 				if (_calculateMoleDensity)
 				{
 					// Averages the phases by summing their mole fractions over their mole
-					// densities, then puts the mixture molecular weight in the numerator.
-					_moleDensity = MolecularWeight / Phases.Sum(x => x.MoleFraction / x.MoleDensity);
+					// densities (the mixture molar volume) and inverting the sum.
+					_moleDensity = 1.0 / Phases.Sum(x => x.MoleFraction / x.MoleDensity);
 					_calculateMoleDensity = false;
 				}
 				return _moleDensity;
