@@ -125,7 +125,7 @@ namespace FluidPropertiesCore.Tests
 			values.MultiplyAll(1.5);
 			Assert.Equal(3.0, values[a].Value);
 			Assert.Equal(-4.5, values[b].Value);
-			Assert.True(values.Contains(new GuidDoubleItem(a)));
+			Assert.Contains(new GuidDoubleItem(a), values);
 			Assert.Throws<ArgumentException>(() => values.Add(new GuidDoubleItem(a)));
 
 			var readOnly = new ReadOnlyGuidDoubleKeyedCollection { new ReadOnlyGuidDoubleItem(a, 7.0) };
