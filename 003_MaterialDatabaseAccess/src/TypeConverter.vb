@@ -60,9 +60,10 @@ Public Class TypeCopier
             Dim CopyResult As Object = CopyObjectProperties(FromValue, ToValue.GetType)
             ToPropertyInfo.SetValue(ToObjElement(i), CopyResult, Nothing)
           Else
-            ' Same type, or two enums: the source reference is assigned as is. Reference values
-            ' are shared with the source, not duplicated.
-            ToPropertyInfo.SetValue(ToObjElement(i), FromValue, Nothing)
+            ' Same type: the source reference is assigned as is, so reference values are shared
+            ' with the source, not duplicated. An enum is carried over by number into the target's
+            ' enum type.
+            ToPropertyInfo.SetValue(ToObjElement(i), If(FromValue.GetType.IsEnum, [Enum].ToObject(ToValue.GetType, FromValue), FromValue), Nothing)
           End If
         End If
       Next

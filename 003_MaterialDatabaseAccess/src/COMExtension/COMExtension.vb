@@ -34,12 +34,12 @@ Namespace COMExtension
             End Get
         End Property
         ''' <summary>
-        ''' Private to .NET callers, yet COM clients reach it through IMaterial.Item.
+        ''' Private to .NET callers, yet COM clients reach it through IMaterial.Names.
         ''' </summary>
         <System.Xml.Serialization.XmlIgnore()> _
-        Private ReadOnly Property Name(ByVal Index As Integer) As String Implements IMaterial.Item
+        Private ReadOnly Property Name(ByVal Index As Integer) As String Implements IMaterial.Names
             Get
-                Return StringUtilities.sGetMaterialInfoNames(Me)
+                Return Names(Index)
             End Get
         End Property
 
@@ -73,7 +73,7 @@ Namespace COMExtension
             Get
                 '   Need this to convert to the Proper Type for COM.
                 Dim obj = CType(TypeCopier.CopyObjectProperties(MyBase.DataInfo, GetType(CorrelationDataInfo)), CorrelationDataInfo)
-                Return CType(MyBase.DataInfo, CorrelationDataInfo)
+                Return obj
             End Get
             Set(value As CorrelationDataInfo)
                 ' The setter stores the value directly in the base property.
@@ -89,7 +89,7 @@ Namespace COMExtension
             End Set
         End Property
 
-        Private Property Item(ByVal Index As Integer) As CorrelationIndependentVariable Implements ICorrelation.Item
+        Private Property Item(ByVal Index As Integer) As CorrelationIndependentVariable Implements ICorrelation.IndependentVariable
             Get
                 ' The getter returns the converted result of TypeCopier.CopyObjectProperties,
                 ' while the setter stores the value directly.

@@ -11,8 +11,11 @@ Public Interface IPropertyDatabase
     ''' <summary>
     ''' DispIds need only be unique within the interface; they do not have to run in sequence.
     ''' </summary>
+    <DispId(1)> Property Materials(ByVal iIndx As Integer) As Material
     <DispId(2)> ReadOnly Property MaterialCount() As Integer
+    <DispId(3)> Property Correlations(ByVal iIndx As Integer) As Correlation
     <DispId(4)> ReadOnly Property CorrelationCount() As Integer
+    <DispId(5)> Property Designations(ByVal iIndx As Integer) As Designation
     <DispId(6)> ReadOnly Property DesignationCount() As Integer
     ''' <summary>
     ''' COM callers may leave out either file name, and the default shown is then used.

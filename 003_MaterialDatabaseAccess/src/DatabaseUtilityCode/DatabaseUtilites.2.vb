@@ -1,3 +1,5 @@
+Imports CorrelationalForm = MaterialDatabaseAccess.XsdCode.CorrelationalForm
+Imports InterpolationMethod = MaterialDatabaseAccess.XsdCode.InterpolationMethod
 Imports MaterialDatabaseAccess.COMExtension
 Imports MaterialDatabaseAccess.IniFileAccess
 Imports MaterialDatabaseAccess.ObjectCompareCode

@@ -191,7 +191,7 @@ Partial Public NotInheritable Class DatabaseUtilites
         MatInfoCopy.Parent = Database
 
         'Copy any correlations
-        Dim MatCorrLinks = From MatCorrLink As PropertyDatabaseMaterialCorrelationLink In Database.MaterialCorrelationLink Where MatCorrLink.MaterialInfoID = SourceMatInfo.ID Select MatCorrLink.CorrelationID Distinct
+        Dim MatCorrLinks = From MatCorrLink As PropertyDatabaseMaterialCorrelationLink In Database.MaterialCorrelationLink Where MatCorrLink.MaterialID = SourceMatInfo.ID Select MatCorrLink.CorrelationID Distinct
         For Each CorrID As Integer In MatCorrLinks
             ' Each linked correlation gets its own copy for the new material. False is passed as
             ' the third argument of the copy call.
@@ -200,7 +200,7 @@ Partial Public NotInheritable Class DatabaseUtilites
         Next
 
         'Copy any material designations
-        Dim MatDsgLinks = From MatDsgLink As PropertyDatabaseMaterialDesignationLink In Database.MaterialDesignationLink Where MatDsgLink.MaterialInfoID = SourceMatInfo.ID Select MatDsgLink.DesignationID Distinct
+        Dim MatDsgLinks = From MatDsgLink As PropertyDatabaseMaterialDesignationLink In Database.MaterialDesignationLink Where MatDsgLink.MaterialID = SourceMatInfo.ID Select MatDsgLink.DesignationID Distinct
         For Each DsgId As Integer In MatDsgLinks.ToList
             Dim NewMatDsg As New PropertyDatabaseMaterialDesignationLink(Database, MatInfoCopy.ID, DsgId)
         Next
@@ -229,10 +229,10 @@ Partial Public NotInheritable Class DatabaseUtilites
             Dim NewMatInfos As List(Of PropertyDatabaseMaterialInfo) = (From mat As PropertyDatabaseMaterialInfo In Database.MaterialInfo Where mat.ID <> MatInfoToRemove.ID Select mat).ToList
 
             'remove the material designation links for the material info
-            Dim NewMatDsg As List(Of PropertyDatabaseMaterialDesignationLink) = (From link As PropertyDatabaseMaterialDesignationLink In Database.MaterialDesignationLink Where link.MaterialInfoID <> MatInfoToRemove.ID Select link).ToList
+            Dim NewMatDsg As List(Of PropertyDatabaseMaterialDesignationLink) = (From link As PropertyDatabaseMaterialDesignationLink In Database.MaterialDesignationLink Where link.MaterialID <> MatInfoToRemove.ID Select link).ToList
 
             'remove the material correlation links for the material info
-            Dim NewMatCorr As List(Of PropertyDatabaseMaterialCorrelationLink) = (From link As PropertyDatabaseMaterialCorrelationLink In Database.MaterialCorrelationLink Where link.MaterialInfoID <> MatInfoToRemove.ID Select link).ToList
+            Dim NewMatCorr As List(Of PropertyDatabaseMaterialCorrelationLink) = (From link As PropertyDatabaseMaterialCorrelationLink In Database.MaterialCorrelationLink Where link.MaterialID <> MatInfoToRemove.ID Select link).ToList
 
             ' Only the material and its links are dropped. The correlations and designations they
             ' pointed to stay in the database.

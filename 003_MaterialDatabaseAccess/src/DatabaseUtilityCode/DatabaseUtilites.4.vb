@@ -20,13 +20,13 @@ Partial Public NotInheritable Class DatabaseUtilites
         Dim RetList As New List(Of PropertyDatabaseDesignation)
 
         ' Get the links for the specified material info
-        DesignationLinks = From MatLink In Database.MaterialDesignationLink Where MatLink.MaterialInfoID = MatInfo.ID
+        DesignationLinks = From MatLink In Database.MaterialDesignationLink Where MatLink.MaterialID = MatInfo.ID
 
         ' Get the list of designation IDs
         DesignationIDs = (From DsgInfoLink In DesignationLinks Select DsgInfoLink.DesignationID).Distinct
 
         ' Now get a list of the designations
-        DesignationList1 = From DsgInfoID In DesignationIDs Select (From Dsg In Database.Designations Where Dsg.ID = DsgInfoID)(0)  ' This part makes the list of designations
+        DesignationList1 = From DsgInfoID In DesignationIDs Select (From Dsg In Database.Designation Where Dsg.ID = DsgInfoID)(0)  ' This part makes the list of designations
         ' LINQ Order By is stable, so designations of the same type keep the order in which their
         ' IDs were first linked.
         DesignationList2 = From itm In DesignationList1 Order By itm.DesignationType Select itm  ' This part orders the designations alphabetically by designation type.

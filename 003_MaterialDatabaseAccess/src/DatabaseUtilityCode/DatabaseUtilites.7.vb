@@ -106,7 +106,7 @@ Namespace DatabaseUtilityCode
         Public Shared Sub UpdatePropertyGrid(ByRef Database As MaterialPropertyDatabase, MaterialID As Integer, PropertyToGrid As PhysicalProperty, dMin As Double, dMax As Double, dStep As Double, sIndVarUnits As String, sDepVarUnits As String)
             'Find the requested curve in the indicated database
             Dim Cur As PropertyCurve = Nothing
-            Dim ThisCurveList = (From Curve As PropertyCurve In Database.PropertyCurves Where Curve.MaterialID = MaterialID And Curve.PropertyToGrid = PropertyToGrid Select Curve).Distinct()
+            Dim ThisCurveList = (From Curve As PropertyCurve In Database.PropertyCurves Where Curve.MaterialID = MaterialID And Curve.CurveType = PropertyToGrid Select Curve).Distinct()
             Dim ThisCurve = ThisCurveList.ToList()
             If ThisCurve.Count > 0 Then
                 Cur = ThisCurve(0)
@@ -173,7 +173,7 @@ Namespace DatabaseUtilityCode
             ColList.Add("UNS (International)")
             ColList.Add("Mechanical Design Code (USA)")
             ' These designation columns follow the nine fixed columns. A designation fills one
-            ' only when its type equals the column name, ignoring case.
+            ' only when its "Type (Country)" equals the column name, ignoring case.
             For Each sThisDsg As String In ColList
                 Dim CurrentColumn As MaterialDataColumn = MatList.AddColumn(sThisDsg)
                 Cols.Add(CurrentColumn)
@@ -201,7 +201,7 @@ Namespace DatabaseUtilityCode
                             Case ColCode.ColumnIndex, ColDisplayName.ColumnIndex, ColAlias.ColumnIndex, ColForm.ColumnIndex, ColGrade.ColumnIndex, ColClass.ColumnIndex, ColType.ColumnIndex, ColTemper.ColumnIndex, ColComposition.ColumnIndex
                             Case Else
                                 Dim ColumnNameTest As MaterialDataColumn = ColumnName
-                                Dim Dsgs = (From Dsg As PropertyDatabaseDesignation In DsgList Where Dsg.DesignationType.Trim().ToLower() = ColumnNameTest.ColumnName.ToLower() Select Dsg).Distinct()
+                                Dim Dsgs = (From Dsg As PropertyDatabaseDesignation In DsgList Where (Dsg.DesignationType.Trim() & " (" & Dsg.Country.Trim() & ")").ToLower() = ColumnNameTest.Name.ToLower() Select Dsg).Distinct()
                                 If Dsgs.Count <> 0 Then
                                     ' Only the first matching designation of a type is shown.
                                     Dim ThisDsg As PropertyDatabaseDesignation = Dsgs.ToList()(0)
@@ -254,7 +254,7 @@ Namespace DatabaseUtilityCode
 
             ' Links of other materials are kept, and so are this material's links to excepted
             ' designations. Designation records themselves are not removed.
-            Dim Keep = (From link As PropertyDatabaseMaterialDesignationLink In Database.MaterialDesignationLink Where link.MaterialInfoID <> MatInfo.ID Or link.MaterialInfoID = MatInfo.ID And Not DsgIds.Contains(link.DesignationID) Select link).Distinct()
+            Dim Keep = (From link As PropertyDatabaseMaterialDesignationLink In Database.MaterialDesignationLink Where link.MaterialID <> MatInfo.ID Or link.MaterialID = MatInfo.ID And Not DsgIds.Contains(link.DesignationID) Select link).Distinct()
             Dim AllOtherDsgLinks = (From link As PropertyDatabaseMaterialDesignationLink In Database.MaterialDesignationLink Where DsgIds.Contains(link.DesignationID) Select link).Distinct()
             Database.MaterialDesignationLink = Keep.ToList().ToArray()
         End Sub

@@ -1,3 +1,4 @@
+Imports CorrelationalForm = MaterialDatabaseAccess.XsdCode.CorrelationalForm
 Imports System.IO
 Imports System.Text
 Imports MaterialDatabaseAccess.XsdCode

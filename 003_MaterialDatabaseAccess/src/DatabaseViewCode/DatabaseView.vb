@@ -71,7 +71,7 @@ Namespace DatabaseViewCode
                 With MatInfo
                     Dim sEVVOTIXDisplayName As String = String.Empty
 
-                    Dim NameBuilder As New MaterialNameBuilder
+                    Dim NameBuilder As New MaterialNameBuilder(ParentDatabaseView.MaterialNameFormat, bGenerateNameForEveryAlias)
                     ' The display name is looked up only when the format uses its tag.
                     If ParentDatabaseView.MaterialNameFormat.Contains(MaterialNameBuilder.sEVVOTIXDisplayTag) Then
                         sEVVOTIXDisplayName = StringUtilities.sGetEVVOTIXMaterialDisplayName(MatInfo.Parent, MatInfo)

@@ -1,3 +1,5 @@
+Imports CorrelationalForm = MaterialDatabaseAccess.XsdCode.CorrelationalForm
+Imports InterpolationMethod = MaterialDatabaseAccess.XsdCode.InterpolationMethod
 Imports MaterialDatabaseAccess.XsdCode
 Imports MaterialDatabaseAccess.COMExtension
 Imports MaterialDatabaseAccess.UnitsOfMeasure
@@ -365,8 +367,8 @@ Namespace PropertyCalculationCode
 			Else
 				Dim LocalDatabase As PropertyDatabase = Database
 				Dim FoundCorr As PropertyDatabaseCorrelation = Nothing
-				'search for the first correlation in the cache list.
-				Dim CorrelationCacheItemList As IEnumerable(Of PropertyDatabaseCorrelation) = LocalDatabase.CorrelationCacheList.Where(Function(itm) itm.MaterialID = MatId AndAlso itm.PhysicalProperty = Prop).Select(Function(itm) itm.Correlation).Distinct
+				'search for the first correlation in the cache list whose range holds the value.
+				Dim CorrelationCacheItemList As IEnumerable(Of PropertyDatabaseCorrelation) = LocalDatabase.CorrelationCacheList.Where(Function(itm) itm.MaterialID = MatId AndAlso itm.PhysicalProperty = Prop AndAlso itm.Correlation IsNot Nothing AndAlso dIndependentVariable >= itm.Correlation.IndependentVariables(0).LowValue AndAlso dIndependentVariable <= itm.Correlation.IndependentVariables(0).HighValue).Select(Function(itm) itm.Correlation).Distinct
 				If CorrelationCacheItemList.Count > 0 Then
 					Correlation = CorrelationCacheItemList.ToList(0)
 					Return Correlation
@@ -467,7 +469,7 @@ Namespace PropertyCalculationCode
 
 		Public Function FindCorrelationHighLimit(ByVal Database As MaterialPropertyDatabase, ByVal MatID As Integer, ByVal Prop As PhysicalProperty) As Double
 			Dim dbase As PropertyDatabase = Database
-			' The lookup uses x = 0, or returns whatever is cached for this material and property.
+			' The lookup uses x = 0, or the cached correlation of this material and property that covers 0.
 			Dim Corr As PropertyDatabaseCorrelation = FindCorrelation(dbase, MatID, Prop, 0)
 			If Prop = PhysicalProperty.ModulusOfElasticity Then
 				Dim TabHighVal As Double = Corr.IndependentVariables(0).HighValue

@@ -5,7 +5,7 @@ Namespace XsdCode
  System.Xml.Serialization.XmlTypeAttribute(AnonymousType:=true, Namespace:="http://tempuri.org/EVVOTIXStructuralMaterial_5.xsd"), _
  System.CodeDom.Compiler.GeneratedCodeAttribute("MaterialDatabaseCodeGeneration", "1.0.0.0")>  _
 Public Class PropertyDatabaseMaterialDesignationLink
-    Inherits MaterialDatabaseAccess.XsdCode.CloneableObject
+    Inherits MaterialDatabaseAccess.CloneableObject
     
     ''' <summary>
     ''' Back-reference to the owning database. The Parent property is marked XmlIgnore, so

@@ -1,0 +1,188 @@
+Imports MaterialDatabaseAccess.COMExtension
+Imports MaterialDatabaseAccess.DatabaseViewCode
+Imports MaterialDatabaseAccess.ObjectCompareCode
+Imports MaterialDatabaseAccess.PropertyCalculationCode
+Imports MaterialDatabaseAccess.UnitsOfMeasure
+
+Public Class PropertyTests
+
+    <Fact>
+    Public Sub LookupsAndReports_DescribeTheShippedMaterials()
+        Dim Db = Build()
+        Dim Steel = DatabaseUtilites.GetMatInfo(Db, 1)
+        Assert.Equal("Carbon Steel,SA-214", StringUtilities.sGetMaterialInfoNames(Steel))
+        Assert.Equal("Carbon steel", StringUtilities.sGetEVVOTIXMaterialName(Db, 1))
+        Assert.Equal("Carbon steel 1 Tube (Welded)", StringUtilities.sGetEVVOTIXMaterialDisplayName(Db, Steel))
+        Assert.Contains("ASME", StringUtilities.sGetDesignationInfo(Db, Steel))
+        Assert.Contains("Carbon Steels", StringUtilities.sGetMaterialGroupInfo(Steel))
+        Assert.Contains("Thermal Conductivity", StringUtilities.sGetCorrelationInfo(DatabaseUtilites.GetCorrelation(Db, 2)))
+        Assert.Equal("", StringUtilities.sCheckForUnspec("Unspec."))
+        Dim Builder As New MaterialNameBuilder("{ID} {Name} <UNS> {ASTM} {Grade}", True)
+        Assert.Equal(New String() {"1 Carbon Steel K01807 A214", "1 SA-214 K01807 A214"}, Builder.sGetNameList(Steel).ToArray())
+        Assert.Equal(1, IntegerUtilities.iGetEVVOTIXCodeFromMaterialID(Db, 1))
+        Assert.Equal(2, IntegerUtilities.iGetMaterialIDFromEVVOTIXCode(Db, 2))
+        Assert.Equal(77, IntegerUtilities.iGetMaterialIDFromEVVOTIXCode(Db, 77))
+        Assert.Equal(-32000, IntegerUtilities.iGetMaterialGroupID(Db, "none"))
+        Assert.Equal(2, IntegerUtilities.iGetNumberOfMaterialsLinkedToCorrelation(DatabaseUtilites.GetCorrelation(Db, 2)))
+        Assert.True(BooleanUtilities.bIsMaterialInGroup(Db, " user materials ", -1000))
+        Assert.False(BooleanUtilities.bIsMaterialInGroup(Db, "Copper and Brass", 1))
+        Assert.Contains("Tube (Welded)", ProductFormsList.AvailableProductForms)
+    End Sub
+
+    <Fact>
+    Public Sub DatabaseViewAndMaterialList_BuildTreeAndGrid()
+        Dim Db = Build()
+        Dim View As New DatabaseView(Db, "{Name} {Grade}", Nothing, True)
+        Assert.Equal(4, View.MaterialGroupList.Count)
+        Dim Carbon = View.MaterialGroupList.First(Function(g) g.MaterialGroup.ID = 1)
+        Assert.Equal(New String() {"Carbon Steel", "My Steel", "SA-214"}, Carbon.MaterialInfoList.Select(Function(m) m.NodeName).OrderBy(Function(s) s).ToArray())
+        Dim SteelNode = Carbon.MaterialInfoList.First(Function(m) m.ID = 1)
+        SteelNode.BuildPropertyList()
+        Assert.Contains(SteelNode.PropertyInfoList, Function(p) p.NodeName = "Density" AndAlso p.CorrelationInfoList.Count = 1)
+
+        Dim List = DatabaseUtilites.BuildMaterialList(Db)
+        Assert.Equal(4, List.RowCount)
+        Assert.Equal(13, List.ColumnCount)
+        Dim Row = List.RowList.First(Function(r) r.ColumnValues(0) = "1")
+        Assert.Equal("SA-214 C-Si", Row.ColumnValues(9))
+        Assert.Equal("1", Row.ColumnValues(12))
+        Assert.Equal("No material data were loaded.", DatabaseUtilites.BuildMaterialList(New PropertyDatabase).MaterialDataItem(1, 0))
+    End Sub
+
+    <Fact>
+    Public Sub PropertyCalculator_EveryFormAtAPointWithUnits()
+        Dim Db = Build()
+        Dim Calc As New PropertyCalculator
+        Dim At = Function(mat As Integer, prop As PhysicalProperty, t As Double, tu As String, vu As String) As Double
+                     Calc.FindCorrelation(Db, mat, prop, t)
+                     Return Calc.CalculatePointValue(t, tu, vu)
+                 End Function
+        Assert.Equal(7837.0, At(1, PhysicalProperty.Density, 100, "C", "kg/m3"), 6)
+        Assert.Equal(7837.0 / 16.018463373960138, At(1, PhysicalProperty.Density, 100, "C", "lb/ft3"), 6)
+        Assert.Equal(47.55, At(1, PhysicalProperty.ThermalConductivity, 250, "C", "W/m-K"), 6)
+        Assert.Equal(212 * 300 ^ 0.12, At(1, PhysicalProperty.SpecificHeatCapacity, 300, "K", "J/kg-K"), 6)
+        Assert.Equal(212 * 300 ^ 0.12, At(1, PhysicalProperty.SpecificHeatCapacity, 26.85, "C", "J/kg-K"), 6)
+        Assert.Equal(203 * Math.Exp(-0.035), At(1, PhysicalProperty.ModulusOfElasticity, 100, "C", "GPa"), 6)
+        Assert.Equal(230.0, At(1, PhysicalProperty.YieldStrength, 20, "C", "MPa"), 6)
+        Assert.Equal(0.000016 + 0.000001 * Math.Log(4), At(2, PhysicalProperty.CoefficientOfThermalExpansion, 400, "C", "1/C"), 12)
+    End Sub
+
+    <Fact>
+    Public Sub PropertyCalculator_RulesForRangesCachesAndMissingData()
+        Dim Db = Build()
+        Dim Calc As New PropertyCalculator
+        Assert.Equal(7, Calc.FindCorrelation(Db, 2, PhysicalProperty.Density, 100).ID)
+        Assert.Equal(8, Calc.FindCorrelation(Db, 2, PhysicalProperty.Density, 600).ID)
+        Assert.Equal(8, Calc.FindCorrelation(Db, 2, PhysicalProperty.Density, 900).ID)
+        Assert.Null(Calc.FindCorrelation(Db, 3, PhysicalProperty.YieldStrength, 100))
+        Calc.Correlation = DatabaseUtilites.GetCorrelation(Db, 10)
+        Assert.Equal(8530.0, Calc.CalculatePointValue(5000))
+        Assert.Equal(8530.0, Calc.CalculatePointValue(100, "C", ""))
+        Assert.Equal(PropertyCalculator.RMISS, Calc.CalculatePointValue(100, "C", "bogus"))
+        Calc.Correlation = DatabaseUtilites.GetCorrelation(Db, 5)
+        Assert.Equal(PropertyCalculator.RMISS, Calc.CalculatePointValue(0))
+        Assert.Equal(2, Calc.CalculateCurvePoints(-10, 20, 10, "C", "1/C").Count)
+        Assert.Empty(Calc.CalculateCurvePoints(5, 5, 1, "C", "1/C"))
+    End Sub
+
+    <Fact>
+    Public Sub PropertyCurve_BuiltAcrossRangesAndInterpolated()
+        Dim Db = Build()
+        Dim Curve = DatabaseUtilites.BuildPropertyCurve(Db, 2, PhysicalProperty.Density, 200, 400, 100, "C", "kg/m3")
+        Assert.Equal(New Double() {7840, 7810, 7768}, Curve.Points.Select(Function(p) Math.Round(p.YValue, 6)).ToArray())
+        Assert.Equal(2, Curve.Correlations.Count)
+        Assert.Equal(7825.0, PropertyCalculator.InterpolateCurve(Curve, 250), 6)
+        Assert.Equal(7702.0, Curve.CorrelationCalc(600, "C", "kg/m3"), 6)
+        Assert.Equal(7636.0, Curve.CorrelationCalc(1000, "C", "kg/m3", False), 6)
+        Dim Calc As New PropertyCalculator With {.Correlation = DatabaseUtilites.GetCorrelation(Db, 9)}
+        Dim Whole = Calc.CalculateCurve(5)
+        Assert.Equal(PhysicalProperty.ThermalConductivity, Whole.CurveType)
+        Assert.Equal(21.2, Whole.Points.Last().YValue, 6)
+    End Sub
+
+    <Fact>
+    Public Sub UOMAccess_ListsConvertsAndRejectsUnits()
+        UOMAccess.GetUOMData()
+        Assert.Contains("Thermal Conductivity", UOMAccess.GetListOfUOM())
+        Dim iTemp As Integer = UOMAccess.FindUOMIndexFromTitle("temperature")
+        Assert.Equal(New String() {"C", "F", "K", "R"}, UOMAccess.GetListOfUnits(iTemp).ToArray())
+        Assert.Equal(UOMAccess.GetListOfUnits("Temperature"), UOMAccess.GetListOfUnits(iTemp))
+        Assert.Equal(212.0, UOMAccess.Convert(iTemp, "C", "F", 100), 9)
+        Assert.Equal(5.0, UOMAccess.Convert(iTemp, "x", "x", 5))
+        Assert.Equal(1000.0, UOMAccess.FindUOMFromTitle(" Mechanical Stress ").Convert("ksi", "psi", 1), 6)
+        Assert.False(UOMAccess.IsInvalidUnit("F", iTemp))
+        Assert.True(UOMAccess.IsInvalidUnit("f", iTemp))
+        Assert.Equal(-32000, UOMAccess.FindUOMIndexFromTitle("Nothing such"))
+        Assert.Empty(UOMAccess.GetListOfUnits("Nothing such"))
+        UOMAccess.InterrogateUOMObjects()
+        UOMAccess.Release()
+        Assert.Equal(32.0, UOMAccess.Convert(iTemp, "C", "F", 0), 9)
+    End Sub
+
+    <Fact>
+    Public Sub ObjectComparer_MessagesAndClone()
+        Dim Db = Build()
+        Dim Original = DatabaseUtilites.GetCorrelation(Db, 1)
+        Dim Copy = CType(Original.Clone(), PropertyDatabaseCorrelation)
+        Assert.NotSame(Original.DependentVariable, Copy.DependentVariable)
+        Assert.Same(Original.Constants(0), Copy.Constants(0))
+        Dim Comparer As New ObjectComparer
+        Assert.True(Comparer.Equals(Original, Copy))
+        Assert.Empty(Comparer.GetComparisonMessages(Original, Copy))
+        Copy.DependentVariable.Units = "lb/ft3"
+        Copy.ID = 99
+        Assert.False(Comparer.Equals(Original, Copy))
+        Dim Messages = Comparer.GetComparisonMessages(Original, Copy)
+        Assert.Contains(Messages, Function(m) m.Contains("{kg/m3}") AndAlso m.Contains("{lb/ft3}"))
+        Assert.Contains(Messages, Function(m) m.Contains("{99}"))
+        Comparer.bCompareID = False
+        Copy.DependentVariable.Units = "kg/m3"
+        Assert.True(Comparer.Equals(Original, Copy))
+        Assert.Equal({"One of the compared objects is Null. A comparison is not defined."}, Comparer.GetComparisonMessages(Original, Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub ComEntry_CreateObjectBuildsAndAnswersOutsideCallers()
+        Dim Db As Object = CreateObject("MaterialDatabaseAccess.PropertyDatabase")
+        Assert.IsAssignableFrom(Of IPropertyDatabase)(Db)
+        Db.UserDatabasePath = Path.Combine(LibDir, "UserMaterials.xml")
+        Db.BuildDatabase()
+        Assert.Equal(4, Db.MaterialCount)
+        Assert.Equal(12, Db.CorrelationCount)
+        Assert.Equal(13, Db.DesignationCount)
+        Assert.Equal(7837.0, Db.CalculatePointProperty(1, PhysicalProperty.Density, 100.0, "C", "kg/m3"), 6)
+        Assert.Equal(2, Db.GetMaterialIDFromEVVOTIXCode(2))
+        Assert.Equal(3, Db.GetEVVOTIXCodeFromMaterialID(3))
+        Assert.Equal("Admiralty brass", Db.GetEVVOTIXMaterialName(3))
+        Assert.Equal("Admiralty Brass,SB-111 C44300", Db.GetMaterialNameByID(3))
+        Assert.True(Db.IsMaterialInGroup("Copper and Brass", 3))
+        Assert.Equal(500.0, Db.GetCorrelationHighLimit(1, PhysicalProperty.ModulusOfElasticity, "C"))
+        Assert.Equal(-20.0, Db.GetCorrelationLowLimit(1, PhysicalProperty.Density, "C"))
+        Dim List As IMaterialDataList = Db.BuildMaterialList()
+        Assert.Equal("Code", List.ColumnName(0))
+        Db.UpdatePropertyGrid(1, PhysicalProperty.Density, 0, 200, 50, "C", "kg/m3")
+        Assert.Equal(7853.5, Db.InterpolatePointFromGrid(1, PhysicalProperty.Density, 50), 6)
+        Assert.Equal(7870 - 0.33 * 200, Db.CalculatePointFromCorrelation(1, PhysicalProperty.Density, 200, True, "C", "kg/m3"), 6)
+        Dim Mat As IMaterial = Db.Materials(0)
+        Assert.Equal(2, Mat.NameCount)
+        Assert.Equal("SA-214", Mat(1))
+        Dim Corr As ICorrelation = Db.Correlations(1)
+        Assert.Equal("Handbook data", CType(Corr.DataInfo, ICorrelationDataInfo).Sources(0))
+        Assert.Equal(COMExtension.CorrelationalForm.tableinterpolation, Corr.FunctionalForm)
+        Db.ReleaseUOMobjects()
+    End Sub
+
+    <Fact>
+    Public Sub DllExports_CreateReleaseAndRejectUnknownNames()
+        Dim Ptr As IntPtr
+        Assert.Equal(&H80040111, DllExportCode.DllExports.DllCreateObject("", Ptr))
+        Assert.Equal(&H80040111, DllExportCode.DllExports.DllCreateObject("Other.Thing", Ptr))
+        Assert.Equal(IntPtr.Zero, Ptr)
+        Assert.Equal(-3201, DllExportCode.DllExports.ReleaseDatabase(IntPtr.Zero))
+        Dim Code = DllExportCode.DllExports.DllCreateObject("MaterialDatabaseAccess.PropertyDatabase", Ptr)
+        Assert.Equal(0, Code)
+        Assert.NotEqual(IntPtr.Zero, Ptr)
+        Assert.Equal(0, DllExportCode.DllExports.ReleaseDatabase(Ptr))
+    End Sub
+
+End Class
