@@ -30,6 +30,7 @@ namespace IAPWS_IF97
         internal const double Boundary13SaturationPressure = 16.5291642526E6;
         internal const double DefaultMassEnthalpyTolerance = 1E-1;
         internal const double DefaultPressureTolerance = 1E-1;
+        internal const double DefaultMassEntropyTolerance = 1E-4;
 
     }
 

@@ -89,18 +89,16 @@ namespace IAPWS_IF97
             }
         }
         /// <summary>
-        /// Divides by the molecular weight in kg/mol, so the result scales by its reciprocal
-        /// instead of the usual volume-times-molar-mass product.
+        /// Specific volume times the molecular weight in kg/mol, giving m3/mol.
         /// </summary>
-        public double MolarVolume => SpecificVolume / MolecularWeight;
+        public double MolarVolume => SpecificVolume * MolecularWeight;
 
         public double MolecularWeight => 0.01801528;
 
         /// <summary>
-        /// Multiplies by the molecular weight instead of dividing, so the unit differs from
-        /// MolarVolume's reciprocal.
+        /// The reciprocal of MolarVolume, in mol/m3.
         /// </summary>
-        public double MoleDensity => MolecularWeight / SpecificVolume;
+        public double MoleDensity => 1 / MolarVolume;
 
         public double MoleEnthalpy
         {

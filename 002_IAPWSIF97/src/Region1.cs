@@ -419,7 +419,7 @@ namespace IAPWS_IF97
 
             var pIn = pressure / Region1._pressureReference;
             var inverseIn = Region1._temperatureReference / temperature;
-            expanSionCofficent = FirstPressureDerivative(pIn, inverseIn) - inverseIn * FirstPressureDerivative(pIn, inverseIn);
+            expanSionCofficent = FirstPressureDerivative(pIn, inverseIn) - inverseIn * FirstDerivative(pIn, inverseIn);
             expanSionCofficent *= 461.526 / Region1._pressureReference;
             return expanSionCofficent;
         }

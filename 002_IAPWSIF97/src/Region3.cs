@@ -268,6 +268,11 @@ namespace IAPWS_IF97
 
         #region Backward Eqn. Methods
 
+        internal static double GetDensity(double pressure, double temperature)
+        {
+            return GetDensity(pressure, temperature, CommonParameters.DefaultPressureTolerance);
+        }
+
         internal static double GetDensity(double pressure, double temperature, double pressureTolerance)
         {
             // The lookup finds the temperature bracket in the table. The temperature must lie

@@ -396,6 +396,11 @@ namespace IAPWS_IF97
 
     #region GetTemperaturePMassEnthalpy
 
+    internal static double GetTemperaturePMassEnthalpy(double pressure, double massEnthalpy)
+    {
+      return GetTemperaturePMassEnthalpy(pressure, massEnthalpy, CommonParameters.DefaultMassEnthalpyTolerance);
+    }
+
     /// <summary>
     /// Inverts enthalpy for temperature: a quadratic guess, then a bracket, then false position.
     /// Returns NaN after more than 1000 passes.
@@ -488,6 +493,11 @@ namespace IAPWS_IF97
     #endregion
 
     #region GetTemperaturePMassEntropy
+
+    internal static double GetTemperaturePMassEntropy(double pressure, double massEntropy)
+    {
+      return GetTemperaturePMassEntropy(pressure, massEntropy, CommonParameters.DefaultMassEntropyTolerance);
+    }
 
     /// <summary>
     /// The same scheme for entropy, but the guess coefficients come from a table row chosen by
