@@ -282,7 +282,7 @@ namespace WebULMConfig
             // Bindings in the XAML resolve activeLicenses and previousLicenses against this page.
             DataContext = this;
             mySelectedActiveLicense = null;
-            App.WebULMServiceProxy.GetOrderInfoFromClientKeyAsync(App.Globals.UserID,
+            App.WebULMServiceProxy.GetOrderInfoFromOrderKeyAsync(App.Globals.UserID,
                                                                   App.Globals.UserToken,
                                                                   App.Globals.LastUserClientKey);
         }

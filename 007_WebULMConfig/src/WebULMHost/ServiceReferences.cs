@@ -3,7 +3,6 @@ namespace WebULMConfig.WebULMHost {
     using System;
     
     
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")]
     [System.Runtime.Serialization.DataContractAttribute(Name="IntegrationStubsEmployeeModifyAvailableFieldEnum", Namespace="http://www.dradalix.com/webULM/IntegrationStubsTypes/2007/07")]
     public enum IntegrationStubsEmployeeModifyAvailableFieldEnum : int {
@@ -104,9 +103,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnDenyPendingLicenseRequestCompleted(object state) {
-            if ((this.DenyPendingLicenseRequestCompleted != null)) {
+            if ((this.an != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.DenyPendingLicenseRequestCompleted(this, new DenyPendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.an(this, new DenyPendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -163,9 +162,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryPendingLicenseRequestsForApprovalCompleted(object state) {
-            if ((this.QueryPendingLicenseRequestsForApprovalCompleted != null)) {
+            if ((this.ao != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.QueryPendingLicenseRequestsForApprovalCompleted(this, new QueryPendingLicenseRequestsForApprovalCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ao(this, new QueryPendingLicenseRequestsForApprovalCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -222,9 +221,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnUserCanDownloadForOrderCompleted(object state) {
-            if ((this.UserCanDownloadForOrderCompleted != null)) {
+            if ((this.ap != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.UserCanDownloadForOrderCompleted(this, new UserCanDownloadForOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ap(this, new UserCanDownloadForOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -282,9 +281,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnDownloadAvailableCompleted(object state) {
-            if ((this.DownloadAvailableCompleted != null)) {
+            if ((this.aq != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.DownloadAvailableCompleted(this, new DownloadAvailableCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.aq(this, new DownloadAvailableCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -344,9 +343,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnConcatenateLicensesCompleted(object state) {
-            if ((this.ConcatenateLicensesCompleted != null)) {
+            if ((this.ar != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ConcatenateLicensesCompleted(this, new ConcatenateLicensesCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ar(this, new ConcatenateLicensesCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -407,9 +406,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddOrUpdateOrderAttachmentCompleted(object state) {
-            if ((this.AddOrUpdateOrderAttachmentCompleted != null)) {
+            if ((this.at != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.AddOrUpdateOrderAttachmentCompleted(this, new AddOrUpdateOrderAttachmentCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.at(this, new AddOrUpdateOrderAttachmentCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -467,9 +466,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryAttachmentsForOrderCompleted(object state) {
-            if ((this.QueryAttachmentsForOrderCompleted != null)) {
+            if ((this.au != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.QueryAttachmentsForOrderCompleted(this, new QueryAttachmentsForOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.au(this, new QueryAttachmentsForOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -48,12 +48,12 @@ namespace WebULMConfig.WebULMHost {
         /// when nobody has subscribed.
         /// </summary>
         private void OnEnumerateHelpAssetsCompleted(object state) {
-            if ((this.EnumerateHelpAssetsCompleted != null)) {
+            if ((this.be != null)) {
                 // state is the InvokeAsyncCompletedEventArgs built by ClientBase. When the call
                 // failed, e.Error is set and reading the results from the typed args throws
                 // instead of returning them.
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.EnumerateHelpAssetsCompleted(this, new EnumerateHelpAssetsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.be(this, new EnumerateHelpAssetsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -150,9 +150,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnAddDownloadEventCompleted(object state) {
-            if ((this.AddDownloadEventCompleted != null)) {
+            if ((this.bf != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.AddDownloadEventCompleted(this, new AddDownloadEventCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.bf(this, new AddDownloadEventCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -256,9 +256,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnQueryDownloadEventsCompleted(object state) {
-            if ((this.QueryDownloadEventsCompleted != null)) {
+            if ((this.bg != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.QueryDownloadEventsCompleted(this, new QueryDownloadEventsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.bg(this, new QueryDownloadEventsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -365,9 +365,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnGetPluginAppInfosCompleted(object state) {
-            if ((this.GetPluginAppInfosCompleted != null)) {
+            if ((this.bh != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.GetPluginAppInfosCompleted(this, new GetPluginAppInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.bh(this, new GetPluginAppInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -494,9 +494,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnCheckComponentVersionCompleted(object state) {
-            if ((this.CheckComponentVersionCompleted != null)) {
+            if ((this.bi != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.CheckComponentVersionCompleted(this, new CheckComponentVersionCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.bi(this, new CheckComponentVersionCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -635,9 +635,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnGetHIPCompleted(object state) {
-            if ((this.GetHIPCompleted != null)) {
+            if ((this.bj != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.GetHIPCompleted(this, new GetHIPCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.bj(this, new GetHIPCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

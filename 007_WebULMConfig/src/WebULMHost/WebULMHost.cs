@@ -109,85 +109,6 @@ namespace WebULMConfig.WebULMHost {
     }
     
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")]
-    [System.Runtime.Serialization.DataContractAttribute(Name="WebULMHostQueryLicenseTypeEnum", Namespace="http://schemas.datacontract.org/2004/07/WebULMHost")]
-    public enum WebULMHostQueryLicenseTypeEnum : int {
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        OemKeys = 0,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        ActivationKeys = 1,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        Orders = 2,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        AllLicenses = 3,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        Announcements = 4,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")]
-    [System.Runtime.Serialization.DataContractAttribute(Name="WebULMHostQueryLicenseFilterEnum", Namespace="http://schemas.datacontract.org/2004/07/WebULMHost")]
-    public enum WebULMHostQueryLicenseFilterEnum : int {
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        ExactMatch = 0,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        Start = 1,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        Contains = 2,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        End = 3,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")]
-    [System.Runtime.Serialization.DataContractAttribute(Name="WebULMHostPoleEnum", Namespace="http://schemas.datacontract.org/2004/07/WebULMHost")]
-    public enum WebULMHostPoleEnum : int {
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        All = 0,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        Customer = 1,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        Employee = 2,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")]
-    [System.Runtime.Serialization.DataContractAttribute(Name="WebULMHostQueryLicenseActivationEnum", Namespace="http://schemas.datacontract.org/2004/07/WebULMHost")]
-    public enum WebULMHostQueryLicenseActivationEnum : int {
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        All = 0,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        Available = 1,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        NotAvailable = 2,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")]
-    [System.Runtime.Serialization.DataContractAttribute(Name="WebULMHostBaseErrorEnum", Namespace="http://schemas.datacontract.org/2004/07/WebULMHost")]
-    public enum WebULMHostBaseErrorEnum : int {
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        NoError = 0,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        SystemMessage = 5,
-        
-        [System.Runtime.Serialization.EnumMemberAttribute()]
-        ExceptionMessage = 6,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Runtime.Serialization", "4.0.0.0")]
     [System.Runtime.Serialization.DataContractAttribute(Name="WebULMHostSecurityTokenErrorEnum", Namespace="http://schemas.datacontract.org/2004/07/WebULMHost")]
     public enum WebULMHostSecurityTokenErrorEnum : int {
         
@@ -268,116 +189,6 @@ namespace WebULMConfig.WebULMHost {
     [System.SerializableAttribute()]
     [System.Xml.Serialization.XmlTypeAttribute(AnonymousType=true)]
     [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)]
-    public enum WebULMHostRegisterUsersForOrderKeyErrorEnum {
-        
-        /// <remarks/>
-        NoError,
-        
-        /// <remarks/>
-        SystemMessage,
-        
-        /// <remarks/>
-        ExceptionMessage,
-        
-        /// <remarks/>
-        NoSecurityTokenFound,
-        
-        /// <remarks/>
-        SecurityTokenExpired,
-        
-        /// <remarks/>
-        SecurityTokenRenewingError,
-        
-        /// <remarks/>
-        NoModuleSecurityTokenFound,
-        
-        /// <remarks/>
-        ModuleSecurityTokenExpired,
-        
-        /// <remarks/>
-        ModuleSecurityTokenRenewingError,
-        
-        /// <remarks/>
-        SQLConnectionError,
-        
-        /// <remarks/>
-        SQLCommandError,
-        
-        /// <remarks/>
-        SQLNoResultsError,
-        
-        /// <remarks/>
-        EmployeeNotFound,
-        
-        /// <remarks/>
-        EmployeeNotAdmin,
-        
-        /// <remarks/>
-        OrderNotFound,
-        
-        /// <remarks/>
-        OrderNotOwner,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.0.0")]
-    [System.SerializableAttribute()]
-    [System.Xml.Serialization.XmlTypeAttribute(AnonymousType=true)]
-    [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)]
-    public enum WebULMHostRegisterUserForClientKeyErrorEnum {
-        
-        /// <remarks/>
-        NoError,
-        
-        /// <remarks/>
-        SystemMessage,
-        
-        /// <remarks/>
-        ExceptionMessage,
-        
-        /// <remarks/>
-        NoSecurityTokenFound,
-        
-        /// <remarks/>
-        SecurityTokenExpired,
-        
-        /// <remarks/>
-        SecurityTokenRenewingError,
-        
-        /// <remarks/>
-        NoModuleSecurityTokenFound,
-        
-        /// <remarks/>
-        ModuleSecurityTokenExpired,
-        
-        /// <remarks/>
-        ModuleSecurityTokenRenewingError,
-        
-        /// <remarks/>
-        SQLConnectionError,
-        
-        /// <remarks/>
-        SQLCommandError,
-        
-        /// <remarks/>
-        SQLNoResultsError,
-        
-        /// <remarks/>
-        EmployeeNotFound,
-        
-        /// <remarks/>
-        EmployeeNotAdmin,
-        
-        /// <remarks/>
-        UserNotFound,
-        
-        /// <remarks/>
-        UserNotOwner,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.0.0")]
-    [System.SerializableAttribute()]
-    [System.Xml.Serialization.XmlTypeAttribute(AnonymousType=true)]
-    [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)]
     public enum WebULMHostRegisterUserForClientKeyOnBehalfOfCustomerErrorEnum {
         
         /// <remarks/>
@@ -424,76 +235,6 @@ namespace WebULMConfig.WebULMHost {
         
         /// <remarks/>
         CustomerNotFound,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.0.0")]
-    [System.SerializableAttribute()]
-    [System.Xml.Serialization.XmlTypeAttribute(AnonymousType=true)]
-    [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)]
-    public enum WebULMHostActivateLicenseErrorEnum {
-        
-        /// <remarks/>
-        NoError,
-        
-        /// <remarks/>
-        SystemMessage,
-        
-        /// <remarks/>
-        ExceptionMessage,
-        
-        /// <remarks/>
-        NoSecurityTokenFound,
-        
-        /// <remarks/>
-        SecurityTokenExpired,
-        
-        /// <remarks/>
-        SecurityTokenRenewingError,
-        
-        /// <remarks/>
-        NoModuleSecurityTokenFound,
-        
-        /// <remarks/>
-        ModuleSecurityTokenExpired,
-        
-        /// <remarks/>
-        ModuleSecurityTokenRenewingError,
-        
-        /// <remarks/>
-        SQLConnectionError,
-        
-        /// <remarks/>
-        SQLCommandError,
-        
-        /// <remarks/>
-        SQLNoResultsError,
-        
-        /// <remarks/>
-        EmployeeNotFound,
-        
-        /// <remarks/>
-        EmployeeNotAdmin,
-        
-        /// <remarks/>
-        UserNotFound,
-        
-        /// <remarks/>
-        UserNotOwner,
-        
-        /// <remarks/>
-        ClientKeyNotFound,
-        
-        /// <remarks/>
-        LicensePoolNotFound,
-        
-        /// <remarks/>
-        NoAvailableLicenses,
-        
-        /// <remarks/>
-        NoAvailableLicensesInOrder,
-        
-        /// <remarks/>
-        HostBlocked,
     }
     
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.0.0")]
@@ -631,67 +372,6 @@ namespace WebULMConfig.WebULMHost {
         
         /// <remarks/>
         HostBlocked,
-    }
-    
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.0.0")]
-    [System.SerializableAttribute()]
-    [System.Xml.Serialization.XmlTypeAttribute(AnonymousType=true)]
-    [System.ComponentModel.EditorBrowsableAttribute(System.ComponentModel.EditorBrowsableState.Advanced)]
-    public enum WebULMHostDeactivateLicenseErrorEnum {
-        
-        /// <remarks/>
-        NoError,
-        
-        /// <remarks/>
-        SystemMessage,
-        
-        /// <remarks/>
-        ExceptionMessage,
-        
-        /// <remarks/>
-        NoSecurityTokenFound,
-        
-        /// <remarks/>
-        SecurityTokenExpired,
-        
-        /// <remarks/>
-        SecurityTokenRenewingError,
-        
-        /// <remarks/>
-        NoModuleSecurityTokenFound,
-        
-        /// <remarks/>
-        ModuleSecurityTokenExpired,
-        
-        /// <remarks/>
-        ModuleSecurityTokenRenewingError,
-        
-        /// <remarks/>
-        SQLConnectionError,
-        
-        /// <remarks/>
-        SQLCommandError,
-        
-        /// <remarks/>
-        SQLNoResultsError,
-        
-        /// <remarks/>
-        EmployeeNotFound,
-        
-        /// <remarks/>
-        EmployeeNotAdmin,
-        
-        /// <remarks/>
-        UserNotFound,
-        
-        /// <remarks/>
-        UserNotOwner,
-        
-        /// <remarks/>
-        ClientKeyNotFound,
-        
-        /// <remarks/>
-        LicensePoolNotFound,
     }
     
     [System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")]
@@ -969,79 +649,6 @@ namespace WebULMConfig.WebULMHost {
         }
     }
 
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")]
-    [System.ServiceModel.ServiceContractAttribute(ConfigurationName="WebULMHostService.WebULMHost")]
-    public interface WebULMHost {
-                
-        [System.ServiceModel.OperationContractAttribute(IsOneWay=false, Action="http://tempuri.org/IWebULMHost/QueryOrdersUser", ReplyAction="http://tempuri.org/IWebULMHost/QueryOrdersUserResponse")]
-        bool QueryOrdersUser(out WebULMHostBaseErrorEnum error, out WebULMHostBaseOrderInfo2[] retOrderInfos, long userID, byte[] userSecurityToken, WebULMHostQueryLicenseTypeEnum type, string query, byte[] hostIDEncrypted, WebULMHostQueryLicenseFilterEnum filter, WebULMHostPoleEnum pole, WebULMHostQueryLicenseActivationEnum activation, long[] productIDs);
-
-        [System.ServiceModel.OperationContractAttribute(AsyncPattern=true, Action="http://tempuri.org/IWebULMHost/QueryOrdersUser", ReplyAction="http://tempuri.org/IWebULMHost/QueryOrdersUserResponse")]
-        System.IAsyncResult BeginQueryOrdersUser(long userID, byte[] userSecurityToken, WebULMHostQueryLicenseTypeEnum type, string query, byte[] hostIDEncrypted, WebULMHostQueryLicenseFilterEnum filter, WebULMHostPoleEnum pole, WebULMHostQueryLicenseActivationEnum activation, long[] productIDs, System.AsyncCallback callback, object asyncState);
-        
-        bool EndQueryOrdersUser(out WebULMHostBaseErrorEnum error, out WebULMHostBaseOrderInfo2[] retOrderInfos, System.IAsyncResult result);
-        
-        [System.ServiceModel.OperationContractAttribute(Action="http://tempuri.org/IWebULMHost/RegisterUsersForOrderKey", ReplyAction="http://tempuri.org/IWebULMHost/RegisterUsersForOrderKeyResponse")]
-        bool RegisterUsersForOrderKey(out WebULMHostRegisterUsersForOrderKeyErrorEnum error, long employeeOrUserID, byte[] securityToken, long[] userIDs, string orderKey);
-        
-        [System.ServiceModel.OperationContractAttribute(AsyncPattern=true, Action="http://tempuri.org/IWebULMHost/RegisterUsersForOrderKey", ReplyAction="http://tempuri.org/IWebULMHost/RegisterUsersForOrderKeyResponse")]
-        System.IAsyncResult BeginRegisterUsersForOrderKey(long employeeOrUserID, byte[] securityToken, long[] userIDs, string orderKey, System.AsyncCallback callback, object asyncState);
-        
-        bool EndRegisterUsersForOrderKey(out WebULMHostRegisterUsersForOrderKeyErrorEnum error, System.IAsyncResult result);
-
-        [System.ServiceModel.OperationContractAttribute(Action="http://tempuri.org/IWebULMHost/RegisterUserForClientKey", ReplyAction="http://tempuri.org/IWebULMHost/RegisterUserForClientKeyResponse")]
-        bool RegisterUserForClientKey(out WebULMHostRegisterUserForClientKeyErrorEnum error, long userID, byte[] userSecurityToken, string clientKey);
-
-        [System.ServiceModel.OperationContractAttribute(AsyncPattern=true, Action="http://tempuri.org/IWebULMHost/RegisterUserForClientKey", ReplyAction="http://tempuri.org/IWebULMHost/RegisterUserForClientKeyResponse")]
-        System.IAsyncResult BeginRegisterUserForClientKey(long userID, byte[] userSecurityToken, string clientKey, System.AsyncCallback callback, object asyncState);
-        
-        bool EndRegisterUserForClientKey(out WebULMHostRegisterUserForClientKeyErrorEnum error, System.IAsyncResult result);
-        
-        [System.ServiceModel.OperationContractAttribute(Action="http://tempuri.org/IWebULMHost/RegisterUserForClientKeyOnBehalfOfCustomer", ReplyAction="http://tempuri.org/IWebULMHost/RegisterUserForClientKeyOnBehalfOfCustomerRespo" +
-            "nse")]
-        bool RegisterUserForClientKeyOnBehalfOfCustomer(out WebULMHostRegisterUserForClientKeyErrorEnum error, long employeeID, byte[] employeeSecurityToken, long customerID, string clientKey);
-        
-        [System.ServiceModel.OperationContractAttribute(AsyncPattern=true, Action="http://tempuri.org/IWebULMHost/RegisterUserForClientKeyOnBehalfOfCustomer", ReplyAction="http://tempuri.org/IWebULMHost/RegisterUserForClientKeyOnBehalfOfCustomerRespo" +
-            "nse")]
-        System.IAsyncResult BeginRegisterUserForClientKeyOnBehalfOfCustomer(long employeeID, byte[] employeeSecurityToken, long customerID, string clientKey, System.AsyncCallback callback, object asyncState);
-        
-        bool EndRegisterUserForClientKeyOnBehalfOfCustomer(out WebULMHostRegisterUserForClientKeyErrorEnum error, System.IAsyncResult result);
-
-        [System.ServiceModel.OperationContractAttribute(Action="http://tempuri.org/IWebULMHost/ActivateLicense", ReplyAction="http://tempuri.org/IWebULMHost/ActivateLicenseResponse")]
-        bool ActivateLicense(out WebULMHostActivateLicenseErrorEnum error, out long retActivatedLicenseID, out string retActivatedLicenseFileName, out byte[] retActiveLicenseContents, string clientKey, long userID, byte[] userSecurityToken, byte[] hostIDEncrypted, int numActivations);
-        
-        [System.ServiceModel.OperationContractAttribute(AsyncPattern=true, Action="http://tempuri.org/IWebULMHost/ActivateLicense", ReplyAction="http://tempuri.org/IWebULMHost/ActivateLicenseResponse")]
-        System.IAsyncResult BeginActivateLicense(string clientKey, long userID, byte[] userSecurityToken, byte[] hostIDEncrypted, int numActivations, System.AsyncCallback callback, object asyncState);
-        
-        bool EndActivateLicense(out WebULMHostActivateLicenseErrorEnum error, out long retActivatedLicenseID, out string retActivatedLicenseFileName, out byte[] retActiveLicenseContents, System.IAsyncResult result);
-
-        [System.ServiceModel.OperationContractAttribute(Action="http://tempuri.org/IWebULMHost/ActivateLicense2", ReplyAction="http://tempuri.org/IWebULMHost/ActivateLicense2Response")]
-        bool ActivateLicense2(out WebULMHostActivateLicenseErrorEnum error, out WebULMHostActiveLicenseInfoEx retActivatedLicenseInfo, string clientKey, long userID, byte[] userSecurityToken, byte[] hostIDEncrypted, int numActivations);
-        
-        [System.ServiceModel.OperationContractAttribute(AsyncPattern=true, Action="http://tempuri.org/IWebULMHost/ActivateLicense2", ReplyAction="http://tempuri.org/IWebULMHost/ActivateLicense2Response")]
-        System.IAsyncResult BeginActivateLicense2(string clientKey, long userID, byte[] userSecurityToken, byte[] hostIDEncrypted, int numActivations, System.AsyncCallback callback, object asyncState);
-        
-        bool EndActivateLicense2(out WebULMHostActivateLicenseErrorEnum error, out WebULMHostActiveLicenseInfoEx retActivatedLicenseInfo, System.IAsyncResult result);
-
-        [System.ServiceModel.OperationContractAttribute(Action="http://tempuri.org/IWebULMHost/ActivateLicenseOnBehalfOfCustomer", ReplyAction="http://tempuri.org/IWebULMHost/ActivateLicenseOnBehalfOfCustomerResponse" +
-            "")]
-        bool ActivateLicenseOnBehalfOfCustomer(out WebULMHostActivateLicenseErrorEnum error, out long retActivatedLicenseID, out string retActivatedLicenseFileName, string clientKey, long employeeID, byte[] employeeSecurityToken, long customerID, byte[] hostIDEncrypted, int numActivations);
-        
-        [System.ServiceModel.OperationContractAttribute(AsyncPattern=true, Action="http://tempuri.org/IWebULMHost/ActivateLicenseOnBehalfOfCustomer", ReplyAction="http://tempuri.org/IWebULMHost/ActivateLicenseOnBehalfOfCustomerResponse" +
-            "")]
-        System.IAsyncResult BeginActivateLicenseOnBehalfOfCustomer(string clientKey, long employeeID, byte[] employeeSecurityToken, long customerID, byte[] hostIDEncrypted, int numActivations, System.AsyncCallback callback, object asyncState);
-        
-        bool EndActivateLicenseOnBehalfOfCustomer(out WebULMHostActivateLicenseErrorEnum error, out long retActivatedLicenseID, out string retActivatedLicenseFileName, System.IAsyncResult result);
-
-        [System.ServiceModel.OperationContractAttribute(Action="http://tempuri.org/IWebULMHost/DeactivateLicense", ReplyAction="http://tempuri.org/IWebULMHost/DeactivateLicenseResponse")]
-        bool DeactivateLicense(out WebULMHostDeactivateLicenseErrorEnum error, out long retDeActivatedLicenseID, out string retFirstActiveLicenseFileOriginalName, string clientKey, long userID, byte[] userSecurityToken, byte[] hostIDEncrypted);
-        
-        [System.ServiceModel.OperationContractAttribute(AsyncPattern=true, Action="http://tempuri.org/IWebULMHost/DeactivateLicense", ReplyAction="http://tempuri.org/IWebULMHost/DeactivateLicenseResponse")]
-        System.IAsyncResult BeginDeactivateLicense(string clientKey, long userID, byte[] userSecurityToken, byte[] hostIDEncrypted, System.AsyncCallback callback, object asyncState);
-        
-        bool EndDeactivateLicense(out WebULMHostDeactivateLicenseErrorEnum error, out long retDeActivatedLicenseID, out string retFirstActiveLicenseFileOriginalName, System.IAsyncResult result);
-    }
-    
     public partial class WebULMHostClient : System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>, WebULMConfig.WebULMHost.WebULMHost {
         
         private System.IAsyncResult OnBeginQueryOrdersUser(object[] inValues, System.AsyncCallback callback, object asyncState) {
@@ -1068,9 +675,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryOrdersUserCompleted(object state) {
-            if ((this.QueryOrdersUserCompleted != null)) {
+            if ((this.fj != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.QueryOrdersUserCompleted(this, new QueryOrdersUserCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fj(this, new QueryOrdersUserCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1131,9 +738,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRegisterUsersForOrderKeyCompleted(object state) {
-            if ((this.RegisterUsersForOrderKeyCompleted != null)) {
+            if ((this.fk != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.RegisterUsersForOrderKeyCompleted(this, new RegisterUsersForOrderKeyCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fk(this, new RegisterUsersForOrderKeyCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1188,9 +795,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRegisterUserForClientKeyCompleted(object state) {
-            if ((this.RegisterUserForClientKeyCompleted != null)) {
+            if ((this.fl != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.RegisterUserForClientKeyCompleted(this, new RegisterUserForClientKeyCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fl(this, new RegisterUserForClientKeyCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1245,9 +852,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRegisterUserForClientKeyOnBehalfOfCustomerCompleted(object state) {
-            if ((this.RegisterUserForClientKeyOnBehalfOfCustomerCompleted != null)) {
+            if ((this.fm != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.RegisterUserForClientKeyOnBehalfOfCustomerCompleted(this, new RegisterUserForClientKeyOnBehalfOfCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fm(this, new RegisterUserForClientKeyOnBehalfOfCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1310,9 +917,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnActivateLicenseCompleted(object state) {
-            if ((this.ActivateLicenseCompleted != null)) {
+            if ((this.fn != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ActivateLicenseCompleted(this, new ActivateLicenseCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fn(this, new ActivateLicenseCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1372,9 +979,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnActivateLicense2Completed(object state) {
-            if ((this.ActivateLicense2Completed != null)) {
+            if ((this.fo != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ActivateLicense2Completed(this, new ActivateLicense2CompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fo(this, new ActivateLicense2CompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1437,9 +1044,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnActivateLicenseOnBehalfOfCustomerCompleted(object state) {
-            if ((this.ActivateLicenseOnBehalfOfCustomerCompleted != null)) {
+            if ((this.fp != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ActivateLicenseOnBehalfOfCustomerCompleted(this, new ActivateLicenseOnBehalfOfCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fp(this, new ActivateLicenseOnBehalfOfCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1501,9 +1108,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnDeactivateLicenseCompleted(object state) {
-            if ((this.DeactivateLicenseCompleted != null)) {
+            if ((this.fq != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.DeactivateLicenseCompleted(this, new DeactivateLicenseCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fq(this, new DeactivateLicenseCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -29,11 +29,11 @@ namespace WebULMConfig.WebULMHost {
         /// the Async method.
         /// </summary>
         private void OnQueryProductUpgradesForUpgradableProductCompleted(object state) {
-            if ((this.QueryProductUpgradesForUpgradableProductCompleted != null)) {
+            if ((this.dd != null)) {
                 // The state is always the InvokeAsyncCompletedEventArgs that ClientBase created
                 // for this call, so the cast cannot fail on this path.
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryProductUpgradesForUpgradableProductCompleted(this, new QueryProductUpgradesForUpgradableProductCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.dd(this, new QueryProductUpgradesForUpgradableProductCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -114,9 +114,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryProductUpgradesCompleted(object state) {
-            if ((this.QueryProductUpgradesCompleted != null)) {
+            if ((this.de != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryProductUpgradesCompleted(this, new QueryProductUpgradesCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.de(this, new QueryProductUpgradesCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -181,9 +181,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryApprovableProductsCompleted(object state) {
-            if ((this.QueryApprovableProductsCompleted != null)) {
+            if ((this.df != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryApprovableProductsCompleted(this, new QueryApprovableProductsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.df(this, new QueryApprovableProductsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -260,9 +260,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddLicenseTemplateCompleted(object state) {
-            if ((this.AddLicenseTemplateCompleted != null)) {
+            if ((this.dg != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.AddLicenseTemplateCompleted(this, new AddLicenseTemplateCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.dg(this, new AddLicenseTemplateCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -331,9 +331,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRemoveLicenseTemplateCompleted(object state) {
-            if ((this.RemoveLicenseTemplateCompleted != null)) {
+            if ((this.dh != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.RemoveLicenseTemplateCompleted(this, new RemoveLicenseTemplateCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.dh(this, new RemoveLicenseTemplateCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -406,9 +406,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryLicenseTemplatesForProductLineCompleted(object state) {
-            if ((this.QueryLicenseTemplatesForProductLineCompleted != null)) {
+            if ((this.di != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryLicenseTemplatesForProductLineCompleted(this, new QueryLicenseTemplatesForProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.di(this, new QueryLicenseTemplatesForProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -472,9 +472,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddEmployeeCanGenerateProductLineCompleted(object state) {
-            if ((this.AddEmployeeCanGenerateProductLineCompleted != null)) {
+            if ((this.dj != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.AddEmployeeCanGenerateProductLineCompleted(this, new AddEmployeeCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.dj(this, new AddEmployeeCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -537,9 +537,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRemoveEmployeeCanGenerateProductLineCompleted(object state) {
-            if ((this.RemoveEmployeeCanGenerateProductLineCompleted != null)) {
+            if ((this.dk != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.RemoveEmployeeCanGenerateProductLineCompleted(this, new RemoveEmployeeCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.dk(this, new RemoveEmployeeCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -36,14 +36,14 @@ namespace WebULMConfig.WebULMHost
         {
             // When no handler is attached, the result is dropped. The End call has already
             // completed the operation, so nothing is left pending on the channel.
-            if (QueryEmployeesCanGenerateProductLineCompleted != null)
+            if (this.dl != null)
             {
                 // InvokeAsync passes its completion data as an untyped state object, so it is cast
                 // back here. Results is the array built by
                 // OnEndQueryEmployeesCanGenerateProductLine. Error is set instead when the End
                 // call threw.
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                QueryEmployeesCanGenerateProductLineCompleted(this,
+                this.dl(this,
                                                               new QueryEmployeesCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
@@ -153,10 +153,10 @@ namespace WebULMConfig.WebULMHost
         private void OnQueryProductLinesThatCanBeGeneratedByEmployeeCompleted(object state)
         {
             // With no subscriber, the completed result is discarded.
-            if (QueryProductLinesThatCanBeGeneratedByEmployeeCompleted != null)
+            if (this.dm != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                QueryProductLinesThatCanBeGeneratedByEmployeeCompleted(this,
+                this.dm(this,
                                                                        new QueryProductLinesThatCanBeGeneratedByEmployeeCompletedEventArgs
                                                                            (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -254,10 +254,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnAddEmployeeCanApproveProductLineCompleted(object state)
         {
-            if (AddEmployeeCanApproveProductLineCompleted != null)
+            if (this.dn != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                AddEmployeeCanApproveProductLineCompleted(this,
+                this.dn(this,
                                                           new AddEmployeeCanApproveProductLineCompletedEventArgs
                                                               (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -351,10 +351,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnRemoveEmployeeCanApproveProductLineCompleted(object state)
         {
-            if (RemoveEmployeeCanApproveProductLineCompleted != null)
+            if (this.dp != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                RemoveEmployeeCanApproveProductLineCompleted(this,
+                this.dp(this,
                                                              new RemoveEmployeeCanApproveProductLineCompletedEventArgs
                                                                  (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -445,10 +445,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnQueryEmployeesCanApproveProductLineCompleted(object state)
         {
-            if (QueryEmployeesCanApproveProductLineCompleted != null)
+            if (this.dq != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                QueryEmployeesCanApproveProductLineCompleted(this,
+                this.dq(this,
                                                              new QueryEmployeesCanApproveProductLineCompletedEventArgs
                                                                  (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -532,10 +532,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnQueryProductLinesThatCanBeApprovedByEmployeeCompleted(object state)
         {
-            if (QueryProductLinesThatCanBeApprovedByEmployeeCompleted != null)
+            if (this.dr != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                QueryProductLinesThatCanBeApprovedByEmployeeCompleted(this,
+                this.dr(this,
                                                                       new QueryProductLinesThatCanBeApprovedByEmployeeCompletedEventArgs
                                                                           (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -624,10 +624,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnSendOrderConfirmationCompleted(object state)
         {
-            if (SendOrderConfirmationCompleted != null)
+            if (this.ds != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                SendOrderConfirmationCompleted(this,
+                this.ds(this,
                                                new SendOrderConfirmationCompletedEventArgs
                                                    (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -723,10 +723,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnApprovePendingLicenseRequestCompleted(object state)
         {
-            if (ApprovePendingLicenseRequestCompleted != null)
+            if (this.dt != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                ApprovePendingLicenseRequestCompleted(this,
+                this.dt(this,
                                                       new ApprovePendingLicenseRequestCompletedEventArgs
                                                           (e.Results, e.Error, e.Cancelled, e.UserState));
             }

@@ -40,9 +40,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnApprovePendingLicenseRequestForCustomerCompleted(object state) {
-            if ((this.ApprovePendingLicenseRequestForCustomerCompleted != null)) {
+            if ((this.du != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.ApprovePendingLicenseRequestForCustomerCompleted(this, new ApprovePendingLicenseRequestForCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.du(this, new ApprovePendingLicenseRequestForCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -101,9 +101,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnDownloadOutboxCompleted(object state) {
-            if ((this.DownloadOutboxCompleted != null)) {
+            if ((this.dv != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.DownloadOutboxCompleted(this, new DownloadOutboxCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.dv(this, new DownloadOutboxCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
 
@@ -168,9 +168,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddEmployeeCompleted(object state) {
-            if ((this.AddEmployeeCompleted != null)) {
+            if ((this.dw != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.AddEmployeeCompleted(this, new AddEmployeeCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.dw(this, new AddEmployeeCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -247,9 +247,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnUpdateEmployeeInfoCompleted(object state) {
-            if ((this.UpdateEmployeeInfoCompleted != null)) {
+            if ((this.dx != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.UpdateEmployeeInfoCompleted(this, new UpdateEmployeeInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.dx(this, new UpdateEmployeeInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

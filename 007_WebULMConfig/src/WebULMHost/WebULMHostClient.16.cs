@@ -1,6 +1,4 @@
 namespace WebULMConfig.WebULMHost {
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")]
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
     public partial class WebULMHostClient : System.ServiceModel.ClientBase<WebULMHost>, WebULMHost {
         private object[] OnEndUpdateUserInfo(System.IAsyncResult result) {
             WebULMHostUpdateUserInfoErrorEnum error = this.GetDefaultValueForInitialization<WebULMHostUpdateUserInfoErrorEnum>();
@@ -67,9 +65,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnUpdateUserInfoOnBehalfCompleted(object state) {
-            if ((this.UpdateUserInfoOnBehalfCompleted != null)) {
+            if ((this.ev != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.UpdateUserInfoOnBehalfCompleted(this, new UpdateUserInfoOnBehalfCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ev(this, new UpdateUserInfoOnBehalfCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -137,9 +135,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddCustomerCompleted(object state) {
-            if ((this.AddCustomerCompleted != null)) {
+            if ((this.ew != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.AddCustomerCompleted(this, new AddCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ew(this, new AddCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -205,9 +203,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnUpdateCustomerInfoCompleted(object state) {
-            if ((this.UpdateCustomerInfoCompleted != null)) {
+            if ((this.ex != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.UpdateCustomerInfoCompleted(this, new UpdateCustomerInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ex(this, new UpdateCustomerInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -276,9 +274,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddOrderCompleted(object state) {
-            if ((this.AddOrderCompleted != null)) {
+            if ((this.ey != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.AddOrderCompleted(this, new AddOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ey(this, new AddOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -343,9 +341,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRenewOrderCompleted(object state) {
-            if ((this.RenewOrderCompleted != null)) {
+            if ((this.ez != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.RenewOrderCompleted(this, new RenewOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ez(this, new RenewOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -401,9 +399,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRenewOrderExCompleted(object state) {
-            if ((this.RenewOrderExCompleted != null)) {
+            if ((this.fa != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.RenewOrderExCompleted(this, new RenewOrderExCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fa(this, new RenewOrderExCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -459,9 +457,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryCustomerOrdersCompleted(object state) {
-            if ((this.QueryCustomerOrdersCompleted != null)) {
+            if ((this.fb != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryCustomerOrdersCompleted(this, new QueryCustomerOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fb(this, new QueryCustomerOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

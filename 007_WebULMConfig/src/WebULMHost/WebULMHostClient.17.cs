@@ -28,12 +28,12 @@ namespace WebULMConfig.WebULMHost {
         /// is attached, the result is dropped and no exception is raised.
         /// </summary>
         private void OnQueryUserPersonalOrdersCompleted(object state) {
-            if ((this.QueryUserPersonalOrdersCompleted != null)) {
+            if ((this.fc != null)) {
                 // The state passed to this callback is always the InvokeAsyncCompletedEventArgs
                 // built by ClientBase. If the call failed, e.Error is set, and reading the results
                 // from the derived args is expected to rethrow rather than return the defaults.
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryUserPersonalOrdersCompleted(this, new QueryUserPersonalOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fc(this, new QueryUserPersonalOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -124,9 +124,9 @@ namespace WebULMConfig.WebULMHost {
         /// QueryUserPendingProductRequestsAsync started, and skipped when no handler is attached.
         /// </summary>
         private void OnQueryUserPendingProductRequestsCompleted(object state) {
-            if ((this.QueryUserPendingProductRequestsCompleted != null)) {
+            if ((this.fd != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryUserPendingProductRequestsCompleted(this, new QueryUserPendingProductRequestsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fd(this, new QueryUserPendingProductRequestsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -204,9 +204,9 @@ namespace WebULMConfig.WebULMHost {
         /// is not raised when no handler is attached.
         /// </summary>
         private void OnAddPendingLicenseRequestCompleted(object state) {
-            if ((this.AddPendingLicenseRequestCompleted != null)) {
+            if ((this.fe != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.AddPendingLicenseRequestCompleted(this, new AddPendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fe(this, new AddPendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -283,9 +283,9 @@ namespace WebULMConfig.WebULMHost {
         /// skipped when no handler is attached.
         /// </summary>
         private void OnUpdatePendingLicenseRequestCompleted(object state) {
-            if ((this.UpdatePendingLicenseRequestCompleted != null)) {
+            if ((this.ff != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.UpdatePendingLicenseRequestCompleted(this, new UpdatePendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ff(this, new UpdatePendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -365,9 +365,9 @@ namespace WebULMConfig.WebULMHost {
         /// handler is attached.
         /// </summary>
         private void OnQueryOrdersCompleted(object state) {
-            if ((this.QueryOrdersCompleted != null)) {
+            if ((this.fg != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryOrdersCompleted(this, new QueryOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fg(this, new QueryOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -472,9 +472,9 @@ namespace WebULMConfig.WebULMHost {
         /// when no handler is attached.
         /// </summary>
         private void OnQueryOrdersFullDetailsCompleted(object state) {
-            if ((this.QueryOrdersFullDetailsCompleted != null)) {
+            if ((this.fh != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryOrdersFullDetailsCompleted(this, new QueryOrdersFullDetailsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fh(this, new QueryOrdersFullDetailsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -573,9 +573,9 @@ namespace WebULMConfig.WebULMHost {
         /// handler is attached.
         /// </summary>
         private void OnQueryOrdersForUserCompleted(object state) {
-            if ((this.QueryOrdersForUserCompleted != null)) {
+            if ((this.fi != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.QueryOrdersForUserCompleted(this, new QueryOrdersForUserCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.fi(this, new QueryOrdersForUserCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -68,11 +68,11 @@ namespace WebULMConfig.WebULMHost {
         private void OnDeactivateLicense2Completed(object state) {
             // Only a subscribed handler gets the result. With no subscriber the outcome, including
             // any service error, goes nowhere.
-            if ((this.fr != null)) {
+            if ((this.DeactivateLicense2Completed != null)) {
                 // InvokeAsync passes the completion as a plain object, so it must be cast back to
                 // read Results, Error, Cancelled and UserState.
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fr(this, new WebULMConfig.WebULMHost.DeactivateLicense2CompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.DeactivateLicense2Completed(this, new WebULMConfig.WebULMHost.DeactivateLicense2CompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -1,8 +1,6 @@
 namespace WebULMConfig.WebULMHost {
     
     
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")]
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
     public partial class WebULMHostClient : System.ServiceModel.ClientBase<WebULMHost>, WebULMHost {
         public event System.EventHandler<GetWelcomeMessagesCompletedEventArgs> GetWelcomeMessagesCompleted;
         public event System.EventHandler<DeactivateLicenseOnBehalfOfCustomerCompletedEventArgs> DeactivateLicenseOnBehalfOfCustomerCompleted;

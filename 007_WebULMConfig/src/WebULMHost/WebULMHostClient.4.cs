@@ -1,6 +1,4 @@
 namespace WebULMConfig.WebULMHost {
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")]
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
     public partial class WebULMHostClient : System.ServiceModel.ClientBase<WebULMHost>, WebULMHost {
         public event System.EventHandler<QueryLicenseNamespacesCompletedEventArgs> QueryLicenseNamespacesCompleted;
 

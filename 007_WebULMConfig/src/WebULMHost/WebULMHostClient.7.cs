@@ -33,12 +33,12 @@ namespace WebULMConfig.WebULMHost {
         private void OnQueryChildOrderInfosCompleted(object state) {
             // With no handler attached, the results of the call are dropped without notice,
             // including any error.
-            if ((this.QueryChildOrderInfosCompleted != null)) {
+            if ((this.av != null)) {
                 // The state object posted by ClientBase.InvokeAsync is always an
                 // InvokeAsyncCompletedEventArgs. It carries Results, Error, Cancelled and
                 // UserState, and they are copied into the typed event arguments below.
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.QueryChildOrderInfosCompleted(this, new QueryChildOrderInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.av(this, new QueryChildOrderInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -132,9 +132,9 @@ namespace WebULMConfig.WebULMHost {
         /// reading any result.
         /// </summary>
         private void OnActivateChildOrderCompleted(object state) {
-            if ((this.ActivateChildOrderCompleted != null)) {
+            if ((this.aw != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ActivateChildOrderCompleted(this, new ActivateChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.aw(this, new ActivateChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -219,9 +219,9 @@ namespace WebULMConfig.WebULMHost {
         /// discarded.
         /// </summary>
         private void OnEnableChildOrderCompleted(object state) {
-            if ((this.EnableChildOrderCompleted != null)) {
+            if ((this.ax != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.EnableChildOrderCompleted(this, new EnableChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ax(this, new EnableChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -302,9 +302,9 @@ namespace WebULMConfig.WebULMHost {
         /// thrown.
         /// </summary>
         private void OnDeactivateChildOrderCompleted(object state) {
-            if ((this.DeactivateChildOrderCompleted != null)) {
+            if ((this.ay != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.DeactivateChildOrderCompleted(this, new DeactivateChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ay(this, new DeactivateChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -389,9 +389,9 @@ namespace WebULMConfig.WebULMHost {
         /// event arguments until the handler reads them.
         /// </summary>
         private void OnDownloadOrderAttachmentCompleted(object state) {
-            if ((this.DownloadOrderAttachmentCompleted != null)) {
+            if ((this.az != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.DownloadOrderAttachmentCompleted(this, new DownloadOrderAttachmentCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.az(this, new DownloadOrderAttachmentCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -465,9 +465,9 @@ namespace WebULMConfig.WebULMHost {
         /// Raised on the captured synchronization context when UpdateOrderInfo finishes.
         /// </summary>
         private void OnUpdateOrderInfoCompleted(object state) {
-            if ((this.UpdateOrderInfoCompleted != null)) {
+            if ((this.ba != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.UpdateOrderInfoCompleted(this, new UpdateOrderInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.ba(this, new UpdateOrderInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -541,9 +541,9 @@ namespace WebULMConfig.WebULMHost {
         /// Raised on the captured synchronization context.
         /// </summary>
         private void OnGetMailRoutingInfosCompleted(object state) {
-            if ((this.GetMailRoutingInfosCompleted != null)) {
+            if ((this.bb != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.GetMailRoutingInfosCompleted(this, new GetMailRoutingInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.bb(this, new GetMailRoutingInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -610,9 +610,9 @@ namespace WebULMConfig.WebULMHost {
         /// Raised on the captured synchronization context.
         /// </summary>
         private void OnGetCountriesListCompleted(object state) {
-            if ((this.GetCountriesListCompleted != null)) {
+            if ((this.bc != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.GetCountriesListCompleted(this, new GetCountriesListCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.bc(this, new GetCountriesListCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -683,9 +683,9 @@ namespace WebULMConfig.WebULMHost {
         /// the event arguments.
         /// </summary>
         private void OnGetDiagnosticLogContentsCompleted(object state) {
-            if ((this.GetDiagnosticLogContentsCompleted != null)) {
+            if ((this.bd != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.GetDiagnosticLogContentsCompleted(this, new GetDiagnosticLogContentsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.bd(this, new GetDiagnosticLogContentsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -1,8 +1,6 @@
 #pragma warning disable 1591
 
 namespace WebULMConfig.WebULMHost {
-    [System.CodeDom.Compiler.GeneratedCodeAttribute("System.ServiceModel", "4.0.0.0")]
-    [System.Diagnostics.DebuggerStepThroughAttribute()]
     public partial class WebULMHostClient : System.ServiceModel.ClientBase<WebULMHost>, WebULMHost {
         public void DownloadActiveLicenseFileAsync(long userID, byte[] userSecurityToken, long activeLicenseID, object userState) {
             if ((this.onBeginDownloadActiveLicenseFileDelegate == null)) {
