@@ -216,7 +216,7 @@ Public Class EditCorrelationInfoForm
         Dim FunctionalFormString As String = DatabaseUtilityCode.StringUtilities.sGetFunctionalFormEquation(ModifiedCorrelation.FunctionalForm)
         FunctionalFormDisplayLabel.Text = FunctionalFormString
     End Sub
-    Private Sub FunctionalForm_Modified(sender As Object, e As EventArgs) Handles CorrelationFunctionalFormComboBox.TextChanged
+    Private Sub FunctionalForm_Modified(sender As Object, e As EventArgs) Handles CorrelationFunctionalFormComboBox.TextChanged, CorrelationFunctionalFormComboBox.SelectedIndexChanged
 
         ' SelectedIndex is stored directly as the enum value, so the combo items must stay in the
         ' order GetValues lists them, with values 0, 1, 2 and so on. This handler is not gated by
@@ -229,7 +229,7 @@ Public Class EditCorrelationInfoForm
     End Sub
     Private Sub EnableOrDisableDataGrids(Corr As PropertyDatabaseCorrelation)
 
-        If Corr.FunctionalForm = CorrelationalForm.TABLE Then
+        If Corr.FunctionalForm = CorrelationalForm.tableinterpolation Then
 
             CorrelationDataGroupBox.Enabled = False
             CorrelationDataGroupBox.Visible = False
@@ -276,9 +276,9 @@ Public Class EditCorrelationInfoForm
 
         Dim Target As PropertyDatabaseCorrelation = Correlation
         Dim Comparer As ObjectComparer = New ObjectComparer
-        ' The lookup uses ObjectComparer.Equals1, not reference identity. If no entry matches,
+        ' The lookup uses ObjectComparer.Equals, not reference identity. If no entry matches,
         ' FindIndex returns -1 and the assignment below throws before the tree is touched.
-        Dim Index = Array.FindIndex(Of PropertyDatabaseCorrelation)(Correlation.Parent.Correlation, Function(Corr As PropertyDatabaseCorrelation) Comparer.Equals1(Corr, Target))
+        Dim Index = Array.FindIndex(Of PropertyDatabaseCorrelation)(Correlation.Parent.Correlation, Function(Corr As PropertyDatabaseCorrelation) Comparer.Equals(Corr, Target))
         Correlation.Parent.Correlation(Index) = ModifiedCorrelation
         ' From here on Correlation and ModifiedCorrelation are the same object, the one now stored
         ' in the parent array. Later grid or text edits that rebuild ModifiedCorrelation therefore
@@ -354,7 +354,7 @@ Public Class EditCorrelationInfoForm
     Private Function GetFunctionalForm() As CorrelationalForm
         ' Used when the combo text matches no enum name. Matching ignores case and surrounding
         ' spaces.
-        Dim ReturnForm = CorrelationalForm.POLYNOMIAL_5TERM
+        Dim ReturnForm = CorrelationalForm.polynomial
         For Each FunctionalForm In [Enum].GetValues(GetType(CorrelationalForm))
 
             If FunctionalForm.ToString.ToLower.Trim = CorrelationFunctionalFormComboBox.Text.ToLower.Trim Then
@@ -446,7 +446,7 @@ Public Class EditCorrelationInfoForm
     ''' <summary>
     ''' DataInfo is not rebuilt here, so sources and notes reach the correlation only on Apply.
     ''' </summary>
-    Private Sub ChartUpdateRequired(sender As Object, e As EventArgs) Handles CorrelationFunctionalFormComboBox.TextChanged, IndependentVariableNameTextBox.TextChanged, CorrelationPropertyTableDataGridView.CellValueChanged, CorrelationPropertyTableDataGridView.UserDeletedRow, DependentVariableNameTextBox.TextChanged, CorrelationDataGridView.CellValueChanged, CorrelationDataGridView.UserDeletedRow, DependentVariableUnitsComboBox.TextChanged
+    Private Sub ChartUpdateRequired(sender As Object, e As EventArgs) Handles CorrelationFunctionalFormComboBox.TextChanged, CorrelationFunctionalFormComboBox.SelectedIndexChanged, IndependentVariableNameTextBox.TextChanged, CorrelationPropertyTableDataGridView.CellValueChanged, CorrelationPropertyTableDataGridView.UserDeletedRow, DependentVariableNameTextBox.TextChanged, CorrelationDataGridView.CellValueChanged, CorrelationDataGridView.UserDeletedRow, DependentVariableUnitsComboBox.TextChanged
 
         If Not bDeferChartUpdate Then
 

@@ -142,7 +142,7 @@ Public Class EditMaterialInfoForm
         LinkDesignations()
         Dim Target As XsdCode.PropertyDatabaseMaterialInfo = MaterialInfo
         Dim Comparer As MaterialDatabaseAccess.ObjectCompareCode.ObjectComparer = New MaterialDatabaseAccess.ObjectCompareCode.ObjectComparer
-        Dim MatchesTarget = Function(MtInf As XsdCode.PropertyDatabaseMaterialInfo) Comparer.Equals1(MtInf.ID, Target.ID)
+        Dim MatchesTarget = Function(MtInf As XsdCode.PropertyDatabaseMaterialInfo) Comparer.Equals(MtInf.ID, Target.ID)
         ' FindIndex returns -1 if the ID is absent, and the assignment below then throws.
         Dim iMatIndex As Integer = Array.FindIndex(MaterialInfo.Parent.MaterialInfo, MatchesTarget)
         MaterialInfo.Parent.MaterialInfo(iMatIndex) = ModfiedMatInfo

@@ -232,7 +232,7 @@ Public Class GUIUtilites
         ' the same property and independent variable. The units shown are the selected ones, not
         ' the correlation's own.
         With CompareItmList.Item(0).Correlation
-            sXaxis = .IndependentVariables.Item(0).Name & " [" & Frm.CorrCompareXaxisUnitsComboBox.Text & "]"
+            sXaxis = .IndependentVariables(0).Name & " [" & Frm.CorrCompareXaxisUnitsComboBox.Text & "]"
             sYaxis = .DependentVariable.Name & " [" & Frm.CorrCompareYaxisUnitsComboBox.Text & "]"
         End With
 
@@ -482,7 +482,7 @@ Public Class GUIUtilites
         Frm.CorrCompareYaxisUnitsComboBox.Items.Clear()
 
         Dim UOMDependent As Object = UOMAccess.FindUOMFromTitle(CompareItmList.Item(0).Correlation.DependentVariable.UOMobjTitle)
-        Dim UOMIndependent As Object = UOMAccess.FindUOMFromTitle(CompareItmList.Item(0).Correlation.IndependentVariables.Item(0).UOMobjTitle)
+        Dim UOMIndependent As Object = UOMAccess.FindUOMFromTitle(CompareItmList.Item(0).Correlation.IndependentVariables(0).UOMobjTitle)
 
         ' If either unit object is not found, both lists stay empty and the unit text is left
         ' unchanged.
@@ -502,7 +502,7 @@ Public Class GUIUtilites
             If Not XaxisUnits.Contains(Frm.CorrCompareXaxisUnitsComboBox.Text.Trim) Then
                 ' A unit already chosen is kept if it is valid for this property. Otherwise the
                 ' first item's own unit is selected.
-                Frm.CorrCompareXaxisUnitsComboBox.Text = CompareItmList.Item(0).Correlation.IndependentVariables.Item(0).Units
+                Frm.CorrCompareXaxisUnitsComboBox.Text = CompareItmList.Item(0).Correlation.IndependentVariables(0).Units
             End If
             If Not YaxisUnits.Contains(Frm.CorrCompareYaxisUnitsComboBox.Text.Trim) Then
                 Frm.CorrCompareYaxisUnitsComboBox.Text = CompareItmList.Item(0).Correlation.DependentVariable.Units
@@ -589,7 +589,7 @@ Public Class GUIUtilites
             ser.ChartType = SeriesChartType.Spline
 
             ' now iterate through the points list and add
-            If Correlation.FunctionalForm = CorrelationalForm.PolynomialFit Then
+            If Correlation.FunctionalForm = CorrelationalForm.polynomial Then
                 'add the points to the chart
                 Dim RecordList As New List(Of PropertyDatabaseCorrelationPropertyTableTableRecords)
 
@@ -650,8 +650,8 @@ Public Class GUIUtilites
             .ChartAreas(0).Axes(1).Title = Correlation.DependentVariable.Name & _
                 " (" & Correlation.DependentVariable.Units & ") "
 
-            .ChartAreas(0).Axes(0).Title = Correlation.IndependentVariables.Item(0).Name & _
-                " (" & Correlation.IndependentVariables.Item(0).Units & ")"
+            .ChartAreas(0).Axes(0).Title = Correlation.IndependentVariables(0).Name & _
+                " (" & Correlation.IndependentVariables(0).Units & ")"
 
         End With
 
@@ -715,8 +715,8 @@ Public Class GUIUtilites
                 End With
 
                 'set the necessary column names for the grid
-                Dim sColumnName As String = Corr.IndependentVariables.Item(0).Name & _
-                         " [" & Corr.IndependentVariables.Item(0).Units & "]"
+                Dim sColumnName As String = Corr.IndependentVariables(0).Name & _
+                         " [" & Corr.IndependentVariables(0).Units & "]"
                 ' With several correlations, the headers end up showing the names and units of the
                 ' last correlation processed.
                 If MyGrid.Columns("IndependentVariableColumn").HeaderText <> sColumnName Then
@@ -737,11 +737,11 @@ Public Class GUIUtilites
             ' The comparisons are strict, so a point exactly on the low or high bound counts as
             ' "Normal". The comparison is made against X as stored in the dictionary, without unit
             ' conversion.
-            If Corr.IndependentVariables.Item(0).LowValue > Key.XValue Then
-                sExtrapComment = "Extrapolated below correlation's low " & Corr.IndependentVariables.Item(0).Name
+            If Corr.IndependentVariables(0).LowValue > Key.XValue Then
+                sExtrapComment = "Extrapolated below correlation's low " & Corr.IndependentVariables(0).Name
             End If
-            If Corr.IndependentVariables.Item(0).HighValue < Key.XValue Then
-                sExtrapComment = "Extrapolated above correlation's high " & Corr.IndependentVariables.Item(0).Name
+            If Corr.IndependentVariables(0).HighValue < Key.XValue Then
+                sExtrapComment = "Extrapolated above correlation's high " & Corr.IndependentVariables(0).Name
             End If
             'add the key values to the series
             Ser.Points.Add(Key.YValue).XValue = Key.XValue

@@ -322,7 +322,7 @@ Partial Public Class MaterialPropertiesExplorerForm
         ' The edit-mode menu check is passed through. The menu item is hidden in Shown, so it is
         ' unchecked unless it is changed elsewhere.
         Dim SaveResult As DatabaseUtilites.DatabaseSaveResults = Database.SaveDatabase(EVVOTIXEditModeToolStripMenuItem.Checked)
-        If SaveResult = DatabaseUtilites.DatabaseSaveResults.Success Then
+        If SaveResult = DatabaseUtilites.DatabaseSaveResults.SuccessulSave Then
             ' A successful save reloads from the default files, so the tree reflects what was
             ' written.
             RebuildDatabase()
@@ -334,16 +334,16 @@ Partial Public Class MaterialPropertiesExplorerForm
         ' Only used to build the folder and file names in the messages below.
         Dim UserFile As New FileInfo(Database.UserDatabasePath)
         Select Case SaveResult
-            Case DatabaseUtilites.DatabaseSaveResults.NoUserDataToSave
+            Case DatabaseUtilites.DatabaseSaveResults.NoUserMaterialsToSave
                 sMessage = String.Format("There are no user-defined material data to save. An empty database file '{0}' was created.", Database.UserDatabasePath)
                 sStatus = String.Format("     Last Action: An empty database file '{0}' created {1}", Database.UserDatabasePath, Now.ToString())
-            Case DatabaseUtilites.DatabaseSaveResults.UnableToCreateFolder
+            Case DatabaseUtilites.DatabaseSaveResults.UnableToCreateDirectory
                 sMessage = String.Format("Unable to create folder '{0}'. Ensure this location is not read-only.", UserFile.DirectoryName)
                 sStatus = String.Format("     Last Action: failed to create folder '{0}' on {1}", UserFile.DirectoryName, Now.ToString())
-            Case DatabaseUtilites.DatabaseSaveResults.UnableToSave
+            Case DatabaseUtilites.DatabaseSaveResults.UnableToSaveFile
                 sMessage = String.Format("Unable to save user-defined material data to '{0}'. Ensure this location exists and is not read-only.", UserFile.FullName)
                 sStatus = String.Format("     Last Action: failed to save user-defined material data to '{0}' on {1}", UserFile.FullName, Now.ToString())
-            Case DatabaseUtilites.DatabaseSaveResults.FileIsReadOnly
+            Case DatabaseUtilites.DatabaseSaveResults.UnableToWriteToReadOnlyFile
                 sMessage = String.Format("Unable to save user-defined material data to '{0}' because the file is read-only.", UserFile.FullName)
                 sStatus = String.Format("     Last Action: failed to save user-defined material data to '{0}' on {1}", UserFile.FullName, Now.ToString())
         End Select
@@ -431,7 +431,7 @@ Partial Public Class MaterialPropertiesExplorerForm
     ''' TextChanged fires on every keystroke, so the available list is re-queried for partial names
     ''' too.
     ''' </summary>
-    Private Sub CorrCmprAvailProp_Change(ByVal sender As Object, ByVal e As EventArgs) Handles CorrelationCompareAvailPropComboBox.TextChanged
+    Private Sub CorrCmprAvailProp_Change(ByVal sender As Object, ByVal e As EventArgs) Handles CorrelationCompareAvailPropComboBox.TextChanged, CorrelationCompareAvailPropComboBox.SelectedIndexChanged
         Dim MaterialList As New List(Of CorrelationCompareMaterialListItem)
         Dim sProperty As String = CorrelationCompareAvailPropComboBox.Text
         MaterialList = GetListOfMaterialsWithPropertyCorrelation(Database, sProperty, MaterialNameFormatTextBox.Text)

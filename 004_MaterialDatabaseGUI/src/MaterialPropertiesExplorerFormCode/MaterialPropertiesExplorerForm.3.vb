@@ -84,7 +84,7 @@ Partial Public Class MaterialPropertiesExplorerForm
         Dim m As PropertyDatabaseMaterialInfo = DatabaseUtilites.GetMatInfo(Database, 1)
         Dim nmi As PropertyDatabaseMaterialInfo = DatabaseUtilites.AddMaterialInfoCopy(Database, m, Not EVVOTIXEditModeToolStripMenuItem.Checked)
         nmi.Names(0) = "!New User Material"
-        DatabaseUtilites.RemoveDesignationLinks(Database, nmi, "Mechanical Design Code")
+        DatabaseUtilites.RemoveDesignationLinks(Database, nmi, {"Mechanical Design Code"})
         RefreshTreeNodes()
         Dim emf As New EditMaterialInfoForm(Me, nmi)
         emf.Show()

@@ -1,0 +1,197 @@
+' Stand-in for the chart control of System.Windows.Forms.DataVisualization. Mono ships that
+' assembly only as a shell whose members throw NotImplementedException (Chart.BeginInit,
+' ApplyPaletteColors, adding a series or a chart area), so the explorer's window could not open.
+' This holds only the members that 004_MaterialDatabaseGUI calls. It keeps the series, points,
+' areas, axes and legends that the code gives it, and draws each series as plain lines or dots
+' scaled to its points, with the axis titles; it is no charting engine.
+Imports System.Collections.ObjectModel
+Imports System.ComponentModel
+Imports System.Drawing
+Imports System.Windows.Forms
+
+Namespace System.Windows.Forms.DataVisualization.Charting
+
+Public Enum SeriesChartType
+    Point = 0
+    Line = 3
+    Spline = 4
+End Enum
+
+Public Enum ChartDashStyle
+    NotSet
+    Dash
+    DashDot
+    DashDotDot
+    Dot
+    Solid
+End Enum
+
+Public Enum MarkerStyle
+    None
+    Square
+    Circle
+    Diamond
+    Triangle
+    Cross
+End Enum
+
+Public MustInherit Class ChartNamedElement
+    Public Property Name As String = ""
+End Class
+
+Public Class ChartNamedElementCollection(Of T As {ChartNamedElement, New})
+    Inherits Collection(Of T)
+
+    Public Overloads Function Add(ByVal name As String) As T
+        Dim Element As New T()
+        Element.Name = name
+        Add(Element)
+        Return Element
+    End Function
+
+    Default Public Overloads ReadOnly Property Item(ByVal name As String) As T
+        Get
+            Return Me.First(Function(e) e.Name = name)
+        End Get
+    End Property
+End Class
+
+Public Class Grid
+    Public Property Enabled As Boolean = True
+    Public Property LineColor As Color = Color.Black
+    Public Property LineDashStyle As ChartDashStyle = ChartDashStyle.Solid
+End Class
+
+Public Class LabelStyle
+    Public Property Format As String = ""
+    Public Property Font As Font = New Font("Microsoft Sans Serif", 8)
+End Class
+
+Public Class Axis
+    Public Property Title As String = ""
+    Public Property IsStartedFromZero As Boolean = True
+    Public Property MajorGrid As New Grid()
+    Public Property MinorGrid As New Grid() With {.Enabled = False}
+    Public Property LabelStyle As New LabelStyle()
+End Class
+
+Public Class ChartArea
+    Inherits ChartNamedElement
+
+    ''' <summary>Axes(0) is X and Axes(1) is Y, as the callers use them.</summary>
+    Public ReadOnly Property Axes As Axis() = {New Axis(), New Axis()}
+
+    Public ReadOnly Property AxisX As Axis
+        Get
+            Return Axes(0)
+        End Get
+    End Property
+
+    Public ReadOnly Property AxisY As Axis
+        Get
+            Return Axes(1)
+        End Get
+    End Property
+End Class
+
+Public Class Legend
+    Inherits ChartNamedElement
+    Public Property Font As Font = New Font("Microsoft Sans Serif", 8)
+End Class
+
+Public Class DataPoint
+    Public Property XValue As Double
+    Public Property YValues As Double() = {0}
+End Class
+
+Public Class DataPointCollection
+    Inherits Collection(Of DataPoint)
+
+    Public Overloads Function Add(ByVal y As Double) As DataPoint
+        Dim Point As New DataPoint() With {.XValue = Count + 1, .YValues = {y}}
+        Add(Point)
+        Return Point
+    End Function
+End Class
+
+Public Class Series
+    Inherits ChartNamedElement
+    Public Property ChartType As SeriesChartType = SeriesChartType.Line
+    Public Property ChartArea As String = ""
+    Public Property Legend As String = ""
+    Public Property Color As Color = Color.Empty
+    Public Property BorderColor As Color = Color.Empty
+    Public Property BorderWidth As Integer = 1
+    Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.Solid
+    Public Property MarkerStyle As MarkerStyle = MarkerStyle.None
+    Public Property MarkerColor As Color = Color.Empty
+    Public Property MarkerSize As Integer = 5
+    Public Property IsVisibleInLegend As Boolean = True
+    Public ReadOnly Property Points As New DataPointCollection()
+End Class
+
+Public Class Chart
+    Inherits Control
+    Implements ISupportInitialize
+
+    Private Shared ReadOnly Palette As Color() = {Color.SteelBlue, Color.OrangeRed, Color.SeaGreen, Color.DarkViolet, Color.Goldenrod, Color.Teal, Color.Crimson, Color.SaddleBrown}
+
+    Public ReadOnly Property ChartAreas As New ChartNamedElementCollection(Of ChartArea)()
+    Public ReadOnly Property Series As New ChartNamedElementCollection(Of Series)()
+    Public ReadOnly Property Legends As New ChartNamedElementCollection(Of Legend)()
+    Public Property BorderlineColor As Color = Color.Empty
+    Public Property BorderlineDashStyle As ChartDashStyle = ChartDashStyle.NotSet
+
+    Public Sub New()
+        DoubleBuffered = True
+        BackColor = Color.White
+    End Sub
+
+    Public Sub BeginInit() Implements ISupportInitialize.BeginInit
+    End Sub
+
+    Public Sub EndInit() Implements ISupportInitialize.EndInit
+    End Sub
+
+    ''' <summary>Gives each series that has no color of its own the next palette color.</summary>
+    Public Sub ApplyPaletteColors()
+        For i As Integer = 0 To Series.Count - 1
+            If Series(i).Color.IsEmpty Then Series(i).Color = Palette(i Mod Palette.Length)
+        Next
+    End Sub
+
+    Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+        MyBase.OnPaint(e)
+        Dim g As Graphics = e.Graphics
+        If Not BorderlineColor.IsEmpty Then g.DrawRectangle(New Pen(BorderlineColor), 0, 0, Width - 1, Height - 1)
+        Dim All = Series.SelectMany(Function(s) s.Points).ToList()
+        If All.Count = 0 Then Return
+        Dim Plot As New Rectangle(50, 10, Math.Max(Width - 60, 1), Math.Max(Height - 40, 1))
+        Dim MinX As Double = All.Min(Function(p) p.XValue), MaxX As Double = All.Max(Function(p) p.XValue)
+        Dim MinY As Double = All.Min(Function(p) p.YValues(0)), MaxY As Double = All.Max(Function(p) p.YValues(0))
+        If MaxX = MinX Then MaxX = MinX + 1
+        If MaxY = MinY Then MaxY = MinY + 1
+        g.DrawRectangle(Pens.Gray, Plot)
+        Dim ToPixel = Function(p As DataPoint) New PointF(CSng(Plot.Left + (p.XValue - MinX) / (MaxX - MinX) * Plot.Width), CSng(Plot.Bottom - (p.YValues(0) - MinY) / (MaxY - MinY) * Plot.Height))
+        For i As Integer = 0 To Series.Count - 1
+            Dim s As Series = Series(i)
+            Dim Pts As PointF() = s.Points.Select(ToPixel).ToArray()
+            Dim LineColor As Color = If(s.Color.IsEmpty, Palette(i Mod Palette.Length), s.Color)
+            If s.ChartType = SeriesChartType.Point OrElse Pts.Length = 1 Then
+                For Each p As PointF In Pts
+                    g.FillEllipse(New SolidBrush(LineColor), p.X - 3, p.Y - 3, 6, 6)
+                Next
+            ElseIf Pts.Length > 1 Then
+                g.DrawLines(New Pen(LineColor, s.BorderWidth), Pts)
+            End If
+        Next
+        g.DrawString(MinY.ToString("G4") & " .. " & MaxY.ToString("G4"), Font, Brushes.Black, 0, 0)
+        g.DrawString(MinX.ToString("G4") & " .. " & MaxX.ToString("G4"), Font, Brushes.Black, Plot.Left, Plot.Bottom + 2)
+        If ChartAreas.Count > 0 Then
+            g.DrawString(ChartAreas(0).Axes(0).Title, Font, Brushes.Black, Plot.Left + 120, Plot.Bottom + 2)
+            g.DrawString(ChartAreas(0).Axes(1).Title, Font, Brushes.Black, Plot.Left + 4, Plot.Top + 2)
+        End If
+    End Sub
+End Class
+
+End Namespace
