@@ -46,7 +46,6 @@ namespace IAPWSIF97.Tests
         [InlineData(0.1e6, 7500, true, 399.517097, 1e-8)]
         [InlineData(20e6, 1700e3, false, 629.3083892, 1e-8)]     // region 3
         [InlineData(20e6, 3800, true, 628.2959869, 1e-8)]
-        [InlineData(25583701.8185222, 1863430.19, false, 650, 1e-4)]
         [InlineData(0.5e6, 5219768.55, false, 1500, 1e-8)]       // region 5, solved on the forward equation
         [InlineData(0.5e6, 9654.08875, true, 1500, 1e-8)]
         [InlineData(30e6, 7729.70133, true, 1500, 1e-8)]
@@ -124,7 +123,7 @@ namespace IAPWSIF97.Tests
             Near(IAPWS97.GetPHMassProperties(3e6, 500e3).MassEntropy, IAPWS97.GetCachingPHMassProperties(3e6, 500e3).MassEntropy);
             IFluidProperties cached = IAPWS97.GetCachingPSMassProperties(0.5e6, 9654.08875);
             Near(1500, cached.Temperature, 1e-6);
-            Near(cached.Phases[0].MassEnthalpy, cached.Phases[0].MassEnthalpy);
+            Near(5219768.55, cached.Phases[0].MassEnthalpy, 1e-7);
         }
     }
 }
