@@ -1,6 +1,7 @@
 using System;
 using System.ComponentModel;
 using System.Diagnostics;
+using System.Globalization;
 using System.IO;
 using System.ServiceModel;
 using System.Text.RegularExpressions;
@@ -202,12 +203,23 @@ namespace WebULMConfig
         }
 
         /// <summary>
-        /// A key of four groups of four hex digits and a known routing code, separated by dashes.
+        /// A key of four groups of four hex digits and a known routing code, separated by dashes,
+        /// whose third and fourth groups carry the checksum that ConfigLocal checks for a typed key.
         /// </summary>
         public static bool IsValidOrderKey(string key)
         {
-            return key != null
-                && Regex.IsMatch(key, "^[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[A-Za-z]{3}$")
+            if (key == null
+                || !Regex.IsMatch(key, "^[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[0-9a-fA-F]{4}-[A-Za-z]{3}$"))
+            {
+                return false;
+            }
+            NumberStyles hex = NumberStyles.AllowHexSpecifier;
+            short segment1 = short.Parse(key.Substring(0, 4), hex);
+            short segment2 = short.Parse(key.Substring(5, 4), hex);
+            short segment3 = short.Parse(key.Substring(10, 4), hex);
+            short validationSegment = short.Parse(key.Substring(15, 4), hex);
+            return segment3 == (short)(segment1 * 13 + segment2 * 42)
+                && validationSegment == (short)(segment1 ^ segment2 ^ segment3)
                 && IsValidRoutingCode(key.Substring(20));
         }
 
