@@ -2,8 +2,9 @@
 ' assembly only as a shell whose members throw NotImplementedException (Chart.BeginInit,
 ' ApplyPaletteColors, adding a series or a chart area), so the explorer's window could not open.
 ' This holds only the members that 004_MaterialDatabaseGUI calls. It keeps the series, points,
-' areas, axes and legends that the code gives it, and draws each series as plain lines or dots
-' scaled to its points, with the axis titles; it is no charting engine.
+' areas, axes and legends that the code gives it, repaints when they change, and draws each
+' series as plain lines or dots scaled to its points, with the axis titles; it is no charting
+' engine.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
 Imports System.Drawing
@@ -41,6 +42,29 @@ End Class
 
 Public Class ChartNamedElementCollection(Of T As {ChartNamedElement, New})
     Inherits Collection(Of T)
+
+    ''' <summary>Called after each change with the element put in (Nothing on removal), so the chart repaints.</summary>
+    Friend Changed As Action(Of T)
+
+    Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As T)
+        MyBase.InsertItem(index, item)
+        Changed?.Invoke(item)
+    End Sub
+
+    Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As T)
+        MyBase.SetItem(index, item)
+        Changed?.Invoke(item)
+    End Sub
+
+    Protected Overrides Sub RemoveItem(ByVal index As Integer)
+        MyBase.RemoveItem(index)
+        Changed?.Invoke(Nothing)
+    End Sub
+
+    Protected Overrides Sub ClearItems()
+        MyBase.ClearItems()
+        Changed?.Invoke(Nothing)
+    End Sub
 
     Public Overloads Function Add(ByVal name As String) As T
         Dim Element As New T()
@@ -107,6 +131,29 @@ End Class
 Public Class DataPointCollection
     Inherits Collection(Of DataPoint)
 
+    ''' <summary>Called after each change, so the chart repaints.</summary>
+    Friend Changed As Action
+
+    Protected Overrides Sub InsertItem(ByVal index As Integer, ByVal item As DataPoint)
+        MyBase.InsertItem(index, item)
+        Changed?.Invoke()
+    End Sub
+
+    Protected Overrides Sub SetItem(ByVal index As Integer, ByVal item As DataPoint)
+        MyBase.SetItem(index, item)
+        Changed?.Invoke()
+    End Sub
+
+    Protected Overrides Sub RemoveItem(ByVal index As Integer)
+        MyBase.RemoveItem(index)
+        Changed?.Invoke()
+    End Sub
+
+    Protected Overrides Sub ClearItems()
+        MyBase.ClearItems()
+        Changed?.Invoke()
+    End Sub
+
     Public Overloads Function Add(ByVal y As Double) As DataPoint
         Dim Point As New DataPoint() With {.XValue = Count + 1, .YValues = {y}}
         Add(Point)
@@ -145,6 +192,12 @@ Public Class Chart
     Public Sub New()
         DoubleBuffered = True
         BackColor = Color.White
+        ' Repaint whenever the series, their points or the areas change, as a chart control does.
+        Series.Changed = Sub(s As Series)
+                             If s IsNot Nothing Then s.Points.Changed = Sub() Invalidate()
+                             Invalidate()
+                         End Sub
+        ChartAreas.Changed = Sub(a As ChartArea) Invalidate()
     End Sub
 
     Public Sub BeginInit() Implements ISupportInitialize.BeginInit
