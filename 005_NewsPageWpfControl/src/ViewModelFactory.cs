@@ -44,7 +44,7 @@ namespace NewsPageWpfControl
                 // Dynamic Content setting.
                 viewModel.IsOnlineContentEnabled = IsOnlineContentEnabled(policyConfiguration, configuration);
                 viewModel.EmbeddedContentMessage = Properties.Resources.EmbeddedContentMessage;
-                viewModel.PrivacyPolicyText = string.Format(Properties.Resources.PrivacyPolicyText, Properties.Resources.PrivacyPolicyUrl);
+                viewModel.PrivacyPolicyText = Properties.Resources.PrivacyPolicyText;
                 viewModel.PrivacyPolicyUrl = Properties.Resources.PrivacyPolicyUrl;
                 // The privacy URL fills the {0} placeholder in the markdown text.
                 viewModel.PrivacyPolicyHasChangedMarkdownText = string.Format(Properties.Resources.PrivacyPolicyHasChangedMarkdownText, Properties.Resources.PrivacyPolicyUrl);

@@ -10,7 +10,8 @@ namespace StartPageNewsFeed
     /// Joins the feed logic for EndpointConnectedEvvotixFeedControl: fetches the online JSON when
     /// online content is enabled, deserializes it with failover to the embedded feed, and exposes
     /// the feed view model and the message that tells where the content came from. While the
-    /// control is loaded the feed is refreshed every AutoRefreshInSeconds.
+    /// control is loaded the feed is refreshed every AutoRefreshInSeconds, and the feed's log
+    /// messages are added to LogText.
     /// </summary>
     public class EndpointConnectedEvvotixFeedControlViewModel : INotifyPropertyChanged
     {
@@ -19,11 +20,14 @@ namespace StartPageNewsFeed
         private Timer refreshTimer;
         private EvvotixFeedViewModel feedViewModel;
         private string contentMessage;
+        private string logText;
+        private readonly ILogger logPaneLogger;
 
         public EndpointConnectedEvvotixFeedControlViewModel(Configuration configuration)
         {
-            Loaded = new Command(StartAutoRefresh);
-            Unloaded = new Command(StopAutoRefresh);
+            logPaneLogger = new CallbackLogger(message => LogText += message + Environment.NewLine);
+            Loaded = new Command(() => { Logger.RegisterLogger(logPaneLogger); StartAutoRefresh(); });
+            Unloaded = new Command(() => { StopAutoRefresh(); Logger.UnregisterLogger(logPaneLogger); });
         }
 
         public event PropertyChangedEventHandler PropertyChanged;
@@ -62,6 +66,26 @@ namespace StartPageNewsFeed
         }
 
         /// <summary>
+        /// The log messages received while the control is loaded, one a line, for the log pane.
+        /// </summary>
+        public string LogText
+        {
+            get { return logText; }
+            private set { logText = value; OnPropertyChanged(nameof(LogText)); }
+        }
+
+        public Array LogLevels { get; } = Enum.GetValues(typeof(LogLevel));
+
+        /// <summary>
+        /// The level of the shared logger, chosen in the log pane.
+        /// </summary>
+        public LogLevel LogLevel
+        {
+            get { return Logger.Instance.LogLevel; }
+            set { Logger.Instance.LogLevel = value; }
+        }
+
+        /// <summary>
         /// Applies the settings in the action, then refreshes the feed in the background.
         /// </summary>
         public Task ExecuteAndRefresh(Action action)
@@ -86,7 +110,17 @@ namespace StartPageNewsFeed
             }
             try
             {
-                var feed = deserializer.DeserializeFirstSuccessful(json, EmbeddedStartPageJson);
+                EvvotixFeed feed;
+                try
+                {
+                    feed = deserializer.DeserializeFirstSuccessful(json);
+                }
+                catch (Exception) when (!ReferenceEquals(json, EmbeddedStartPageJson))
+                {
+                    // The served feed is unreadable: the embedded feed is shown, and the user told so.
+                    feed = deserializer.DeserializeFirstSuccessful(EmbeddedStartPageJson);
+                    message = EmbeddedContentMessage;
+                }
                 FeedViewModel = new EvvotixFeedViewModel(feed, PrivacyPolicyText, PrivacyPolicyUrl);
             }
             catch (Exception e)

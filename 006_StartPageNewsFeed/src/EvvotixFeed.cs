@@ -19,8 +19,7 @@ namespace StartPageNewsFeed
         public Banner Banner { get; set; }
 
         /// <summary>
-        /// Stays null when the JSON has no "sections" key, which the view model's Sections getter
-        /// does not guard against.
+        /// Stays null when the JSON has no "sections" key; the deserializer rejects such a feed.
         /// </summary>
         [JsonProperty(PropertyName = "sections")]
         public IEnumerable<Section> Sections { get; set; }

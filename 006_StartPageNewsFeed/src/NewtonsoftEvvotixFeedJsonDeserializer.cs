@@ -10,10 +10,11 @@ namespace StartPageNewsFeed
         /// </summary>
         public EvvotixFeed Deserialize(string json)
         {
-            // DeserializeObject returns null for input such as "null" or an empty string, which is
-            // turned into an exception so failover moves to the next candidate.
+            // DeserializeObject returns null for input such as "null" or an empty string, and a feed
+            // without sections for input such as "{}"; both are turned into an exception so failover
+            // moves to the next candidate.
             var feed = JsonConvert.DeserializeObject<EvvotixFeed>(json);
-            if (feed == null)
+            if (feed?.Sections == null)
                 throw new ArgumentException("Could not deserialize the JSON into an EvvotixFeed object.");
 
             return feed;

@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using System.Linq;
 using System.Net;
 using System.Net.Sockets;
+using System.Reflection;
 using System.Text;
 using System.Threading.Tasks;
 using StartPageNewsFeed;
@@ -167,6 +168,54 @@ namespace StartPageNewsFeed.Tests
             Assert.Equal("unreachable", viewModel.ContentMessage);
             Assert.Null(viewModel.FeedViewModel.Sections.Single().LinkUrl);
             Assert.Contains(log, m => m.Contains("Network is not available") || m.Contains("Availability check of url"));
+        }
+
+        [Fact]
+        public async Task FeedViewModelShowsServedFeedOrEmbeddedFeedWithMessageWhenServedFeedIsUnreadable()
+        {
+            var viewModel = new EndpointConnectedEvvotixFeedControlViewModel(new Configuration());
+            // The connection check of the view model's provider needs wininet; here it is passed.
+            typeof(EndpointConnectedEvvotixFeedControlViewModel).GetField("jsonProvider", BindingFlags.NonPublic | BindingFlags.Instance)
+                .SetValue(viewModel, new JsonProvider(new HttpClientHttpContentGetter(), new FixedVerifier { Available = true }));
+
+            foreach (var served in new[] { Online, "{\"sections\": [", "{}" })
+            {
+                var url = Serve(200, served, out var done);
+                await viewModel.ExecuteAndRefresh(() =>
+                {
+                    viewModel.EmbeddedStartPageJson = Embedded;
+                    viewModel.IsOnlineContentEnabled = true;
+                    viewModel.EmbeddedContentMessage = "unreadable";
+                    viewModel.EndpointUrl = url;
+                });
+                await done;
+                var online = served == Online;
+                Assert.Equal(online ? null : "unreadable", viewModel.ContentMessage);
+                Assert.Equal(online ? "http://localhost/online" : null, viewModel.FeedViewModel.Sections.Single().LinkUrl);
+            }
+        }
+
+        [Fact]
+        public void FeedViewModelLogTextGetsLogMessagesAtTheChosenLevelWhileLoaded()
+        {
+            var viewModel = new EndpointConnectedEvvotixFeedControlViewModel(new Configuration());
+            var level = Logger.Instance.LogLevel;
+            viewModel.Loaded.Execute(null);
+            try
+            {
+                Logger.Instance.Info("one");
+                viewModel.LogLevel = LogLevel.Error;
+                Assert.Equal(LogLevel.Error, Logger.Instance.LogLevel);
+                Logger.Instance.Info("dropped");
+                Logger.Instance.Error("two");
+            }
+            finally
+            {
+                viewModel.Unloaded.Execute(null);
+                Logger.Instance.LogLevel = level;
+            }
+            Logger.Instance.Error("after unload");
+            Assert.Equal("Info: one" + Environment.NewLine + "Error: two" + Environment.NewLine, viewModel.LogText);
         }
     }
 }

@@ -202,7 +202,7 @@ namespace NewsPageWpfControl.Properties {
         }
         
         /// <summary>
-        ///   Looks up a localized string similar to By enabling this service you agree to the **[privacy policy]({0})**..
+        ///   Looks up a localized string similar to By enabling this service you agree to the privacy policy at.
         /// </summary>
         public static string PrivacyPolicyText {
             get {
