@@ -3,7 +3,8 @@
 ' ApplyPaletteColors, adding a series or a chart area), so the explorer's window could not open.
 ' This holds only the members that 004_MaterialDatabaseGUI calls. It keeps the series, points,
 ' areas, axes and legends that the code gives it, repaints when they change, and draws each
-' series as plain lines or dots scaled to its points, with the axis titles; it is no charting
+' series as plain lines (dash-dot where the series asks) or dots scaled to its points, with the axis
+' titles and, where the chart has a legend, the name of each series shown in it; it is no charting
 ' engine.
 Imports System.Collections.ObjectModel
 Imports System.ComponentModel
@@ -14,26 +15,17 @@ Namespace System.Windows.Forms.DataVisualization.Charting
 
 Public Enum SeriesChartType
     Point = 0
-    Line = 3
     Spline = 4
 End Enum
 
 Public Enum ChartDashStyle
-    NotSet
-    Dash
-    DashDot
-    DashDotDot
-    Dot
-    Solid
+    Dash = 1
+    DashDot = 2
+    Solid = 5
 End Enum
 
 Public Enum MarkerStyle
-    None
-    Square
-    Circle
-    Diamond
-    Triangle
-    Cross
+    Circle = 2
 End Enum
 
 Public MustInherit Class ChartNamedElement
@@ -105,12 +97,6 @@ Public Class ChartArea
     ''' <summary>Axes(0) is X and Axes(1) is Y, as the callers use them.</summary>
     Public ReadOnly Property Axes As Axis() = {New Axis(), New Axis()}
 
-    Public ReadOnly Property AxisX As Axis
-        Get
-            Return Axes(0)
-        End Get
-    End Property
-
     Public ReadOnly Property AxisY As Axis
         Get
             Return Axes(1)
@@ -163,14 +149,14 @@ End Class
 
 Public Class Series
     Inherits ChartNamedElement
-    Public Property ChartType As SeriesChartType = SeriesChartType.Line
+    Public Property ChartType As SeriesChartType
     Public Property ChartArea As String = ""
     Public Property Legend As String = ""
     Public Property Color As Color = Color.Empty
     Public Property BorderColor As Color = Color.Empty
     Public Property BorderWidth As Integer = 1
     Public Property BorderDashStyle As ChartDashStyle = ChartDashStyle.Solid
-    Public Property MarkerStyle As MarkerStyle = MarkerStyle.None
+    Public Property MarkerStyle As MarkerStyle
     Public Property MarkerColor As Color = Color.Empty
     Public Property MarkerSize As Integer = 5
     Public Property IsVisibleInLegend As Boolean = True
@@ -187,7 +173,7 @@ Public Class Chart
     Public ReadOnly Property Series As New ChartNamedElementCollection(Of Series)()
     Public ReadOnly Property Legends As New ChartNamedElementCollection(Of Legend)()
     Public Property BorderlineColor As Color = Color.Empty
-    Public Property BorderlineDashStyle As ChartDashStyle = ChartDashStyle.NotSet
+    Public Property BorderlineDashStyle As ChartDashStyle
 
     Public Sub New()
         DoubleBuffered = True
@@ -219,7 +205,11 @@ Public Class Chart
         If Not BorderlineColor.IsEmpty Then g.DrawRectangle(New Pen(BorderlineColor), 0, 0, Width - 1, Height - 1)
         Dim All = Series.SelectMany(Function(s) s.Points).ToList()
         If All.Count = 0 Then Return
-        Dim Plot As New Rectangle(50, 10, Math.Max(Width - 60, 1), Math.Max(Height - 40, 1))
+        ' The legend, right of the plot and at most half the chart wide: for each series shown in
+        ' it, a stroke of its pen and its name, wrapped to the legend's width.
+        Dim Listed As List(Of Series) = If(Legends.Count = 0, New List(Of Series)(), Series.Where(Function(s) s.IsVisibleInLegend).ToList())
+        Dim LegendWidth As Integer = If(Listed.Count = 0, 0, Math.Min(40 + CInt(Listed.Max(Function(s) g.MeasureString(s.Name, Legends(0).Font).Width)), Width \ 2))
+        Dim Plot As New Rectangle(50, 10, Math.Max(Width - 60 - LegendWidth, 1), Math.Max(Height - 40, 1))
         Dim MinX As Double = All.Min(Function(p) p.XValue), MaxX As Double = All.Max(Function(p) p.XValue)
         Dim MinY As Double = All.Min(Function(p) p.YValues(0)), MaxY As Double = All.Max(Function(p) p.YValues(0))
         If MaxX = MinX Then MaxX = MinX + 1
@@ -229,14 +219,20 @@ Public Class Chart
         For i As Integer = 0 To Series.Count - 1
             Dim s As Series = Series(i)
             Dim Pts As PointF() = s.Points.Select(ToPixel).ToArray()
-            Dim LineColor As Color = If(s.Color.IsEmpty, Palette(i Mod Palette.Length), s.Color)
             If s.ChartType = SeriesChartType.Point OrElse Pts.Length = 1 Then
                 For Each p As PointF In Pts
-                    g.FillEllipse(New SolidBrush(LineColor), p.X - 3, p.Y - 3, 6, 6)
+                    g.FillEllipse(New SolidBrush(SeriesPen(i).Color), p.X - 3, p.Y - 3, 6, 6)
                 Next
             ElseIf Pts.Length > 1 Then
-                g.DrawLines(New Pen(LineColor, s.BorderWidth), Pts)
+                g.DrawLines(SeriesPen(i), Pts)
             End If
+        Next
+        Dim Top As Single = Plot.Top
+        For Each s As Series In Listed
+            Dim Text As New RectangleF(Plot.Right + 36, Top, Math.Max(LegendWidth - 40, 1), g.MeasureString(s.Name, Legends(0).Font, Math.Max(LegendWidth - 40, 1)).Height)
+            g.DrawLine(SeriesPen(Series.IndexOf(s)), Plot.Right + 8, Top + Legends(0).Font.Height \ 2, Plot.Right + 32, Top + Legends(0).Font.Height \ 2)
+            g.DrawString(s.Name, Legends(0).Font, Brushes.Black, Text)
+            Top += Text.Height + 4
         Next
         g.DrawString(MinY.ToString("G4") & " .. " & MaxY.ToString("G4"), Font, Brushes.Black, 0, 0)
         g.DrawString(MinX.ToString("G4") & " .. " & MaxX.ToString("G4"), Font, Brushes.Black, Plot.Left, Plot.Bottom + 2)
@@ -245,6 +241,14 @@ Public Class Chart
             g.DrawString(ChartAreas(0).Axes(1).Title, Font, Brushes.Black, Plot.Left + 4, Plot.Top + 2)
         End If
     End Sub
+
+    ''' <summary>The pen of series i: its color (else the palette's), width and dash style.</summary>
+    Private Function SeriesPen(ByVal i As Integer) As Pen
+        Dim s As Series = Series(i)
+        Dim Line As New Pen(If(s.Color.IsEmpty, Palette(i Mod Palette.Length), s.Color), s.BorderWidth)
+        If s.BorderDashStyle = ChartDashStyle.DashDot Then Line.DashStyle = Drawing2D.DashStyle.DashDot
+        Return Line
+    End Function
 End Class
 
 End Namespace

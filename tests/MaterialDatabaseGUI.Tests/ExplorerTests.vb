@@ -1,3 +1,4 @@
+Imports System.Windows.Forms.DataVisualization.Charting
 Imports MaterialDatabaseAccess.PropertyCalculationCode
 Imports MaterialDatabaseAccess.UnitsOfMeasure
 
@@ -142,18 +143,30 @@ Public Class EditingTests
         Dim CorrID = Edit.Correlation.ID
         Assert.Equal(Before + 1, f.Database.Correlation.Count)
 
+        ' A new correlation has no source data: each of its graphs holds only its curve, over its own range.
+        Dim CurveOnly = Sub(c As Chart)
+                            Assert.True(c.Series("Property").Points.Count > 10)
+                            Assert.All(c.Series.SelectMany(Function(s) s.Points), Sub(p)
+                                                                                      Assert.InRange(p.XValue, 0.0, 400.0)
+                                                                                      Assert.Equal(8000 - 0.5 * p.XValue, p.YValues(0), 6)
+                                                                                  End Sub)
+                        End Sub
         Edit.CorrelationFunctionalFormComboBox.Text = "polynomial"
+        Edit.IndpendentVariableLowValueNumericUpDown.Value = 0
+        Edit.IndpendentVariableHighValueNumericUpDown.Value = 400
         Edit.CorrelationDataGridView.Rows.Clear()
-        Edit.CorrelationDataGridView.Rows.Add("0", "5", "")
+        Edit.CorrelationDataGridView.Rows.Add("0", "8000", "")
+        Edit.CorrelationDataGridView.Rows.Add("1", "-0.5", "")
         Edit.DependentVariableNameTextBox.Text = "Test Property"
         Assert.StartsWith("Test Property", Edit.Chart1.ChartAreas(0).Axes(1).Title)
-        Assert.All(Edit.Chart1.Series("Property").Points, Sub(p) Assert.Equal(5.0, p.YValues(0), 9))
+        CurveOnly(Edit.Chart1)
         Edit.ApplyModificationsButton.PerformClick()
         WaitTree(f)
         Assert.Equal("Test Property", f.Database.Correlation.Single(Function(c) c.ID = CorrID).DependentVariable.Name)
 
         Edit.EditMaterialCorrelationLinksButton.PerformClick()
         Dim Links = Shown(Of EditMaterialCorrelationLinksForm)("Edit Material Links")
+        CurveOnly(Links.CorrGraphChart)
         Assert.Equal(UserMat.ID, CInt(Links.MaterialInfoGridView.Rows(0).Cells(0).Value))
         Links.AddNewMaterialLinkButton.PerformClick()
         Dim SelectMat = Shown(Of SelectMaterialToLinkToCorrelationForm)("Select Material to Link")
@@ -165,6 +178,7 @@ Public Class EditingTests
 
         Pick(f, Find(Of MaterialInfoView)(f, Function(m) m.MaterialInfo.ID = UserMat.ID))
         Pick(f, Find(Of CorrelationInfoView)(f, Function(c) c.Correlation.ID = CorrID))
+        CurveOnly(f.CorrGraphChart)
         f.RemoveSelectedCorrelationToolStripMenuItem.PerformClick()
         WaitTree(f)
         Assert.Equal(Before, f.Database.Correlation.Count)
@@ -228,6 +242,15 @@ Public Class EditingTests
         Assert.Equal(n, f.MaterialsToCompareListBox.Items.Count)
         Assert.Equal(n, f.CorrCompCorrelationInfoTabControl.TabPages.Count)
         Assert.Equal(3 * n, f.CorrelationCompareChart.Series.Count)
+        ' The legend names each material once (not its extrapolations), and the chart draws each name.
+        Dim Listed = f.CorrelationCompareChart.Series.Where(Function(s) s.IsVisibleInLegend).ToList()
+        Assert.Equal(f.MaterialsToCompareListBox.Items.Cast(Of Object).Select(Function(m) m.ToString()), Listed.Select(Function(s) s.Name))
+        For Each Ser In Listed
+            Dim Drawn = Render(f.CorrelationCompareChart)
+            Ser.Name &= "?"
+            Assert.NotEqual(Drawn, Render(f.CorrelationCompareChart))
+            Ser.Name = Ser.Name.TrimEnd("?"c)
+        Next
         Assert.Equal(n + 1, f.CorrelationCompareGridView.Columns.Count)
         Dim First = CType(f.MaterialsToCompareListBox.Items(0), GUIUtilitesCode.GUIUtilites.CorrelationCompareMaterialListItem)
         Assert.Contains(First.Correlation.DependentVariable.Name, CType(f.CorrCompCorrelationInfoTabControl.TabPages(0), GUIUtilitesCode.CorrelationInfoTabPage).CorrelationInfoTextBox.Text)

@@ -81,6 +81,15 @@ Friend Module UI
         Return Count
     End Function
 
+    ''' <summary>The control as it draws itself, as the bytes of a bitmap.</summary>
+    Public Function Render(ByVal c As Control) As Byte()
+        Using Bmp As New Drawing.Bitmap(c.Width, c.Height), Stream As New MemoryStream()
+            c.DrawToBitmap(Bmp, New Drawing.Rectangle(0, 0, c.Width, c.Height))
+            Bmp.Save(Stream, Drawing.Imaging.ImageFormat.Bmp)
+            Return Stream.ToArray()
+        End Using
+    End Function
+
     Public Sub CloseAll()
         For Each Frm In Application.OpenForms.Cast(Of Form).ToList()
             Frm.Dispose()

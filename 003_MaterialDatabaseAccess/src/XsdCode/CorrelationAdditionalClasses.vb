@@ -371,9 +371,6 @@ Namespace XsdCode
         Public Sub New()
             Dim TR As New List(Of PropertyDatabaseCorrelationPropertyTableTableRecords)
 
-            ' Starts with one default record, whose values are all -1E+24.
-            TR.Add(New PropertyDatabaseCorrelationPropertyTableTableRecords)
-
             Me.TableRecords = TR.ToArray()
             Me.TableInterpolationMethod = InterpolationMethod.linear
         End Sub
