@@ -24,8 +24,8 @@ Public MustInherit Class CloneableObject
             'enable the cloning for any type that supports IEnumerable and ICloneable
 
             If CloneObj.GetType.GetInterface("IEnumerable", True) IsNot Nothing AndAlso CloneObj.GetType.GetInterface("ICloneable", True) IsNot Nothing Then
-                ' Collections that are also cloneable, such as arrays, use their own Clone. For
-                ' arrays this copies only the element references.
+                ' Collections that are also cloneable use their own Clone. Array properties do
+                ' not come here: the loop below copies them and clones their records.
                 CloneObj = CType(vObj, ICloneable).Clone
                 Return CloneObj
             End If
@@ -63,7 +63,13 @@ Public MustInherit Class CloneableObject
                                     Case "designation"
 
                                     Case Else
-                                        pInfo.SetValue(CloneObj, CloneItem.Clone, Nothing)
+                                        ' The array is copied, and each element that is itself a
+                                        ' cloneable record is cloned, so the copy shares none.
+                                        Dim ItemsCopy As Array = CType(CloneItem.Clone, Array)
+                                        For iItem As Integer = 0 To Items.Length - 1
+                                            If TypeOf Items.GetValue(iItem) Is CloneableObject Then ItemsCopy.SetValue(CType(Items.GetValue(iItem), CloneableObject).Clone, iItem)
+                                        Next
+                                        pInfo.SetValue(CloneObj, ItemsCopy, Nothing)
                                 End Select
                             Else
                                 pInfo.SetValue(CloneObj, CloneItem.Clone, Nothing)

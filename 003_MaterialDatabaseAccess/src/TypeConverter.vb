@@ -44,9 +44,13 @@ Public Class TypeCopier
 
 
       For Each ToPropertyInfo As PropertyInfo In ToObjElement(i).GetType.GetProperties
+        ' A read-only property that shadows a writable one of the base type, such as a COM record's
+        ' ID, is filled through the base property.
+        If Not ToPropertyInfo.CanWrite AndAlso ToPropertyInfo.DeclaringType.BaseType IsNot Nothing Then ToPropertyInfo = If(ToPropertyInfo.DeclaringType.BaseType.GetProperty(ToPropertyInfo.Name), ToPropertyInfo)
         If ToPropertyInfo.CanWrite Then
           If ToPropertyInfo.GetIndexParameters.Length > 0 Then Continue For
-          Dim FromPropertyInfo As PropertyInfo = FromObjElement(i).GetType.GetProperty(ToPropertyInfo.Name)
+          ' Where the source's own type shadows a base property of that name, its own one is read.
+          Dim FromPropertyInfo As PropertyInfo = If(FromObjElement(i).GetType.GetProperty(ToPropertyInfo.Name, BindingFlags.Public Or BindingFlags.Instance Or BindingFlags.DeclaredOnly), FromObjElement(i).GetType.GetProperty(ToPropertyInfo.Name))
           If FromPropertyInfo Is Nothing Then Continue For
           Dim FromValue As Object = FromPropertyInfo.GetValue(FromObjElement(i), Nothing)
           Dim ToValue As Object = ToPropertyInfo.GetValue(ToObjElement(i), Nothing)

@@ -1,3 +1,5 @@
+Imports MaterialDatabaseAccess.PropertyCalculationCode
+
 Public Class DatabaseTests
 
     <Fact>
@@ -90,6 +92,17 @@ Public Class DatabaseTests
         Assert.Equal(5, CopiedCorr.Count)
         Assert.All(CopiedCorr, Sub(id) Assert.True(id < -1))
         Assert.Contains("(Copy)", DatabaseUtilites.GetCorrelation(Db, CopiedCorr(0)).DataInfo.Source)
+        ' Editing the copy's records leaves the original's alone.
+        Dim CopiedDensity = DatabaseUtilites.GetCorrelation(Db, CopiedCorr(0))
+        CopiedDensity.IndependentVariables(0).HighValue = 350
+        CopiedDensity.Constants(0).Value = 8000
+        CopiedDensity.PropertyTable.TableRecords(0).DependentVariableValue = 1
+        Copy.CompositionInfo(0).Percent = 1
+        Dim Density = DatabaseUtilites.GetCorrelation(Db, 1)
+        Assert.Equal(500.0, Density.IndependentVariables(0).HighValue)
+        Assert.Equal(7870.0, Density.Constants(0).Value)
+        Assert.NotEqual(1.0, Density.PropertyTable.TableRecords(0).DependentVariableValue)
+        Assert.Equal(0.18, Steel.CompositionInfo(0).Percent)
 
         Dim NewMat = DatabaseUtilites.AddMaterialInfo(Db, {Grp.ID}, {"Alloy 600"}, "", "Tube", "", "Ni-Cr-Fe", "", "", "", -32000, -32000, "", Nothing, ExternalPressureTable.None, True)
         Assert.Equal(-1002, NewMat.ID)
@@ -98,10 +111,17 @@ Public Class DatabaseTests
         Dim DLink As New PropertyDatabaseMaterialDesignationLink(Db, NewMat.ID, Dsg.ID)
         Dim DLink2 As New PropertyDatabaseMaterialDesignationLink(Db, NewMat.ID, Dsg.ID)
         Assert.Equal(1, Db.MaterialDesignationLink.Count(Function(l) l.MaterialID = NewMat.ID))
-        Dim Table = DatabaseUtilites.AddTableCorrelation(Db, "Temperature", "C", {300.0, 100.0, 200.0}, "Density", "kg/m3", {8.0, 9.0},
+        Dim Table = DatabaseUtilites.AddTableCorrelation(Db, "Temperature", "C", {300.0, 100.0, 200.0}, "Metal Density", "kg/m3", {8440.0, 8450.0},
                                                         {"src"}, {""}, InterpolationMethod.linear, True, "Density")
         Assert.Equal(100.0, Table.IndependentVariables(0).LowValue)
-        Assert.Equal(New Double() {9, 9, 8}, Table.PropertyTable.TableRecords.Select(Function(r) r.DependentVariableValue).ToArray())
+        Assert.Equal(New Double() {8450, 8450, 8440}, Table.PropertyTable.TableRecords.Select(Function(r) r.DependentVariableValue).ToArray())
+        ' Correlations added at run time convert their units at once, as loaded ones do.
+        Assert.Equal(8440 / 16.018463373960138, New PropertyCalculator With {.Correlation = Table}.CalculatePointValue(572, "F", "lb/ft3"), 6)
+        Dim Added = DatabaseUtilites.AddCorrelation(Db, CorrelationalForm.polynomial,
+                                                    New PropertyDatabaseCorrelationDependentVariable With {.Name = "Density", .UnitOfMeasure = "Density", .Units = "kg/m3"},
+                                                    {New PropertyDatabaseCorrelationIndependentVariables With {.Name = "Temperature", .UnitOfMeasure = "Temperature", .Units = "C", .LowValue = 20, .HighValue = 400}},
+                                                    New PropertyDatabaseCorrelationDataInfo, {New PropertyDatabaseCorrelationConstants With {.SubscriptLabel = 0, .Value = 8440}}, True)
+        Assert.Equal(8440 / 16.018463373960138, New PropertyCalculator With {.Correlation = Added}.CalculatePointValue(212, "F", "lb/ft3"), 6)
         Dim CLink As New PropertyDatabaseMaterialCorrelationLink(Db, NewMat.ID, Table.ID)
         DatabaseUtilites.RemoveDesignationLinks(Db, NewMat, {"ASME"})
         Assert.Empty(DatabaseUtilites.GetDesignationList(Db, NewMat))

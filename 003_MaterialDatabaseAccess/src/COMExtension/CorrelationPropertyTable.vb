@@ -14,13 +14,12 @@ Public Class CorrelationPropertyTable
   End Property
 
   ''' <summary>
-  ''' This property is reachable only through the COM interface. The getter downcasts, so every
-  ''' element of TableRecords must be a CorrelationPropertyTableRecord; a plain base record makes
-  ''' the cast throw.
+  ''' This property is reachable only through the COM interface. The getter converts the stored
+  ''' record through TypeCopier to the COM record type, while the setter stores the value as given.
   ''' </summary>
   Private Property Records(Index As Integer) As CorrelationPropertyTableRecord Implements ICorrelationPropertyTable.TableRecords
     Get
-      Return CType(Me.TableRecords(Index), CorrelationPropertyTableRecord)
+      Return CType(TypeCopier.CopyObjectProperties(Me.TableRecords(Index), GetType(CorrelationPropertyTableRecord)), CorrelationPropertyTableRecord)
     End Get
     Set(value As CorrelationPropertyTableRecord)
       Me.TableRecords(Index) = value

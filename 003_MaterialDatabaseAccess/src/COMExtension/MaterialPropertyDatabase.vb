@@ -123,8 +123,12 @@ Public Class MaterialPropertyDatabase
         Dim PropCalc As New PropertyCalculator
 
         ' FindCorrelation must run before CalculatePointValue, because it selects the correlation
-        ' that the second call evaluates.
+        ' that the second call evaluates. It compares the value with the ranges in the
+        ' correlations' own units, so the value is converted into those of the first one found
+        ' (a property's correlations share them) and the correlation is found again.
         PropCalc.FindCorrelation(Me, MaterialID, PropertyToCalc, dIndependentVariable)
+        Dim IndVar = PropCalc.Correlation.IndependentVariables(0)
+        If IndVar.UOMobjIndex <> PropertyCalculator.IMISS Then PropCalc.FindCorrelation(Me, MaterialID, PropertyToCalc, UOMAccess.Convert(IndVar.UOMobjIndex, sIndVarUnits.Trim, IndVar.Units.Trim, dIndependentVariable))
         CalculatePointProperty = PropCalc.CalculatePointValue(dIndependentVariable, sIndVarUnits, sDepVarUnits)
 
     End Function
@@ -137,7 +141,9 @@ Public Class MaterialPropertyDatabase
     End Function
 
     Public Function GetMaterialIDFromName(ByVal MaterialName As String) As Integer Implements IPropertyDatabase.GetMaterialIDFromName
-
+        ' The reverse of GetMaterialNameByID: the first material whose joined names, or one of
+        ' them, are MaterialName; -32000 when none is.
+        GetMaterialIDFromName = (From Mat In MaterialInfo Where StringUtilities.sGetMaterialInfoNames(Mat) = MaterialName OrElse Mat.Names.Contains(MaterialName) Select Mat.ID).DefaultIfEmpty(-32000).First
     End Function
 
     Public Function GetMaterialNameByID(ByVal MaterialID As Integer) As String Implements IPropertyDatabase.GetMaterialNameByID
@@ -145,7 +151,10 @@ Public Class MaterialPropertyDatabase
     End Function
 
     Public Function GetMechanicalDesignCode(ByVal MaterialID As Integer) As Integer Implements IPropertyDatabase.GetMechanicalDesignCode
-
+        ' The number of the material's first "Mechanical Design Code" designation; -32000 when it
+        ' has none or the number is not an integer.
+        Dim Codes = GetDesignationsByType(Me, GetMatInfo(Me, MaterialID), "Mechanical Design Code", Nothing)
+        If Codes.Count = 0 OrElse Not Integer.TryParse(Codes(0).Number, GetMechanicalDesignCode) Then GetMechanicalDesignCode = -32000
     End Function
 
 #Region "Correlation Limit Functions"
@@ -158,8 +167,11 @@ Public Class MaterialPropertyDatabase
 
         Dim PropCalc As New PropertyCalculator
 
-        ' The limit comes from the matching correlation for this material and property.
+        ' The limit comes from the matching correlation for this material and property, in its
+        ' units, and is returned in sIndVarUnits.
         GetCorrelationHighLimit = PropCalc.FindCorrelationHighLimit(Me, MaterialID, PropertyToCalc)
+        Dim IndVar = PropCalc.Correlation.IndependentVariables(0)
+        If IndVar.UOMobjIndex <> PropertyCalculator.IMISS Then GetCorrelationHighLimit = UOMAccess.Convert(IndVar.UOMobjIndex, IndVar.Units.Trim, sIndVarUnits.Trim, GetCorrelationHighLimit)
 
     End Function
     ''' <summary> Gets the Low Calc Limit for a specific property </summary>
@@ -172,6 +184,8 @@ Public Class MaterialPropertyDatabase
         Dim PropCalc As New PropertyCalculator
 
         GetCorrelationLowLimit = PropCalc.FindCorrelationLowLimit(Me, MaterialID, PropertyToCalc)
+        Dim IndVar = PropCalc.Correlation.IndependentVariables(0)
+        If IndVar.UOMobjIndex <> PropertyCalculator.IMISS Then GetCorrelationLowLimit = UOMAccess.Convert(IndVar.UOMobjIndex, IndVar.Units.Trim, sIndVarUnits.Trim, GetCorrelationLowLimit)
     End Function
 #End Region
     Public Sub CompareAndReportProp(ByVal sCase As String, ByVal MaterialID As Integer, ByVal PropertyToCheck As PhysicalProperty, ByVal OrigVal As Double, ByVal DatabaseVal As Double) Implements IPropertyDatabase.CompareAndReportProp
@@ -198,8 +212,8 @@ Public Class MaterialPropertyDatabase
 
     Public Function InterpolatePointFromGrid(ByVal MaterialID As Integer, ByVal PropertyGridToInterpolate As PhysicalProperty, _
                          ByVal dIndependentVariable As Double) As Double Implements IPropertyDatabase.InterpolatePointFromGrid
-        ' Curves are selected here only by their CurveType.
-        Dim PropCurves = From Curve In Me.PropertyCurves Where Curve.CurveType = PropertyGridToInterpolate
+        ' Curves are selected by their material and CurveType, as UpdatePropertyGrid keeps them.
+        Dim PropCurves = From Curve In Me.PropertyCurves Where Curve.MaterialID = MaterialID AndAlso Curve.CurveType = PropertyGridToInterpolate
 
         ' Distinct removes repeated curve objects. Only the first remaining curve is interpolated,
         ' always by the linear method.
@@ -207,7 +221,7 @@ Public Class MaterialPropertyDatabase
 
         Dim CurList = PropCurvesDistinct.ToList()
 
-        ' When no curve of the requested type exists, the result is -1 * 10^24, which is -1E+24.
+        ' When no curve of the material and type exists, the result is -1 * 10^24, which is -1E+24.
         Dim RetVal As Double = -1 * (10 ^ 24)
 
         If CurList.Count > 0 Then
@@ -233,13 +247,13 @@ Public Class MaterialPropertyDatabase
                        ByVal dIndependentVariable As Double, ByVal bAllowExtrapolation As Boolean, ByVal sIndVarUnits As String, _
                        ByVal sReturnVarUnits As String) As Double Implements IPropertyDatabase.CalculatePointFromCorrelation
         
-        Dim PropCurves = From Curve In Me.PropertyCurves Where Curve.CurveType = PropertyType
+        Dim PropCurves = From Curve In Me.PropertyCurves Where Curve.MaterialID = MaterialID AndAlso Curve.CurveType = PropertyType
 
         Dim PropCurvesDistinct = (From Curve In PropCurves Select Curve).Distinct()
 
         Dim CurList = PropCurvesDistinct.ToList()
 
-        ' The same -1E+24 result is returned when no curve matches PropertyType.
+        ' The same -1E+24 result is returned when no curve of the material matches PropertyType.
         Dim RetVal As Double = -1 * (10 ^ 24)
 
         If CurList.Count > 0 Then

@@ -314,7 +314,7 @@ Partial Public NotInheritable Class DatabaseUtilites
         NewCorrData.IndependentVariables(0).UnitOfMeasure = XValuesName
         NewCorrData.IndependentVariables(0).Units = XValueUnits
         NewCorrData.DependentVariable.Name = YValueName
-        NewCorrData.DependentVariable.UnitOfMeasure = YValueName
+        NewCorrData.DependentVariable.UnitOfMeasure = sCorrelationConstantName
         NewCorrData.DependentVariable.Units = YValueUnits
         NewCorrData.Parent = Database
 
@@ -358,6 +358,7 @@ Partial Public NotInheritable Class DatabaseUtilites
         Next
 
         NewCorrData.PropertyTable.TableRecords = CorrTable.ToArray
+        ResolveUnitsOfMeasure(NewCorrData)
 
         ' The comparer ignores IDs, so a table that matches an existing correlation in everything
         ' but ID counts as a duplicate. In that case the existing correlation is returned, the
@@ -395,6 +396,7 @@ Partial Public NotInheritable Class DatabaseUtilites
         NewCorrData.DependentVariable = DependantVariable
         NewCorrData.Parent = Database
         NewCorrData.Constants = Constants
+        ResolveUnitsOfMeasure(NewCorrData)
 
         Dim CorrelationComparer As New ObjectComparer
         CorrelationComparer.bCompareID = False

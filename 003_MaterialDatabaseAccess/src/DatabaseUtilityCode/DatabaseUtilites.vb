@@ -91,14 +91,7 @@ Partial Public NotInheritable Class DatabaseUtilites
                 ' an earlier merge are left alone. Independent variables are filled only alongside
                 ' a dependent variable that still needs filling.
                 For Each corr As XsdCode.PropertyDatabaseCorrelation In Database.Correlation
-                    If corr.DependentVariable.UOMobjTitle Is Nothing Then
-                        corr.DependentVariable.UOMobjTitle = corr.DependentVariable.UnitOfMeasure
-                        corr.DependentVariable.UOMobjIndex = UnitsOfMeasure.UOMAccess.FindUOMIndexFromTitle(corr.DependentVariable.UnitOfMeasure)
-                        For Each indVar As XsdCode.PropertyDatabaseCorrelationIndependentVariables In corr.IndependentVariables
-                            indVar.UOMobjTitle = indVar.UnitOfMeasure
-                            indVar.UOMobjIndex = UnitsOfMeasure.UOMAccess.FindUOMIndexFromTitle(indVar.UnitOfMeasure)
-                        Next
-                    End If
+                    If corr.DependentVariable.UOMobjTitle Is Nothing Then ResolveUnitsOfMeasure(corr)
                 Next
             End If
         End If
@@ -215,6 +208,20 @@ Partial Public NotInheritable Class DatabaseUtilites
         End If
         Database.DatabaseLocations(i) = sXMLDatabaseFilePath
 
+    End Sub
+
+    ''' <summary>
+    ''' Sets the units-of-measure title and index of a correlation's variables from their
+    ''' UnitOfMeasure, so that their values can be converted. Building from XML and adding a
+    ''' correlation at run time both do this.
+    ''' </summary>
+    Private Shared Sub ResolveUnitsOfMeasure(ByVal corr As XsdCode.PropertyDatabaseCorrelation)
+        corr.DependentVariable.UOMobjTitle = corr.DependentVariable.UnitOfMeasure
+        corr.DependentVariable.UOMobjIndex = UnitsOfMeasure.UOMAccess.FindUOMIndexFromTitle(corr.DependentVariable.UnitOfMeasure)
+        For Each indVar As XsdCode.PropertyDatabaseCorrelationIndependentVariables In corr.IndependentVariables
+            indVar.UOMobjTitle = indVar.UnitOfMeasure
+            indVar.UOMobjIndex = UnitsOfMeasure.UOMAccess.FindUOMIndexFromTitle(indVar.UnitOfMeasure)
+        Next
     End Sub
 
     ''' <summary>

@@ -378,8 +378,8 @@ Namespace PropertyCalculationCode
 				DepVarName = DepVarName.ToLower
 				Dim CorrList As IEnumerable(Of PropertyDatabaseMaterialCorrelationLink) = From Link As PropertyDatabaseMaterialCorrelationLink In LocalDatabase.MaterialCorrelationLink Where Link.MaterialID = MatId Select Link Distinct
 				Dim FilteredList As IEnumerable(Of PropertyDatabaseCorrelation) = (From Link As PropertyDatabaseMaterialCorrelationLink In CorrList From Corr As PropertyDatabaseCorrelation In LocalDatabase.Correlation Where Corr.ID = Link.CorrelationID Select Corr Distinct)
-				' Contains, not equality: "density" also matches "Metal Density". An unlisted
-				' property yields an empty name, which matches every correlation.
+				' Contains, not equality: "density" also matches "Metal Density". A number outside
+				' PhysicalProperty yields an empty name, which matches every correlation.
 				Dim DepVarMatch As IEnumerable(Of PropertyDatabaseCorrelation) = From Corr As PropertyDatabaseCorrelation In FilteredList.ToList Where Corr.DependentVariable.Name.Trim.ToLower.Contains(DepVarName.Trim.ToLower) Select Corr Distinct
 				Dim dDepMatchVal As Double = dIndependentVariable
 				' dIndependentVariable is compared without conversion, so it must already be in
@@ -427,6 +427,8 @@ Namespace PropertyCalculationCode
 					sProp = "Rupture Strength"
 				Case PhysicalProperty.SpecificHeatCapacity
 					sProp = "Specific Heat Capacity"
+				Case PhysicalProperty.TensileStrength
+					sProp = "Tensile Strength"
 				Case PhysicalProperty.ThermalConductivity
 					sProp = "Thermal Conductivity"
 				Case PhysicalProperty.ThermalDiffusivity
@@ -456,6 +458,8 @@ Namespace PropertyCalculationCode
 					iProp = PhysicalProperty.RuptureStrength
 				Case "specific heat capacity"
 					iProp = PhysicalProperty.SpecificHeatCapacity
+				Case "tensile strength"
+					iProp = PhysicalProperty.TensileStrength
 				Case "thermal conductivity"
 					iProp = PhysicalProperty.ThermalConductivity
 				Case "thermal diffusivity"
