@@ -272,6 +272,7 @@ Public Class EditCorrelationInfoForm
         ModifiedCorrelation.FunctionalForm = GetFunctionalForm()
         ModifiedCorrelation.IndependentVariables = GetIndependentVariablesInfo()
         ModifiedCorrelation.PropertyTable = GetPropertyTable()
+        DatabaseUtilityCode.DatabaseUtilites.ResolveUnitsOfMeasure(ModifiedCorrelation)
 
 
         Dim Target As PropertyDatabaseCorrelation = Correlation
@@ -345,7 +346,8 @@ Public Class EditCorrelationInfoForm
         NewDependentVar.Name = DependentVariableNameTextBox.Text
         NewDependentVar.Units = DependentVariableUnitsComboBox.Text
         NewDependentVar.UnitOfMeasure = DependentVariableUOMComboBox.Text
-        ' No control edits UOMobjTitle, so it is carried over from the current correlation.
+        ' No control edits UOMobjTitle, so it is carried over from the current correlation; Apply
+        ' sets it again, with its index, from UnitOfMeasure.
         NewDependentVar.UOMobjTitle = ModifiedCorrelation.DependentVariable.UOMobjTitle
 
         Return NewDependentVar

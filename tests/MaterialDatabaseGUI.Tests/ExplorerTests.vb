@@ -158,6 +158,10 @@ Public Class EditingTests
         Edit.CorrelationDataGridView.Rows.Add("0", "8000", "")
         Edit.CorrelationDataGridView.Rows.Add("1", "-0.5", "")
         Edit.DependentVariableNameTextBox.Text = "Test Property"
+        Edit.DependentVariableUOMComboBox.Text = "Density"
+        Edit.DependentVariableUnitsComboBox.Text = "kg/m3"
+        Edit.IndependentVariableUOMComboBox.Text = "Temperature"
+        Edit.IndependentVariableUnitsComboBox.Text = "C"
         Assert.StartsWith("Test Property", Edit.Chart1.ChartAreas(0).Axes(1).Title)
         CurveOnly(Edit.Chart1)
         Edit.ApplyModificationsButton.PerformClick()
@@ -179,6 +183,11 @@ Public Class EditingTests
         Pick(f, Find(Of MaterialInfoView)(f, Function(m) m.MaterialInfo.ID = UserMat.ID))
         Pick(f, Find(Of CorrelationInfoView)(f, Function(c) c.Correlation.ID = CorrID))
         CurveOnly(f.CorrGraphChart)
+        ' The units chosen in the edit dialog convert at once: 100 C gives 7950 kg/m3, asked in lb/ft3.
+        f.CalculatePointValueInputTextBox.Text = "100"
+        f.CalcPointValueDepVarUnitsComboBox.Text = "lb/ft3"
+        Assert.Equal("lb/ft3", f.CalcPointValueDepVarUnitsComboBox.Text)
+        Assert.Equal(7950 / 16.018463373960138, CDbl(f.CalculatePointValueResultTextBox.Text.Replace(" = ", "")), 6)
         f.RemoveSelectedCorrelationToolStripMenuItem.PerformClick()
         WaitTree(f)
         Assert.Equal(Before, f.Database.Correlation.Count)

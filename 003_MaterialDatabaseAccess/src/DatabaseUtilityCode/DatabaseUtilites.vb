@@ -212,10 +212,10 @@ Partial Public NotInheritable Class DatabaseUtilites
 
     ''' <summary>
     ''' Sets the units-of-measure title and index of a correlation's variables from their
-    ''' UnitOfMeasure, so that their values can be converted. Building from XML and adding a
-    ''' correlation at run time both do this.
+    ''' UnitOfMeasure, so that their values can be converted. Building from XML, adding a
+    ''' correlation at run time and applying the explorer's edits all do this.
     ''' </summary>
-    Private Shared Sub ResolveUnitsOfMeasure(ByVal corr As XsdCode.PropertyDatabaseCorrelation)
+    Public Shared Sub ResolveUnitsOfMeasure(ByVal corr As XsdCode.PropertyDatabaseCorrelation)
         corr.DependentVariable.UOMobjTitle = corr.DependentVariable.UnitOfMeasure
         corr.DependentVariable.UOMobjIndex = UnitsOfMeasure.UOMAccess.FindUOMIndexFromTitle(corr.DependentVariable.UnitOfMeasure)
         For Each indVar As XsdCode.PropertyDatabaseCorrelationIndependentVariables In corr.IndependentVariables
