@@ -195,7 +195,7 @@ Public Class EditingTests
     End Sub
 
     <Fact>
-    Public Sub Save_ReportsEmptyUserFileWritesUserMaterialsReloadsAndReportsFailure()
+    Public Sub Save_ReportsEmptyUserFileWritesUserMaterialsAndCorrelationsReloadsAndReportsFailure()
         Dim Dir = Path.Combine(Path.GetTempPath(), "gui-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(Dir)
         Dim UserFile = Path.Combine(Dir, "UserMaterials.xml")
@@ -209,11 +209,26 @@ Public Class EditingTests
         f = Start(Dir)
         f.AddNewMaterialToolStripMenuItem.PerformClick()
         WaitTree(f)
+        ' A new correlation with no notes or table records is saved, and after a restart
+        ' it shows and edits like any other.
+        Pick(f, Find(Of MaterialInfoView)(f, Function(m) m.MaterialInfo.Names(0) = "!New User Material"))
+        f.AddMaterialPropertyCorrelationToolStripMenuItem.PerformClick()
+        WaitTree(f)
+        Dim Edit = Shown(Of EditCorrelationInfoForm)("Edit Correlation for !New Material Property")
+        Dim CorrID = Edit.Correlation.ID
+        Edit.ApplyModificationsButton.PerformClick()
+        WaitTree(f)
         f.SaveDatabaseToolStripMenuItem3.PerformClick()
         Assert.Contains("Database saved", f.LastActionToolStripStatusLabel.Text)
         WaitTree(f)
         Assert.Contains("!New User Material", File.ReadAllText(UserFile))
-        Find(Of MaterialInfoView)(f, Function(m) m.MaterialInfo.Names(0) = "!New User Material")
+        f.Dispose()
+        f = Start(Dir)
+        Pick(f, Find(Of MaterialInfoView)(f, Function(m) m.MaterialInfo.Names(0) = "!New User Material"))
+        Pick(f, Find(Of CorrelationInfoView)(f, Function(c) c.Correlation.ID = CorrID))
+        Assert.StartsWith("Correlation developed for !New Material Property", f.CorrelationInfoTextBox.Text)
+        f.EditSelectedCorrelationToolStripMenuItem.PerformClick()
+        Assert.Equal(CorrID, Shown(Of EditCorrelationInfoForm)("Edit Correlation for !New Material Property").Correlation.ID)
 
         f.Database.UserDatabasePath = Path.Combine(UserFile, "sub", "UserMaterials.xml")
         Assert.Equal(1, AnswerMessageBoxes(Sub() f.SaveDatabaseToolStripMenuItem3.PerformClick()))

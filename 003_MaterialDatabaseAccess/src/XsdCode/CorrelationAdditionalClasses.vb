@@ -220,6 +220,7 @@ Namespace XsdCode
 
         ''' <summary>
         ''' Each array item is written as its own Source or Note element, with no wrapping element.
+        ''' An empty Note list is written as no element, and reads back as an empty list.
         ''' </summary>
         Private sourceField() As String
         Private noteField() As String
@@ -252,7 +253,7 @@ Namespace XsdCode
                 Return Me.noteField
             End Get
             Set(ByVal value As String())
-                Me.noteField = value
+                Me.noteField = If(value, New String() {})
             End Set
         End Property
 
@@ -382,7 +383,7 @@ Namespace XsdCode
                 Return Me.tableRecordsField
             End Get
             Set(ByVal value As PropertyDatabaseCorrelationPropertyTableTableRecords())
-                Me.tableRecordsField = value
+                Me.tableRecordsField = If(value, New PropertyDatabaseCorrelationPropertyTableTableRecords() {})
             End Set
         End Property
 
