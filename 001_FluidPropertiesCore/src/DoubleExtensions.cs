@@ -34,7 +34,7 @@ namespace FluidPropertiesCore
 				current = initial;
 				final = current + value;
 				initial = Interlocked.CompareExchange(ref location1, final, current);
-			} while (initial != current);
+			} while (System.BitConverter.DoubleToInt64Bits(initial) != System.BitConverter.DoubleToInt64Bits(current));
 			return final;
 		}
 

@@ -143,5 +143,16 @@ namespace FluidPropertiesCore.Tests
 			Assert.Equal(0.125, 2.0.Power(-3));
 			Assert.Equal(double.PositiveInfinity, 0.0.Power(-2));
 		}
+
+		[Fact]
+		public void AtomicAddAddsAndReturnsOnANotANumberTotal()
+		{
+			double total = 1.5;
+			Assert.Equal(4.0, DoubleExtensions.AtomicAdd(ref total, 2.5));
+			Assert.Equal(4.0, total);
+			double notANumber = double.NaN;
+			Assert.True(System.Threading.Tasks.Task.Run(() => DoubleExtensions.AtomicAdd(ref notANumber, 1.0)).Wait(5000), "AtomicAdd did not return");
+			Assert.True(double.IsNaN(notANumber));
+		}
 	}
 }
