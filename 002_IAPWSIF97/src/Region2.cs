@@ -607,10 +607,6 @@ namespace IAPWS_IF97
         public static double GetThermalExpansionCoefficient(double pressure,
                                                             double temperature)
         {
-            // R scaled by 1e-6, i.e. R / p*. The product R * T / p* of the other methods loses its
-            // T factor here.
-            const double small = 0.000461526; // specific gas constant * 1e-6
-
             var reducedPressure = pressure / _pressureReference;
             var inverseReducedTemperature = _temperatureReference / temperature;
 
@@ -621,9 +617,9 @@ namespace IAPWS_IF97
                                              inverseReducedTemperature);
 
             // gamma_pi - tau * gammar_pitau, combining the ideal pi-derivative with the residual
-            // terms.
+            // terms, over T * gamma_pi: the temperature derivative of volume divided by volume.
             var sum = (dpi + dpr - inverseReducedTemperature * dr);
-            return small * sum;
+            return sum / (temperature * (dpi + dpr));
         }
     }
 }
