@@ -64,7 +64,7 @@ namespace IAPWS_IF97
                 try
                 {
                     BinaryFormatter formatter = new BinaryFormatter();
-                    using (Stream input = File.Open(densityDBPath, FileMode.Open))
+                    using (Stream input = File.Open(densityDBPath, FileMode.Open, FileAccess.Read, FileShare.Read))
                     {
                         _densities = (SortedList<double, SortedList<double, double>>)formatter.Deserialize(input);
                     }
