@@ -255,10 +255,10 @@ namespace IAPWS_IF97
       double reducedPressure = pressure / _pressureReference;
       double inverseReducedTemperature = _temperatureReference / temperature;
 
-      // Zero residual pressure derivative makes the quotient divide by zero.
-      return -1 / (461.526 * temperature) * (1
-        + ResidualSecondPressureDerivative(reducedPressure, inverseReducedTemperature)
-          / DoubleExtensions.Power(ResidualFirstPressureDerivative(reducedPressure, inverseReducedTemperature), 2));
+      // A zero total pressure derivative makes the quotient divide by zero.
+      return -1 / (461.526 * temperature) * ((IdealSecondPressureDerivative(reducedPressure)
+        + ResidualSecondPressureDerivative(reducedPressure, inverseReducedTemperature))
+          / DoubleExtensions.Power(IdealFirstPressureDerivative(reducedPressure) + ResidualFirstPressureDerivative(reducedPressure, inverseReducedTemperature), 2));
     }
 
     #endregion
@@ -598,7 +598,8 @@ namespace IAPWS_IF97
       double residualFirstPressure = ResidualFirstPressureDerivative(reducedPressure, inverseReducedTemperature);
       double residualFirst = ResidualFirstDerivative(reducedPressure, inverseReducedTemperature);
       // 0.000461526 is R / 1e6, the same reference scaling as the specific volume.
-      return 0.000461526 * (idealFirstPressure + residualFirstPressure - (inverseReducedTemperature * residualFirst));
+      return 0.000461526 * (idealFirstPressure + residualFirstPressure - (inverseReducedTemperature * residualFirst))
+        / GetSpecificVolume(pressure, temperature);
     }
 
     #endregion
