@@ -71,7 +71,7 @@ namespace WebULMConfig
             Process p = null;
             try
             {
-                p = Process.Start(new ProcessStartInfo(addAlternateHostsExe, sArgs) { CreateNoWindow = true, UseShellExecute = false, Verb = "runas" });
+                p = Process.Start(new ProcessStartInfo(addAlternateHostsExe, sArgs) { CreateNoWindow = true, WindowStyle = ProcessWindowStyle.Hidden, UseShellExecute = true, Verb = "runas" });
             }
             catch (Exception ex)
             {
