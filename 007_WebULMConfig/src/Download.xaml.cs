@@ -36,6 +36,7 @@ namespace WebULMConfig
             if (!App.Globals.UserIsLoggedIn)
             {
                 App.NavigationService.Navigate(new Uri("LogIn.xaml", UriKind.Relative));
+                return;
             }
 
             // The first entry of the back stack is the page the user just left. If that was the
