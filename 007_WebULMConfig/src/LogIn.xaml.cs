@@ -98,15 +98,17 @@ namespace WebULMConfig
                     // Don't navigate to the Actions page if a User logs out from the ConfigLocal.
                     var enumerator = ((NavigationWindow)Application.Current.MainWindow).BackStack.GetEnumerator();
                     enumerator.Reset();
+                    bool wentBack = false;
                     if(enumerator.MoveNext())
                     {
                         string previousSource = ((JournalEntry)enumerator.Current).Source.ToString();
                         if(previousSource.EndsWith("ConfigLocal.xaml"))
                         {
                             App.NavigationService.GoBack();
+                            wentBack = true;
                         }
                     }
-                    else
+                    if(!wentBack)
                     {
                         // Navigate to the Actions page
                         if(App.GetRoutingCode().EndsWith("DWN", System.StringComparison.OrdinalIgnoreCase))
