@@ -75,6 +75,7 @@ namespace WebULMConfig
                 TextRange oRange = new TextRange(this.RichText.Document.ContentStart, this.RichText.Document.ContentEnd);
                 MemoryStream oStream = new System.IO.MemoryStream();
                 oRange.Save(oStream, DataFormats.Xaml);
+                oStream.Seek(0, SeekOrigin.Begin);
 
                 // Create a FlowDocument to send to printer.
                 FlowDocument oToPrint = new FlowDocument();
