@@ -211,11 +211,14 @@ namespace WebULMConfig
                                             {
                                                 object endValue = null;
                                                 myKey = HiveKey.OpenSubKey(SubKeyToWatch, false);
-                                                endValue = myKey.GetValue(ValueToWatch);
-                                                myKey.Close();
+                                                if (myKey != null)
+                                                {
+                                                    endValue = myKey.GetValue(ValueToWatch);
+                                                    myKey.Close();
+                                                }
 
                                                 // do the actual compare here...
-                                                if (endValue.GetType() == typeof(byte[]))
+                                                if (endValue != null && endValue.GetType() == typeof(byte[]))
                                                 {
                                                     byte[] endArray = (byte[])endValue;
                                                     byte[] startArray = (byte[])startValue;
