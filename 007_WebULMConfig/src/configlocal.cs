@@ -227,14 +227,19 @@ namespace WebULMConfig {
           tb.Text += "YYC";
           tb.SelectionStart = tb.Text.Length;
         }
-        // Only characters up to one past the change offset are checked. Each removal shifts the
-        // text left, so i and count step back to re-check the same index.
-        for (int count = Math.Min(tb.Text.Length, e.Changes.First().Offset + 1), i = 0; i < count; i++) {
+        // Characters up to the end of the change, at least one past its offset, are checked.
+        // Each removal shifts the text left, so i and count step back to re-check the same index.
+        for (int count = Math.Min(tb.Text.Length, e.Changes.First().Offset + Math.Max(1, e.Changes.First().AddedLength)), i = 0; i < count; i++) {
           // Dashes belong at 4, 9, 14 and 19. Indexes after 19 hold the routing code, for example
           // "0001-0002-0061-0062-YYC", 23 characters in all.
           bool isDashPosition = i == 4 || i == 9 || i == 14 || i == 19;
           //routing code at end
           bool isRoutingPosition = i > 19;
+          if (isDashPosition && tb.Text[i] != '-') {
+            tb.Text = tb.Text.Insert(i, "-");
+            count++;
+            continue;
+          }
           //routing codes are only alphabetical, and not currently case sensitive
           if (!isDashPosition && tb.Text[i] == '-' || isRoutingPosition && !isValidRoutingChar(tb.Text[i]) || !isDashPosition && !isRoutingPosition && !isValidHexChar(tb.Text[i])) {
             tb.Text = tb.Text.Remove(i, 1);
