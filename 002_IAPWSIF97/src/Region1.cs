@@ -421,7 +421,7 @@ namespace IAPWS_IF97
             var inverseIn = Region1._temperatureReference / temperature;
             expanSionCofficent = FirstPressureDerivative(pIn, inverseIn) - inverseIn * FirstDerivative(pIn, inverseIn);
             expanSionCofficent *= 461.526 / Region1._pressureReference;
-            return expanSionCofficent;
+            return expanSionCofficent / GetSpecificVolume(pressure, temperature);
         }
     }
 }

@@ -633,7 +633,7 @@ namespace IAPWS_IF97
             double part1 = FirstDensityDerivative(rho, tStar);
             double part2 = tStar * FirstDerivative(rho, tStar);
 
-            return 461.526 * density * rho * (part1 - part2);
+            return (part1 - part2) / (temperature * (2 * part1 + rho * SecondDensityDerivative(rho, tStar)));
         }
 
         #endregion Backward Eqn. Methods

@@ -32,11 +32,15 @@ namespace IAPWSIF97.Tests
             Assert.Equal(IAPWS97.GetPTProperties(p, t).MassEnthalpy, state.MassEnthalpy);
         }
 
-        [Fact]
-        public void ThermalExpansionInRegion1IsTheTemperatureDerivativeOfVolume()
+        [Theory]
+        [InlineData(3e6, 300)]                  // region 1
+        [InlineData(3500, 700)]                 // region 2
+        [InlineData(25583701.8185222, 650)]     // region 3
+        [InlineData(30e6, 2000)]                // region 5
+        public void ThermalExpansionIsTheTemperatureDerivativeOfVolumeOverVolume(double p, double t)
         {
-            double dvdT = (new Region1Properties(3e6, 300.01, 1).SpecificVolume - new Region1Properties(3e6, 299.99, 1).SpecificVolume) / 0.02;
-            Near(dvdT, new Region1Properties(3e6, 300, 1).ThermalExpansionCoefficient, 1e-5);
+            double dvdT = (IAPWS97.GetPTProperties(p, t + 0.01).SpecificVolume - IAPWS97.GetPTProperties(p, t - 0.01).SpecificVolume) / 0.02;
+            Near(dvdT / IAPWS97.GetPTProperties(p, t).SpecificVolume, IAPWS97.GetPTProperties(p, t).Phases[0].ThermalExpansionCoefficient, 1e-5);
         }
 
         [Theory]
