@@ -44,11 +44,11 @@ namespace WebULMConfig
 
         private void ActiveLicensesInfo_Loaded(object sender, RoutedEventArgs e)
         {
-            // UserID 0 means no sign-in; the handler is still attached and the reload still runs
-            // after navigation is requested.
+            // UserID 0 means no sign-in: the page goes to the sign-in page and asks for nothing.
             if (App.Globals.UserID == 0) // user not logged in
             {
                 App.NavigationService.Navigate(new Uri("LogIn.xaml", UriKind.Relative));
+                return;
             }
             // Subscribed on every Loaded, so returning to this page adds another handler and each
             // reply is then processed once per handler.
