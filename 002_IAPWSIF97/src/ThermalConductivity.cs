@@ -150,10 +150,10 @@ namespace IAPWS_IF97
         /// <para>K</para>
         /// </param>
         /// <param name="isobaricHeatCapacity">
-        /// <para>kJ/kg-K</para>
+        /// <para>J/kg-K</para>
         /// </param>
         /// <param name="isochoricHeatCapacity">
-        /// <para>kJ/kg-K</para>
+        /// <para>J/kg-K</para>
         /// </param>
         /// <param name="zetaRhoT">
         /// <para>kPa.sec</para>

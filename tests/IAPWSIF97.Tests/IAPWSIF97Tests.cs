@@ -118,6 +118,8 @@ namespace IAPWSIF97.Tests
             IPhaseProperties liquid = IAPWS97.GetPTProperties(0.1e6, 298.15).Phases[0];
             Near(0.6065, liquid.ThermalConductivity, 2e-3);
             Near(890.0e-6, liquid.Viscosity, 1e-3);
+            // Near the critical point the enhancement, from cp in J/(kg K), is most of the conductivity.
+            Near(0.366879, new Region3Properties(222, 647.35, 1).ThermalConductivity, 1e-5);
         }
 
         [Fact]
