@@ -23,7 +23,7 @@ namespace IAPWS_IF97
 
         public double CriticalPressure => 22064000.0;
 
-        public double CriticalTemperature => 647.096;
+        public double CriticalTemperature => CommonParameters.CriticalTemperature;
 
         /// <summary>
         /// Density is the reciprocal of the mass-weighted specific volume, not a weighted mean of
@@ -93,7 +93,7 @@ namespace IAPWS_IF97
         /// </summary>
         public double MolarVolume => SpecificVolume * MolecularWeight;
 
-        public double MolecularWeight => 0.01801528;
+        public double MolecularWeight => CommonParameters.MolecularWeight;
 
         /// <summary>
         /// The reciprocal of MolarVolume, in mol/m3.

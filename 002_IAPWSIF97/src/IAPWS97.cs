@@ -469,14 +469,14 @@ namespace IAPWS_IF97
                 default:
                     // Computed only to report the region 5 upper enthalpy in the message.
                     double enthalpy = Region5.GetMassEnthalpy(pressure, 2273.15);
-                    throw new Exception(string.Format("PHMassProperties encountered a nonexistent region {0} : {1} : {2} : {3}", pressure, massEnthalpy, 0.01801528, enthalpy));
+                    throw new Exception(string.Format("PHMassProperties encountered a nonexistent region {0} : {1} : {2} : {3}", pressure, massEnthalpy, CommonParameters.MolecularWeight, enthalpy));
             }
         }
 
         public static FluidProperties GetPHProperties(double pressure, double enthalpy)
         {
             // Converts molar enthalpy to mass enthalpy by dividing by 0.01801528 kg/mol.
-            double massEnthalpy = enthalpy / 0.01801528;
+            double massEnthalpy = enthalpy / CommonParameters.MolecularWeight;
             return GetPHMassProperties(pressure, massEnthalpy);
         }
 
@@ -563,7 +563,7 @@ namespace IAPWS_IF97
         public static FluidProperties GetPSProperties(double pressure, double entropy)
         {
             // Converts molar entropy to mass entropy using the same molecular weight.
-            double massEntropy = entropy / 0.01801528;
+            double massEntropy = entropy / CommonParameters.MolecularWeight;
             return GetPSMassProperties(pressure, massEntropy);
         }
 

@@ -240,7 +240,7 @@ namespace IAPWS_IF97
             var gammaP = FirstPressureDerivative(piIn, inverseTauIn);
 
             // 461.526 J/(kg K) is the specific gas constant of water used throughout this class.
-            var dim_dpidrho = 461.526 * temperature * gammaP * gammaP;
+            var dim_dpidrho = CommonParameters.GasConstant * temperature * gammaP * gammaP;
 
             return -dim_gamma_pp / dim_dpidrho;
         }
@@ -255,7 +255,7 @@ namespace IAPWS_IF97
 			// h = R * T * tau * gamma_tau.
 			var tau_gammaTau = oneOverTIn * FirstInverseTemperatureDerivative(pIn, oneOverTIn);
 
-			mass_enthalpy = 461.526 * temperature * tau_gammaTau;
+			mass_enthalpy = CommonParameters.GasConstant * temperature * tau_gammaTau;
 
 			return mass_enthalpy;
 		}
@@ -271,7 +271,7 @@ namespace IAPWS_IF97
 
 			// s = R * (tau * gamma_tau - gamma). There is no factor of T, unlike the enthalpy.
 			mass_entropy = tau_gammaTau - GetDimensionlessGibbs(pIn, oneOverTIn);
-			mass_entropy *= 461.526;
+			mass_entropy *= CommonParameters.GasConstant;
 
 			return mass_entropy;
 		}
@@ -288,7 +288,7 @@ namespace IAPWS_IF97
 
 			// u = R * T * (tau * gamma_tau - pi * gamma_pi).
 			mass_internalEnergy = tau_gammaTau - p_gammaP;
-			mass_internalEnergy *= 461.526 * temperature;
+			mass_internalEnergy *= CommonParameters.GasConstant * temperature;
 
 			return mass_internalEnergy;
 		}
@@ -303,7 +303,7 @@ namespace IAPWS_IF97
 			// cp = -R * tau^2 * gamma_tautau. gamma_tautau is negative in this region, so cp comes
 			// out positive.
 			mass_isobaricHeatCapacity = -(oneOverTIn * oneOverTIn * SecondInverseTemperatureDerivative(pIn, oneOverTIn));
-			mass_isobaricHeatCapacity *= 461.526;
+			mass_isobaricHeatCapacity *= CommonParameters.GasConstant;
 
 			return mass_isobaricHeatCapacity;
 		}
@@ -321,7 +321,7 @@ namespace IAPWS_IF97
 			mass_isochoricHeatCapacity *= mass_isochoricHeatCapacity;
 			mass_isochoricHeatCapacity /= SecondPressureDerivative(pIn, oneOverTIn);
 			mass_isochoricHeatCapacity -= oneOverTIn * oneOverTIn * SecondInverseTemperatureDerivative(pIn, oneOverTIn);
-			mass_isochoricHeatCapacity *= 461.526;
+			mass_isochoricHeatCapacity *= CommonParameters.GasConstant;
 
 			return mass_isochoricHeatCapacity;
 		}
@@ -336,7 +336,7 @@ namespace IAPWS_IF97
             // v = R * T * gamma_pi / p_ref. Since pi = p / p_ref, this equals R * T * pi *
             // gamma_pi / p.
             spec_volume = (FirstPressureDerivative(pIn, oneOverTIn) / _pressureReference);
-            spec_volume *= 461.526 * temperature;
+            spec_volume *= CommonParameters.GasConstant * temperature;
 
             return spec_volume;
 		}
@@ -361,7 +361,7 @@ namespace IAPWS_IF97
 
             // If the bracket turns negative outside the valid range, Math.Sqrt returns NaN rather
             // than throwing.
-            speedOfSound = Math.Sqrt(461.526 * temperature * speedOfSound);
+            speedOfSound = Math.Sqrt(CommonParameters.GasConstant * temperature * speedOfSound);
 
             return speedOfSound;
 		}
@@ -420,7 +420,7 @@ namespace IAPWS_IF97
             var pIn = pressure / Region1._pressureReference;
             var inverseIn = Region1._temperatureReference / temperature;
             expanSionCofficent = FirstPressureDerivative(pIn, inverseIn) - inverseIn * FirstDerivative(pIn, inverseIn);
-            expanSionCofficent *= 461.526 / Region1._pressureReference;
+            expanSionCofficent *= CommonParameters.GasConstant / Region1._pressureReference;
             return expanSionCofficent / GetSpecificVolume(pressure, temperature);
         }
     }

@@ -158,6 +158,6 @@ namespace IAPWS_IF97
         /// <summary>
         /// This is the molar mass of water in kg/mol, which sets the scale of every Mole* property.
         /// </summary>
-        public double MolecularWeight {get; } = 0.01801528;
+        public double MolecularWeight {get; } = CommonParameters.MolecularWeight;
     }
 }

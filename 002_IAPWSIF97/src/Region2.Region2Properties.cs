@@ -10,7 +10,7 @@ namespace IAPWS_IF97
         /// <summary>
         /// Gets the molecular weight in kg/mol
         /// </summary>
-        public double MolecularWeight { get; } = 0.01801528;
+        public double MolecularWeight { get; } = CommonParameters.MolecularWeight;
         #endregion Public Properties
 
         #region Public Constructors

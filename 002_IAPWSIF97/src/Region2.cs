@@ -255,7 +255,7 @@ namespace IAPWS_IF97
 
             // 461.526 is the specific gas constant R of water in J/(kg K). The sign convention is
             // stated in the summary above.
-            return -1.0 / (461.526 * temperature) *
+            return -1.0 / (CommonParameters.GasConstant * temperature) *
                    (IdealSecondPressureDerivative(reducedPressure) +
                     ResidualSecondPressureDerivative(reducedPressure,
                                                      inverseReducedTemperature)) /
@@ -278,7 +278,7 @@ namespace IAPWS_IF97
 
             // h = R * T * tau * gamma_tau. Since T * tau = 540, the result equals 461.526 * 540 *
             // gamma_tau for any T.
-            return 461.526 * temperature *
+            return CommonParameters.GasConstant * temperature *
                    inverseReducedTemperature *
                    (IdealFirstInverseTemperatureDerivative(
                         inverseReducedTemperature) +
@@ -307,7 +307,7 @@ namespace IAPWS_IF97
                                reducedPressure, inverseReducedTemperature));
             // s = R * (tau * gamma_tau - gamma). Temperature does not appear as a factor, so the
             // unit is J/(kg K).
-            return 461.526 * (dgdT - gibbs);
+            return CommonParameters.GasConstant * (dgdT - gibbs);
         }
 
         /// <summary>
@@ -337,7 +337,7 @@ namespace IAPWS_IF97
                              reducedPressure, inverseReducedTemperature));
 
             // u = R * T * (tau * gamma_tau - pi * gamma_pi), i.e. h - p*v.
-            return 461.526 * temperature * (dt - dp);
+            return CommonParameters.GasConstant * temperature * (dt - dp);
         }
 
         /// <summary>
@@ -360,7 +360,7 @@ namespace IAPWS_IF97
                          ResidualSecondInverseTemperatureDerivative(
                              reducedPressure, inverseReducedTemperature));
 
-            return 461.526 * cp;
+            return CommonParameters.GasConstant * cp;
         }
 
         /// <summary>
@@ -401,7 +401,7 @@ namespace IAPWS_IF97
 
             // cv = cp - correction. Both terms are dimensionless before the single multiplication
             // by R.
-            return 461.526 * (cp - cv);
+            return CommonParameters.GasConstant * (cp - cv);
         }
 
         /// <summary>
@@ -423,7 +423,7 @@ namespace IAPWS_IF97
             // v = R * T * pi * gamma_pi / p. Since pi / p = 1 / p*, this is written as R * T *
             // gamma_pi / p*. For the ideal part alone at 1 MPa and 540 K: 461.526 * 540 / 1e6 =
             // 0.2492 m3/kg.
-            var v = 461.526 * temperature * dp;
+            var v = CommonParameters.GasConstant * temperature * dp;
             v /= _pressureReference;
             return v;
         }
@@ -470,7 +470,7 @@ namespace IAPWS_IF97
             // w = sqrt(R * T * a / (b + c / d)). A negative radicand gives NaN rather than an
             // exception.
             return Math.Sqrt(
-                461.526 * temperature * (a / (b + c / d)));
+                CommonParameters.GasConstant * temperature * (a / (b + c / d)));
         }
 
         /// <summary>

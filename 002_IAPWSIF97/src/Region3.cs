@@ -304,7 +304,7 @@ namespace IAPWS_IF97
             // Below the critical point the bracket can straddle the two-phase dome. A density
             // ratio above 1.2 signals this, so the bracket is searched again on the side of
             // saturation where the state lies.
-            if (temperature < 647.096 && pressure < 22.064e6 && dW / dY > 1.2)
+            if (temperature < CommonParameters.CriticalTemperature && pressure < CommonParameters.CriticalPressure && dW / dY > 1.2)
             {
                 if (pressure > Region4.CalculateSaturationPressure(temperature))
                 {
@@ -385,49 +385,49 @@ namespace IAPWS_IF97
             // This reduces density by the critical density of 322 kg/m3 and takes tau as the
             // critical temperature of 647.096 K over T; 461.526 is the specific gas constant in
             // J/kg-K.
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
 
             double part1 = rho * FirstDensityDerivative(rho, tStar);
             double part2 = rho * rho * SecondDensityDerivative(rho, tStar);
 
             // This returns the reciprocal of dp/drho at constant temperature.
-            return 1 / (461.526 * temperature * (2 * part1 + part2));
+            return 1 / (CommonParameters.GasConstant * temperature * (2 * part1 + part2));
         }
 
         internal static double GetMassEnthalpy(double density, double temperature)
         {
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
 
             double part1 = tStar * FirstInverseTemperatureDerivative(rho, tStar);
             double part2 = rho * FirstDensityDerivative(rho, tStar);
 
-            return 461.526 * temperature * (part1 + part2);
+            return CommonParameters.GasConstant * temperature * (part1 + part2);
         }
 
         internal static double GetMassEntropy(double density, double temperature)
         {
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
 
             double part1 = tStar * FirstInverseTemperatureDerivative(rho, tStar);
             double part2 = DimensionlessHelmholtz(rho, tStar);
 
-            return 461.526 * (part1 - part2);
+            return CommonParameters.GasConstant * (part1 - part2);
         }
 
         internal static double GetMassInternalEnergy(double density, double temperature)
         {
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
-            return (461.526 * 647.096) * FirstInverseTemperatureDerivative(rho, tStar);
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
+            return (CommonParameters.GasConstant * CommonParameters.CriticalTemperature) * FirstInverseTemperatureDerivative(rho, tStar);
         }
 
         internal static double GetMassIsobaricHeatCapacity(double density, double temperature)
         {
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
 
             double part1 = -(tStar * tStar) * SecondInverseTemperatureDerivative(rho, tStar);
 
@@ -438,15 +438,15 @@ namespace IAPWS_IF97
 
             // cp equals cv plus a correction for expansion; part3 must be nonzero, so it fails
             // where dp/drho goes to zero.
-            return 461.526 * (part1 + part2 / part3);
+            return CommonParameters.GasConstant * (part1 + part2 / part3);
         }
 
         internal static double GetMassIsochoricHeatCapacity(double density, double temperature)
         {
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
 
-            return -461.526 * (tStar * tStar) * SecondInverseTemperatureDerivative(rho, tStar);
+            return -CommonParameters.GasConstant * (tStar * tStar) * SecondInverseTemperatureDerivative(rho, tStar);
         }
 
         internal static double GetSpecificVolumePMassH(double pressure, double massEnthalpy)
@@ -528,8 +528,8 @@ namespace IAPWS_IF97
 
         internal static double GetSpeedOfSound(double density, double temperature)
         {
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
 
             double part1 = 2 * rho * FirstDensityDerivative(rho, tStar);
             double part2 = rho * rho * SecondDensityDerivative(rho, tStar);
@@ -538,7 +538,7 @@ namespace IAPWS_IF97
             double part3 = temp * temp;
             double part4 = tStar * tStar * SecondInverseTemperatureDerivative(rho, tStar);
             // The square root gives NaN if the bracketed term is negative.
-            return Math.Sqrt(461.526 * temperature * (part1 + part2 - (part3 / part4)));
+            return Math.Sqrt(CommonParameters.GasConstant * temperature * (part1 + part2 - (part3 / part4)));
         }
 
         internal static double GetTemperaturePMassH(double pressure, double massEnthalpy)
@@ -627,8 +627,8 @@ namespace IAPWS_IF97
 
         internal static double GetThermalExpansionCoefficient(double density, double temperature)
         {
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
 
             double part1 = FirstDensityDerivative(rho, tStar);
             double part2 = tStar * FirstDerivative(rho, tStar);
@@ -700,10 +700,10 @@ namespace IAPWS_IF97
         /// <returns>System.Double.</returns>
         public static double GetPressure(double density, double temperature)
         {
-            double rho = density / 322;
-            double tStar = 647.096 / temperature;
+            double rho = density / CommonParameters.CriticalDensity;
+            double tStar = CommonParameters.CriticalTemperature / temperature;
             // p = rho·R·T·delta·dphi/ddelta, which gives the result in Pa.
-            double PRATIO3 = density * 461.526 * temperature * rho * FirstDensityDerivative(rho, tStar);
+            double PRATIO3 = density * CommonParameters.GasConstant * temperature * rho * FirstDensityDerivative(rho, tStar);
             return PRATIO3;
         }
 

@@ -105,7 +105,7 @@ namespace IAPWS_IF97
         {
             // Theta reaches 0 at 647.096 K. Above that temperature Math.Pow of a negative base
             // gives NaN.
-            double theta = 1 - temperature / 647.096;
+            double theta = 1 - temperature / CommonParameters.CriticalTemperature;
             
             return (0.235800) * Math.Pow(theta, 1.2560000) * (1 - 0.625000 * theta);
         }

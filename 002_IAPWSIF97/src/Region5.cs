@@ -256,7 +256,7 @@ namespace IAPWS_IF97
       double inverseReducedTemperature = _temperatureReference / temperature;
 
       // A zero total pressure derivative makes the quotient divide by zero.
-      return -1 / (461.526 * temperature) * ((IdealSecondPressureDerivative(reducedPressure)
+      return -1 / (CommonParameters.GasConstant * temperature) * ((IdealSecondPressureDerivative(reducedPressure)
         + ResidualSecondPressureDerivative(reducedPressure, inverseReducedTemperature))
           / DoubleExtensions.Power(IdealFirstPressureDerivative(reducedPressure) + ResidualFirstPressureDerivative(reducedPressure, inverseReducedTemperature), 2));
     }
@@ -274,7 +274,7 @@ namespace IAPWS_IF97
 
       // T times the inverse reduced temperature is always 1000, so the result is 461.526 x 1000 x
       // the summed derivative, in J/kg.
-      return 461.526 * temperature * inverseReducedTemperature * enthalpy;
+      return CommonParameters.GasConstant * temperature * inverseReducedTemperature * enthalpy;
     }
 
     #endregion
@@ -292,7 +292,7 @@ namespace IAPWS_IF97
         ResidualFirstInverseTemperatureDerivative(reducedPressure, inverseReducedTemperature));
 
       // Entropy is R times the reduced enthalpy minus the reduced Gibbs energy, in J/(kg K).
-      return 461.526 * (enthalpy - gibbs);
+      return CommonParameters.GasConstant * (enthalpy - gibbs);
     }
 
     #endregion
@@ -312,7 +312,7 @@ namespace IAPWS_IF97
 
       // u = h - p v in reduced form: the inverse-temperature term minus the pressure term, times R
       // T.
-      return 461.526 * temperature * (tmp2 - tmp1);
+      return CommonParameters.GasConstant * temperature * (tmp2 - tmp1);
     }
 
     #endregion
@@ -327,7 +327,7 @@ namespace IAPWS_IF97
         (IdealSecondInverseTemperatureDerivative(inverseReducedTemperature) +
         ResidualSecondInverseTemperatureDerivative(reducedPressure, inverseReducedTemperature));
 
-      return 461.526 * isobaricHeatCapacity;
+      return CommonParameters.GasConstant * isobaricHeatCapacity;
     }
 
     #endregion
@@ -349,7 +349,7 @@ namespace IAPWS_IF97
         (IdealSecondInverseTemperatureDerivative(inverseReducedTemperature) +
         ResidualSecondInverseTemperatureDerivative(reducedPressure, inverseReducedTemperature));
 
-      return 461.526 * (tmp2 - tmp1);
+      return CommonParameters.GasConstant * (tmp2 - tmp1);
     }
 
     #endregion
@@ -366,7 +366,7 @@ namespace IAPWS_IF97
       // Dividing by the 1 MPa reference turns the reduced pressure derivative back to m3/kg.
       // Example: at 1 MPa and 1000 K the ideal part alone gives 461.526 x 1000 x 1 / 1e6 = 0.4615
       // m3/kg.
-      return 461.526 * temperature * tmp / _pressureReference;
+      return CommonParameters.GasConstant * temperature * tmp / _pressureReference;
     }
 
     #endregion
@@ -389,7 +389,7 @@ namespace IAPWS_IF97
         ResidualSecondInverseTemperatureDerivative(reducedPressure, inverseReducedTemperature));
 
       // A negative radicand gives NaN instead of an exception.
-      return Math.Sqrt(461.526 * temperature * (tmp2 / (tmp3 + tmp4 / tmp5)));
+      return Math.Sqrt(CommonParameters.GasConstant * temperature * (tmp2 / (tmp3 + tmp4 / tmp5)));
     }
 
     #endregion
