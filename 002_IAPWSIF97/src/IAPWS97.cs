@@ -440,9 +440,9 @@ namespace IAPWS_IF97
                 case region.region3:
                     // Region 3 properties are built from density, so the solved specific volume is
                     // inverted here.
-                    double color = 1.0d / Region3.GetSpecificVolumePMassH(pressure, massEnthalpy);
+                    double density = 1.0d / Region3.GetSpecificVolumePMassH(pressure, massEnthalpy);
                     temperature = Region3.GetTemperaturePMassH(pressure, massEnthalpy);
-                    return new FluidProperties(new IPhaseProperties[] { new Region3Properties(color, temperature, 1.0) }, pressure, temperature, double.NaN, double.NaN);
+                    return new FluidProperties(new IPhaseProperties[] { new Region3Properties(density, temperature, 1.0) }, pressure, temperature, double.NaN, double.NaN);
 
                 case region.region4:
                     double satTemperature = Region4.CalculateSaturationTemperature(pressure);
@@ -534,9 +534,9 @@ namespace IAPWS_IF97
                     return new FluidProperties(new IPhaseProperties[] { new Region2Properties(pressure, temperature, 1.0) }, pressure, temperature, double.NaN, double.NaN);
 
                 case region.region3:
-                    double color = 1.0d / Region3.GetSpecificVolumePMassS(pressure, massEntropy);
+                    double density = 1.0d / Region3.GetSpecificVolumePMassS(pressure, massEntropy);
                     temperature = Region3.GetTemperaturePMassS(pressure, massEntropy);
-                    return new FluidProperties(new IPhaseProperties[] { new Region3Properties(color, temperature, 1.0) }, pressure, temperature, double.NaN, double.NaN);
+                    return new FluidProperties(new IPhaseProperties[] { new Region3Properties(density, temperature, 1.0) }, pressure, temperature, double.NaN, double.NaN);
 
                 case region.region4:
                     double satTemperature = Region4.CalculateSaturationTemperature(pressure);

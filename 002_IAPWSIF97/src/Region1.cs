@@ -150,7 +150,7 @@ namespace IAPWS_IF97
 			for (int i = 0; i < Region1Coefficients.Gibbs.Length; i++)
 			{
 				var factor = Region1Coefficients.Gibbs[i];
-				sum += factor.n * factor.J * (7.1 - reducedPressure).Power((int)factor.I) * (inverseReducedTemperature - 1.222).Power(factor.J - 1);
+				sum += factor.n * factor.J * (7.1 - reducedPressure).Power(factor.I) * (inverseReducedTemperature - 1.222).Power(factor.J - 1);
 			}
 
 			return sum;
@@ -182,7 +182,7 @@ namespace IAPWS_IF97
 			for (int i = 0; i < Region1Coefficients.Gibbs.Length; i++)
 			{
 				var factor = Region1Coefficients.Gibbs[i];
-				sum += factor.n * (7.1 - reducedPressure).Power((int)factor.I) * (inverseReducedTemperature - 1.222).Power(factor.J);
+				sum += factor.n * (7.1 - reducedPressure).Power(factor.I) * (inverseReducedTemperature - 1.222).Power(factor.J);
 			}
 
 			return sum;
@@ -200,7 +200,7 @@ namespace IAPWS_IF97
 				var factor = Region1Coefficients.Gibbs[i];
 				sum += factor.n * factor.J
 					   * (factor.J - 1)
-					   * (7.1 - reducedPressure).Power((int)factor.I)
+					   * (7.1 - reducedPressure).Power(factor.I)
 					   * (inverseReducedTemperature - 1.222).Power(factor.J - 2);
 			}
 
@@ -375,20 +375,20 @@ namespace IAPWS_IF97
             // so the base (eta + 1) is 1.2.
             double piIn = pressure * 1.0e-6;
             double inH = massEnthalpy / 2.5e6;
-            double temHpvalue = 0;
+            double temperature = 0;
             int exponenti = 0;
             int exponentJ = 0;
             // The fixed count of 20 must match PMassHCoeffs. A shorter array throws an exception,
             // and a longer one has its extra terms ignored.
             for (int i = 0; i < 20; i++)
             {
-                exponenti = (int)Region1Coefficients.PMassHCoeffs[i].I;
-                exponentJ = (int)Region1Coefficients.PMassHCoeffs[i].J;
-                temHpvalue += Region1Coefficients.PMassHCoeffs[i].n * piIn.Power(exponenti) * (inH + 1.0).Power(exponentJ);
+                exponenti = Region1Coefficients.PMassHCoeffs[i].I;
+                exponentJ = Region1Coefficients.PMassHCoeffs[i].J;
+                temperature += Region1Coefficients.PMassHCoeffs[i].n * piIn.Power(exponenti) * (inH + 1.0).Power(exponentJ);
             }
             // Returns the temperature in K directly. There is no check that the point lies in
             // region 1.
-            return temHpvalue;
+            return temperature;
 		}
 
 		/// <summary>
@@ -399,29 +399,29 @@ namespace IAPWS_IF97
             // sigma = s / 1 kJ/(kg K). For example, s = 1000 J/(kg K) gives sigma = 1, so the base
             // (sigma + 2) is 3.
             double piIn = pressure * 1.0e-6;
-            double inH = massEntropy * 0.001;
-            double temHpvalue = 0;
+            double inS = massEntropy * 0.001;
+            double temperature = 0;
 
             // The fixed count of 20 must match PMassSCoeffs, for the same reason as in the
             // enthalpy loop.
             for (int i = 0; i < 20; i++)
             {
                 var factor = Region1Coefficients.PMassSCoeffs[i];
-                temHpvalue += factor.n * piIn.Power(factor.I) * (inH + 2.0).Power(factor.J);
+                temperature += factor.n * piIn.Power(factor.I) * (inS + 2.0).Power(factor.J);
             }
 
-            return temHpvalue;
+            return temperature;
 		}
 
         internal static double GetThermalExpansionCoefficient(double pressure, double temperature)
         {
-            Double expanSionCofficent = Double.NaN;
+            Double expansionCoefficient = Double.NaN;
 
             var pIn = pressure / Region1._pressureReference;
             var inverseIn = Region1._temperatureReference / temperature;
-            expanSionCofficent = FirstPressureDerivative(pIn, inverseIn) - inverseIn * FirstDerivative(pIn, inverseIn);
-            expanSionCofficent *= CommonParameters.GasConstant / Region1._pressureReference;
-            return expanSionCofficent / GetSpecificVolume(pressure, temperature);
+            expansionCoefficient = FirstPressureDerivative(pIn, inverseIn) - inverseIn * FirstDerivative(pIn, inverseIn);
+            expansionCoefficient *= CommonParameters.GasConstant / Region1._pressureReference;
+            return expansionCoefficient / GetSpecificVolume(pressure, temperature);
         }
     }
 }

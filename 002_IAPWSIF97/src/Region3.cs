@@ -198,7 +198,7 @@ namespace IAPWS_IF97
         /// target, which brackets the root. It returns (lower, upper), and the loop never ends if
         /// pressure never drops below the target.
         /// </summary>
-        private static (double dY, double dW) GetLowerPressureDensity(double upperDensity, double targetPressure, double temperature)
+        private static (double lower, double upper) GetLowerPressureDensity(double upperDensity, double targetPressure, double temperature)
         {
             double upper = upperDensity;
             double step = upperDensity * 0.05;
@@ -218,7 +218,7 @@ namespace IAPWS_IF97
         /// This mirrors the downward search, stepping density up until the pressure exceeds the
         /// target.
         /// </summary>
-        private static (double dY, double dW) GetUpperPressureDensity(double lowerDensity, double targetPressure, double temperature)
+        private static (double lower, double upper) GetUpperPressureDensity(double lowerDensity, double targetPressure, double temperature)
         {
             double lower = lowerDensity;
             double step = lowerDensity * 0.05;
@@ -280,59 +280,59 @@ namespace IAPWS_IF97
             // the end.
             int upperIndex = _densities.Keys.FindFirstIndexGreaterThanOrEqualTo(temperature).Index;
             int lowerIndex = upperIndex - 1;
-            double dW = _densities.Values[lowerIndex].FindFirstItemGreaterThanOrEqualTo(pressure);
-            double dY = _densities.Values[upperIndex].FindFirstItemLowerThanOrEqualTo(pressure);
+            double upperDensity = _densities.Values[lowerIndex].FindFirstItemGreaterThanOrEqualTo(pressure);
+            double lowerDensity = _densities.Values[upperIndex].FindFirstItemLowerThanOrEqualTo(pressure);
             // A zero from the lookup is taken to mean that no table pressure was at or below the
             // target.
-            if (dY == 0)
+            if (lowerDensity == 0)
             {
                 double possibleDensity = _densities.Values[upperIndex].ElementAt(0).Value;
                 double possibleP = GetPressure(possibleDensity, temperature);
                 if (possibleP - pressure < 0) //not possible, so most dense possible
                 {
-                    dY = possibleDensity;
+                    lowerDensity = possibleDensity;
                 }
                 else //is possible
                 {
-                    dW = possibleDensity;
-                    var densities = GetLowerPressureDensity(dW, pressure, temperature);
-                    dY = densities.dY;
-                    dW = densities.dW;
+                    upperDensity = possibleDensity;
+                    var densities = GetLowerPressureDensity(upperDensity, pressure, temperature);
+                    lowerDensity = densities.lower;
+                    upperDensity = densities.upper;
                 }
             }
 
             // Below the critical point the bracket can straddle the two-phase dome. A density
             // ratio above 1.2 signals this, so the bracket is searched again on the side of
             // saturation where the state lies.
-            if (temperature < CommonParameters.CriticalTemperature && pressure < CommonParameters.CriticalPressure && dW / dY > 1.2)
+            if (temperature < CommonParameters.CriticalTemperature && pressure < CommonParameters.CriticalPressure && upperDensity / lowerDensity > 1.2)
             {
                 if (pressure > Region4.CalculateSaturationPressure(temperature))
                 {
-                    var densities = GetLowerPressureDensity(dW, pressure, temperature);
-                    dY = densities.dY;
-                    dW = densities.dW;
+                    var densities = GetLowerPressureDensity(upperDensity, pressure, temperature);
+                    lowerDensity = densities.lower;
+                    upperDensity = densities.upper;
                 }
                 else
                 {
-                    var densities = GetUpperPressureDensity(dY, pressure, temperature);
-                    dY = densities.dY;
-                    dW = densities.dW;
+                    var densities = GetUpperPressureDensity(lowerDensity, pressure, temperature);
+                    lowerDensity = densities.lower;
+                    upperDensity = densities.upper;
                 }
             }
 
-            double dY1 = GetPressure(dY, temperature) - pressure;
-            double delP2 = GetPressure(dW, temperature) - pressure;
+            double lowerDeltaP = GetPressure(lowerDensity, temperature) - pressure;
+            double upperDeltaP = GetPressure(upperDensity, temperature) - pressure;
 
-            // The regula falsi loop below expects dY to have negative pressure error and dW
-            // positive, so the ends are swapped when they are reversed.
-            if (dY1 > 0)
+            // The regula falsi loop below expects lowerDensity to have negative pressure error and
+            // upperDensity positive, so the ends are swapped when they are reversed.
+            if (lowerDeltaP > 0)
             {
-                double temp1 = dW;
-                double temp2 = delP2;
-                dW = dY;
-                delP2 = dY1;
-                dY = temp1;
-                dY1 = temp2;
+                double temp1 = upperDensity;
+                double temp2 = upperDeltaP;
+                upperDensity = lowerDensity;
+                upperDeltaP = lowerDeltaP;
+                lowerDensity = temp1;
+                lowerDeltaP = temp2;
             }
 
             int maxIteration = 100000;
@@ -347,17 +347,17 @@ namespace IAPWS_IF97
             {
                 // False position: the root of the straight line through the two bracket points,
                 // each with its pressure error.
-                densityNext = (dY * delP2 - dW * dY1) / (delP2 - dY1);
+                densityNext = (lowerDensity * upperDeltaP - upperDensity * lowerDeltaP) / (upperDeltaP - lowerDeltaP);
                 newDeltaP = GetPressure(densityNext, temperature) - pressure;
                 if (newDeltaP < 0)
                 {
-                    dY = densityNext;
-                    dY1 = newDeltaP;
+                    lowerDensity = densityNext;
+                    lowerDeltaP = newDeltaP;
                 }
                 else
                 {
-                    dW = densityNext;
-                    delP2 = newDeltaP;
+                    upperDensity = densityNext;
+                    upperDeltaP = newDeltaP;
                 }
 
                 iterationCounter++;

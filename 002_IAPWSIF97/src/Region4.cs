@@ -78,19 +78,19 @@ namespace IAPWS_IF97
         /// <returns></returns>
         public static double CalculateSaturationTemperatureHS(double massEnthalpy, double massEntropy)
         {
-            double N = massEnthalpy / 2800000;
-            double N_ = massEntropy / 9200;
+            double eta = massEnthalpy / 2800000;
+            double sigma = massEntropy / 9200;
 
-            double foo = 0.0;
+            double sum = 0.0;
 
             for (int i = 0; i < 36; i++)
             {
                 RegionCoefficient coefficient = Region4Coefficients.SaturatedTemperatureHSCoefficients[i];
 
-                foo += coefficient.n * DoubleExtensions.Power((N - 0.119), coefficient.I) * DoubleExtensions.Power((N_ - 1.07), coefficient.J);
+                sum += coefficient.n * DoubleExtensions.Power((eta - 0.119), coefficient.I) * DoubleExtensions.Power((sigma - 1.07), coefficient.J);
             }
 
-            return foo * 550;
+            return sum * 550;
         }
 
 

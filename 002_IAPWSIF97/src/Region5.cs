@@ -420,64 +420,63 @@ namespace IAPWS_IF97
       double A = v * B3 + V * A3;
       double B = v * D3 + V * C3;
       double C = v * b3 + V * a3;
-      double T_sat = A * massEnthalpy * massEnthalpy + B * massEnthalpy + C;
-      double err_sat = GetMassEnthalpy(pressure, T_sat) - massEnthalpy;
-      double Te = T_sat;
-      double Te0 = double.NaN;
-      double Te1 = double.NaN;
+      double lowTemperature = A * massEnthalpy * massEnthalpy + B * massEnthalpy + C;
+      double lowError = GetMassEnthalpy(pressure, lowTemperature) - massEnthalpy;
+      double highTemperature = double.NaN;
+      double highError = double.NaN;
       // The step is 0.52 % of the guess, at most 5.5 K; the bracket is widened at most twice, so a
       // bad guess can leave both ends on the same side.
-      double step = Math.Min(T_sat * 0.0052, 5.5);
-      if (err_sat > 0)
+      double step = Math.Min(lowTemperature * 0.0052, 5.5);
+      if (lowError > 0)
       {
-        Te1 = err_sat;
-        Te0 = T_sat;
-        T_sat = Te0 - step;
-        err_sat = GetMassEnthalpy(pressure, T_sat) - massEnthalpy;
-        if (err_sat > 0)
+        highError = lowError;
+        highTemperature = lowTemperature;
+        lowTemperature = highTemperature - step;
+        lowError = GetMassEnthalpy(pressure, lowTemperature) - massEnthalpy;
+        if (lowError > 0)
         {
-          T_sat -= step;
-          err_sat = GetMassEnthalpy(pressure, T_sat) - massEnthalpy;
+          lowTemperature -= step;
+          lowError = GetMassEnthalpy(pressure, lowTemperature) - massEnthalpy;
         }
       }
       else
       {
-        Te0 = T_sat + step;
-        Te1 = GetMassEnthalpy(pressure, Te0) - massEnthalpy;
-        if (Te1 < 0)
+        highTemperature = lowTemperature + step;
+        highError = GetMassEnthalpy(pressure, highTemperature) - massEnthalpy;
+        if (highError < 0)
         {
-          Te0 += step;
-          Te1 = GetMassEnthalpy(pressure, Te0) - massEnthalpy;
+          highTemperature += step;
+          highError = GetMassEnthalpy(pressure, highTemperature) - massEnthalpy;
         }
       }
       // Tolerance is compared with the enthalpy error in J/kg, not a temperature difference.
-      int maxI = 1000;
-      int numI = 0;
+      int maxIterations = 1000;
+      int iterations = 0;
       bool success = true;
-      double Te_new = double.NaN;
+      double newTemperature = double.NaN;
       // Starting at 2 forces at least one pass unless the tolerance is 2 or more.
       double error = 2;
       while (Math.Abs(error) > temperatureTolerance)
       {
         // Secant between the low end (error below zero) and the high end; equal errors divide by
         // zero.
-        Te_new = (T_sat * Te1 - Te0 * err_sat) / (Te1 - err_sat);
-        error = GetMassEnthalpy(pressure, Te_new) - massEnthalpy;
+        newTemperature = (lowTemperature * highError - highTemperature * lowError) / (highError - lowError);
+        error = GetMassEnthalpy(pressure, newTemperature) - massEnthalpy;
         // Keeping the sign split preserves the bracket: negative errors move the low end, all
         // others the high end.
         if (error < 0)
         {
-          T_sat = Te_new;
-          err_sat = error;
+          lowTemperature = newTemperature;
+          lowError = error;
         }
         else
         {
-          Te0 = Te_new;
-          Te1 = error;
+          highTemperature = newTemperature;
+          highError = error;
         }
 
-        numI++;
-        if (numI > maxI)
+        iterations++;
+        if (iterations > maxIterations)
         {
           success = false;
           break;
@@ -485,7 +484,7 @@ namespace IAPWS_IF97
       }
 
       if (success)
-        return Te_new;
+        return newTemperature;
 
       return double.NaN;
     }
@@ -553,8 +552,8 @@ namespace IAPWS_IF97
         }
       }
 
-      // 0x3e8 is 1000, the same limit as the enthalpy solver.
-      int maxIterations = 0x3e8;
+      // The same limit of 1000 passes as the enthalpy solver.
+      int maxIterations = 1000;
       int iterations = 0;
       bool success = true;
       double newTemperature = double.NaN;

@@ -93,34 +93,34 @@ namespace IAPWS_IF97
 
         private static double ZetaRhoTr(double reducedDensity)
         {
-            double[] ZEZEFCS = null;
+            double[] coefficients = null;
             // The bounds select one of five fitted coefficient sets by reduced density. For
             // example, 0.5 falls in the second band.
             if (reducedDensity <= 0.310559006)
             {
-                ZEZEFCS = ThermalConductivityCoefficients.zetaCoefficients[0];
+                coefficients = ThermalConductivityCoefficients.zetaCoefficients[0];
             }
             else if (reducedDensity <= 0.776397516)
             {
-                ZEZEFCS = ThermalConductivityCoefficients.zetaCoefficients[1];
+                coefficients = ThermalConductivityCoefficients.zetaCoefficients[1];
             }
             else if (reducedDensity <= 1.242236025)
             {
-                ZEZEFCS = ThermalConductivityCoefficients.zetaCoefficients[2];
+                coefficients = ThermalConductivityCoefficients.zetaCoefficients[2];
             }
             else if (reducedDensity <= 1.863354037)
             {
-                ZEZEFCS = ThermalConductivityCoefficients.zetaCoefficients[3];
+                coefficients = ThermalConductivityCoefficients.zetaCoefficients[3];
             }
             else
             {
-                ZEZEFCS = ThermalConductivityCoefficients.zetaCoefficients[4];
+                coefficients = ThermalConductivityCoefficients.zetaCoefficients[4];
             }
 
             double sum = 0;
             for (int i = 0; i <= 5; i++)
             {
-                sum += ZEZEFCS[i] * DoubleExtensions.Power(reducedDensity, i);
+                sum += coefficients[i] * DoubleExtensions.Power(reducedDensity, i);
             }
 
             // This returns the reciprocal of a fifth-degree polynomial in reduced density.
