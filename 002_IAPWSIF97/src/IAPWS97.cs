@@ -391,8 +391,7 @@ namespace IAPWS_IF97
                 // exp(sum).
                 sum += c.n * (1.0 / s1 - 0.513).Power(c.I) * (s2 - 0.524).Power(c.J);
             }
-            double pLn = Math.Exp(sum);
-            return pLn * 2800000.0;
+            return Math.Exp(sum) * 2800000.0;
         }
 
         public static double GetH2c3bVapour(double massEntropy)

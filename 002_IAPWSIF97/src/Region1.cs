@@ -247,17 +247,13 @@ namespace IAPWS_IF97
 
 		internal static Double GetMassEnthalpy(Double pressure, Double temperature)
 		{
-			Double mass_enthalpy = Double.NaN;
-
 			var pIn = pressure / _pressureReference;
 			var oneOverTIn = _temperatureReference / temperature;
 
 			// h = R * T * tau * gamma_tau.
 			var tau_gammaTau = oneOverTIn * FirstInverseTemperatureDerivative(pIn, oneOverTIn);
 
-			mass_enthalpy = CommonParameters.GasConstant * temperature * tau_gammaTau;
-
-			return mass_enthalpy;
+			return CommonParameters.GasConstant * temperature * tau_gammaTau;
 		}
 
 		internal static Double GetMassEntropy(Double pressure, Double temperature)

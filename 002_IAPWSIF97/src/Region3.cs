@@ -703,8 +703,7 @@ namespace IAPWS_IF97
             double rho = density / CommonParameters.CriticalDensity;
             double tStar = CommonParameters.CriticalTemperature / temperature;
             // p = rho·R·T·delta·dphi/ddelta, which gives the result in Pa.
-            double PRATIO3 = density * CommonParameters.GasConstant * temperature * rho * FirstDensityDerivative(rho, tStar);
-            return PRATIO3;
+            return density * CommonParameters.GasConstant * temperature * rho * FirstDensityDerivative(rho, tStar);
         }
 
         public static double GetPressureHMassS(double massEnthalpy, double massEntropy)
