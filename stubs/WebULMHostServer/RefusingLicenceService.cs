@@ -10,7 +10,7 @@ using WebULMConfig.WebULMHost;
 namespace WebULMHostServer
 {
     /// <summary>
-    /// The operations of the client's contract (WebULMHost.2.cs) that the pages call, under the
+    /// The operations of the client's contract (WebULMHost.Contract.cs) that the pages call, under the
     /// same contract name, namespace, actions and parameter names, so their messages match.
     /// Orders are sent as nil, so they are declared here as object.
     /// </summary>

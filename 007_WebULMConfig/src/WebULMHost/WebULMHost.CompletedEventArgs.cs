@@ -1,6 +1,7 @@
 // The completed-event arguments of the WebULMHostClient operations that no other piece of this
-// folder holds, in the form of those in WebULMHost.cs: each reads the results array that the
-// operation's OnEnd method builds, out values first and the return value last.
+// folder holds, in the form of those in WebULMHost.RegistrationAndActivation.cs: each reads the
+// results array that the operation's OnEnd method builds, out values first and the return value
+// last.
 namespace WebULMConfig.WebULMHost {
         
     [System.Diagnostics.DebuggerStepThroughAttribute()]

@@ -1,4 +1,4 @@
-// Data contracts that the service contract in WebULMHost.2.cs, the client and the pages use, in
+// Data contracts that the service contract in WebULMHost.Contract.cs, the client and the pages use, in
 // the form the other generated types of this folder take. Each holds the members that the client
 // and the pages read; the licence service may send more, which ExtensionData keeps.
 namespace WebULMConfig.WebULMHost {

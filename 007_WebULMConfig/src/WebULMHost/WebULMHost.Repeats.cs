@@ -1,6 +1,6 @@
-// Repeats moved out of WebULMHost.cs: an older form of the service contract (Actions
-// http://tempuri.org/IWebULMHost/...) and enums that WebULMHost.2.cs, Reference.cs,
-// Reference.2.cs and WebULMHost.3.cs hold in their fuller form. Left out of the build
+// Repeats: an older form of the service contract (Actions http://tempuri.org/IWebULMHost/...)
+// and enums that WebULMHost.Contract.cs, WebULMHost.Enums.A-D.cs, WebULMHost.Enums.D-Q.cs and
+// WebULMHost.Enums.Q-W.cs hold in their fuller form. Left out of the build
 // (Compile Remove in WebULMConfig.csproj).
 namespace WebULMConfig.WebULMHost {
     using System.Runtime.Serialization;
