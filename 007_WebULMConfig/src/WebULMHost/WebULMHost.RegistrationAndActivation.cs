@@ -675,9 +675,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryOrdersUserCompleted(object state) {
-            if ((this.fj != null)) {
+            if ((this.queryOrdersUserCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.fj(this, new QueryOrdersUserCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryOrdersUserCompleted(this, new QueryOrdersUserCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -738,9 +738,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRegisterUsersForOrderKeyCompleted(object state) {
-            if ((this.fk != null)) {
+            if ((this.registerUsersForOrderKeyCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.fk(this, new RegisterUsersForOrderKeyCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.registerUsersForOrderKeyCompleted(this, new RegisterUsersForOrderKeyCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -795,9 +795,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRegisterUserForClientKeyCompleted(object state) {
-            if ((this.fl != null)) {
+            if ((this.registerUserForClientKeyCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.fl(this, new RegisterUserForClientKeyCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.registerUserForClientKeyCompleted(this, new RegisterUserForClientKeyCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -852,9 +852,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRegisterUserForClientKeyOnBehalfOfCustomerCompleted(object state) {
-            if ((this.fm != null)) {
+            if ((this.registerUserForClientKeyOnBehalfOfCustomerCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.fm(this, new RegisterUserForClientKeyOnBehalfOfCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.registerUserForClientKeyOnBehalfOfCustomerCompleted(this, new RegisterUserForClientKeyOnBehalfOfCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -917,9 +917,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnActivateLicenseCompleted(object state) {
-            if ((this.fn != null)) {
+            if ((this.activateLicenseCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.fn(this, new ActivateLicenseCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.activateLicenseCompleted(this, new ActivateLicenseCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -979,9 +979,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnActivateLicense2Completed(object state) {
-            if ((this.fo != null)) {
+            if ((this.activateLicense2Completed != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.fo(this, new ActivateLicense2CompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.activateLicense2Completed(this, new ActivateLicense2CompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1044,9 +1044,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnActivateLicenseOnBehalfOfCustomerCompleted(object state) {
-            if ((this.fp != null)) {
+            if ((this.activateLicenseOnBehalfOfCustomerCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.fp(this, new ActivateLicenseOnBehalfOfCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.activateLicenseOnBehalfOfCustomerCompleted(this, new ActivateLicenseOnBehalfOfCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -1108,9 +1108,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnDeactivateLicenseCompleted(object state) {
-            if ((this.fq != null)) {
+            if ((this.deactivateLicenseCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.fq(this, new DeactivateLicenseCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.deactivateLicenseCompleted(this, new DeactivateLicenseCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -1,7 +1,7 @@
 // The WebULMHostClient members that no other piece of this folder holds: the contract members
 // the client must implement, the asynchronous form of ResetUserPassword that the LogIn page calls,
-// the backing fields of the events whose add and remove accessors the other pieces write, and the
-// events whose On...Completed methods the other pieces raise.
+// and the events whose On...Completed methods the other pieces raise. The backing fields of the
+// events whose add and remove accessors the other pieces write are in WebULMHostClient.Fields.cs.
 namespace WebULMConfig.WebULMHost {
     
     public partial class WebULMHostClient : System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>, WebULMConfig.WebULMHost.WebULMHost {
@@ -312,134 +312,6 @@ namespace WebULMConfig.WebULMHost {
             base.InvokeAsync(this.onBeginResetUserPasswordDelegate, new object[] {
                         emailAddress}, this.onEndResetUserPasswordDelegate, this.onResetUserPasswordCompletedDelegate, userState);
         }
-        
-        private System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs> an;
-        
-        private System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> ao;
-        
-        private System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> ap;
-        
-        private System.EventHandler<DownloadAvailableCompletedEventArgs> aq;
-        
-        private System.EventHandler<ConcatenateLicensesCompletedEventArgs> ar;
-        
-        private System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> at;
-        
-        private System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> au;
-        
-        private System.EventHandler<QueryChildOrderInfosCompletedEventArgs> av;
-        
-        private System.EventHandler<ActivateChildOrderCompletedEventArgs> aw;
-        
-        private System.EventHandler<EnableChildOrderCompletedEventArgs> ax;
-        
-        private System.EventHandler<DeactivateChildOrderCompletedEventArgs> ay;
-        
-        private System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> az;
-        
-        private System.EventHandler<UpdateOrderInfoCompletedEventArgs> ba;
-        
-        private System.EventHandler<GetMailRoutingInfosCompletedEventArgs> bb;
-        
-        private System.EventHandler<GetCountriesListCompletedEventArgs> bc;
-        
-        private System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> bd;
-        
-        private System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> be;
-        
-        private System.EventHandler<AddDownloadEventCompletedEventArgs> bf;
-        
-        private System.EventHandler<QueryDownloadEventsCompletedEventArgs> bg;
-        
-        private System.EventHandler<GetPluginAppInfosCompletedEventArgs> bh;
-        
-        private System.EventHandler<CheckComponentVersionCompletedEventArgs> bi;
-        
-        private System.EventHandler<GetHIPCompletedEventArgs> bj;
-        
-        private System.EventHandler<QueryProductUpgradesForUpgradableProductCompletedEventArgs> dd;
-        
-        private System.EventHandler<QueryProductUpgradesCompletedEventArgs> de;
-        
-        private System.EventHandler<QueryApprovableProductsCompletedEventArgs> df;
-        
-        private System.EventHandler<AddLicenseTemplateCompletedEventArgs> dg;
-        
-        private System.EventHandler<RemoveLicenseTemplateCompletedEventArgs> dh;
-        
-        private System.EventHandler<QueryLicenseTemplatesForProductLineCompletedEventArgs> di;
-        
-        private System.EventHandler<AddEmployeeCanGenerateProductLineCompletedEventArgs> dj;
-        
-        private System.EventHandler<RemoveEmployeeCanGenerateProductLineCompletedEventArgs> dk;
-        
-        private System.EventHandler<QueryEmployeesCanGenerateProductLineCompletedEventArgs> dl;
-        
-        private System.EventHandler<QueryProductLinesThatCanBeGeneratedByEmployeeCompletedEventArgs> dm;
-        
-        private System.EventHandler<AddEmployeeCanApproveProductLineCompletedEventArgs> dn;
-        
-        private System.EventHandler<RemoveEmployeeCanApproveProductLineCompletedEventArgs> dp;
-        
-        private System.EventHandler<QueryEmployeesCanApproveProductLineCompletedEventArgs> dq;
-        
-        private System.EventHandler<QueryProductLinesThatCanBeApprovedByEmployeeCompletedEventArgs> dr;
-        
-        private System.EventHandler<SendOrderConfirmationCompletedEventArgs> ds;
-        
-        private System.EventHandler<ApprovePendingLicenseRequestCompletedEventArgs> dt;
-        
-        private System.EventHandler<ApprovePendingLicenseRequestForCustomerCompletedEventArgs> du;
-        
-        private System.EventHandler<DownloadOutboxCompletedEventArgs> dv;
-        
-        private System.EventHandler<AddEmployeeCompletedEventArgs> dw;
-        
-        private System.EventHandler<UpdateEmployeeInfoCompletedEventArgs> dx;
-        
-        private System.EventHandler<UpdateUserInfoOnBehalfCompletedEventArgs> ev;
-        
-        private System.EventHandler<AddCustomerCompletedEventArgs> ew;
-        
-        private System.EventHandler<UpdateCustomerInfoCompletedEventArgs> ex;
-        
-        private System.EventHandler<AddOrderCompletedEventArgs> ey;
-        
-        private System.EventHandler<RenewOrderCompletedEventArgs> ez;
-        
-        private System.EventHandler<RenewOrderExCompletedEventArgs> fa;
-        
-        private System.EventHandler<QueryCustomerOrdersCompletedEventArgs> fb;
-        
-        private System.EventHandler<QueryUserPersonalOrdersCompletedEventArgs> fc;
-        
-        private System.EventHandler<QueryUserPendingProductRequestsCompletedEventArgs> fd;
-        
-        private System.EventHandler<AddPendingLicenseRequestCompletedEventArgs> fe;
-        
-        private System.EventHandler<UpdatePendingLicenseRequestCompletedEventArgs> ff;
-        
-        private System.EventHandler<QueryOrdersCompletedEventArgs> fg;
-        
-        private System.EventHandler<QueryOrdersFullDetailsCompletedEventArgs> fh;
-        
-        private System.EventHandler<QueryOrdersForUserCompletedEventArgs> fi;
-        
-        private System.EventHandler<QueryOrdersUserCompletedEventArgs> fj;
-        
-        private System.EventHandler<RegisterUsersForOrderKeyCompletedEventArgs> fk;
-        
-        private System.EventHandler<RegisterUserForClientKeyCompletedEventArgs> fl;
-        
-        private System.EventHandler<RegisterUserForClientKeyOnBehalfOfCustomerCompletedEventArgs> fm;
-        
-        private System.EventHandler<ActivateLicenseCompletedEventArgs> fn;
-        
-        private System.EventHandler<ActivateLicense2CompletedEventArgs> fo;
-        
-        private System.EventHandler<ActivateLicenseOnBehalfOfCustomerCompletedEventArgs> fp;
-        
-        private System.EventHandler<DeactivateLicenseCompletedEventArgs> fq;
         
         public event System.EventHandler<ResetUserPasswordCompletedEventArgs> ResetUserPasswordCompleted;
         

@@ -33,12 +33,12 @@ namespace WebULMConfig.WebULMHost {
         private void OnQueryChildOrderInfosCompleted(object state) {
             // With no handler attached, the results of the call are dropped without notice,
             // including any error.
-            if ((this.av != null)) {
+            if ((this.queryChildOrderInfosCompleted != null)) {
                 // The state object posted by ClientBase.InvokeAsync is always an
                 // InvokeAsyncCompletedEventArgs. It carries Results, Error, Cancelled and
                 // UserState, and they are copied into the typed event arguments below.
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.av(this, new QueryChildOrderInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryChildOrderInfosCompleted(this, new QueryChildOrderInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -132,9 +132,9 @@ namespace WebULMConfig.WebULMHost {
         /// reading any result.
         /// </summary>
         private void OnActivateChildOrderCompleted(object state) {
-            if ((this.aw != null)) {
+            if ((this.activateChildOrderCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.aw(this, new ActivateChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.activateChildOrderCompleted(this, new ActivateChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -219,9 +219,9 @@ namespace WebULMConfig.WebULMHost {
         /// discarded.
         /// </summary>
         private void OnEnableChildOrderCompleted(object state) {
-            if ((this.ax != null)) {
+            if ((this.enableChildOrderCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ax(this, new EnableChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.enableChildOrderCompleted(this, new EnableChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -302,9 +302,9 @@ namespace WebULMConfig.WebULMHost {
         /// thrown.
         /// </summary>
         private void OnDeactivateChildOrderCompleted(object state) {
-            if ((this.ay != null)) {
+            if ((this.deactivateChildOrderCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ay(this, new DeactivateChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.deactivateChildOrderCompleted(this, new DeactivateChildOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -389,9 +389,9 @@ namespace WebULMConfig.WebULMHost {
         /// event arguments until the handler reads them.
         /// </summary>
         private void OnDownloadOrderAttachmentCompleted(object state) {
-            if ((this.az != null)) {
+            if ((this.downloadOrderAttachmentCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.az(this, new DownloadOrderAttachmentCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.downloadOrderAttachmentCompleted(this, new DownloadOrderAttachmentCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -465,9 +465,9 @@ namespace WebULMConfig.WebULMHost {
         /// Raised on the captured synchronization context when UpdateOrderInfo finishes.
         /// </summary>
         private void OnUpdateOrderInfoCompleted(object state) {
-            if ((this.ba != null)) {
+            if ((this.updateOrderInfoCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ba(this, new UpdateOrderInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.updateOrderInfoCompleted(this, new UpdateOrderInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -541,9 +541,9 @@ namespace WebULMConfig.WebULMHost {
         /// Raised on the captured synchronization context.
         /// </summary>
         private void OnGetMailRoutingInfosCompleted(object state) {
-            if ((this.bb != null)) {
+            if ((this.getMailRoutingInfosCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.bb(this, new GetMailRoutingInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.getMailRoutingInfosCompleted(this, new GetMailRoutingInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -610,9 +610,9 @@ namespace WebULMConfig.WebULMHost {
         /// Raised on the captured synchronization context.
         /// </summary>
         private void OnGetCountriesListCompleted(object state) {
-            if ((this.bc != null)) {
+            if ((this.getCountriesListCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.bc(this, new GetCountriesListCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.getCountriesListCompleted(this, new GetCountriesListCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -683,9 +683,9 @@ namespace WebULMConfig.WebULMHost {
         /// the event arguments.
         /// </summary>
         private void OnGetDiagnosticLogContentsCompleted(object state) {
-            if ((this.bd != null)) {
+            if ((this.getDiagnosticLogContentsCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.bd(this, new GetDiagnosticLogContentsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.getDiagnosticLogContentsCompleted(this, new GetDiagnosticLogContentsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

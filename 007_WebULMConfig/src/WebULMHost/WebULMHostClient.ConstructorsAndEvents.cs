@@ -56,7 +56,7 @@ namespace WebULMConfig.WebULMHost {
             add {
                 // Snapshot of the current invocation list. It may already be stale by the next
                 // line, which is why the loop below exists.
-                System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs> handler = this.an;
+                System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs> handler = this.denyPendingLicenseRequestCompleted;
                 System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs> handler2;
                 do
                 {
@@ -69,7 +69,7 @@ namespace WebULMConfig.WebULMHost {
                     // taken above, and it returns whatever was stored. Any other value means
                     // another thread added or removed a handler in between. The new list was then
                     // built from stale data and is dropped rather than written.
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs>>(ref this.an, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs>>(ref this.denyPendingLicenseRequestCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -79,7 +79,7 @@ namespace WebULMConfig.WebULMHost {
             remove {
                 // Fresh snapshot for the first attempt. Each retry reuses the value returned by
                 // the failed exchange instead of reading again.
-                System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs> handler = this.an;
+                System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs> handler = this.denyPendingLicenseRequestCompleted;
                 System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs> handler2;
                 do
                 {
@@ -92,7 +92,7 @@ namespace WebULMConfig.WebULMHost {
                     // Example: two threads read a list holding handler A. One writes A+B, then the
                     // other tries to write A minus A. Its exchange sees A+B instead of A, so it
                     // loops and removes A from A+B, leaving B. Without the check, B would be lost.
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs>>(ref this.an, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DenyPendingLicenseRequestCompletedEventArgs>>(ref this.denyPendingLicenseRequestCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -107,7 +107,7 @@ namespace WebULMConfig.WebULMHost {
             add {
                 // Each event keeps its own stored delegate. Pointing two events at one field would
                 // make one completion run the other's handlers.
-                System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> handler = this.ao;
+                System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> handler = this.queryPendingLicenseRequestsForApprovalCompleted;
                 System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> handler2;
                 do
                 {
@@ -118,20 +118,20 @@ namespace WebULMConfig.WebULMHost {
                     System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> handler3 = (System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs>)System.Delegate.Combine(handler2, value);
                     // The generic overload keeps the exchange typed to this event's handler type,
                     // so no cast is needed on the returned value.
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs>>(ref this.ao, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs>>(ref this.queryPendingLicenseRequestsForApprovalCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             // Unsubscribing here has no effect on a call whose completion is already being
             // dispatched with an older list. A handler may still run once after removal.
             remove {
-                System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> handler = this.ao;
+                System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> handler = this.queryPendingLicenseRequestsForApprovalCompleted;
                 System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs> handler3 = (System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs>>(ref this.ao, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryPendingLicenseRequestsForApprovalCompletedEventArgs>>(ref this.queryPendingLicenseRequestsForApprovalCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -144,7 +144,7 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> UserCanDownloadForOrderCompleted
         {
             add {
-                System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> handler = this.ap;
+                System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> handler = this.userCanDownloadForOrderCompleted;
                 System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> handler2;
                 do
                 {
@@ -152,18 +152,18 @@ namespace WebULMConfig.WebULMHost {
                     // The cast is needed because Delegate.Combine returns the base Delegate type.
                     // It cannot fail, because both operands share this handler type.
                     System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> handler3 = (System.EventHandler<UserCanDownloadForOrderCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<UserCanDownloadForOrderCompletedEventArgs>>(ref this.ap, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<UserCanDownloadForOrderCompletedEventArgs>>(ref this.userCanDownloadForOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> handler = this.ap;
+                System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> handler = this.userCanDownloadForOrderCompleted;
                 System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<UserCanDownloadForOrderCompletedEventArgs> handler3 = (System.EventHandler<UserCanDownloadForOrderCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<UserCanDownloadForOrderCompletedEventArgs>>(ref this.ap, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<UserCanDownloadForOrderCompletedEventArgs>>(ref this.userCanDownloadForOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -175,7 +175,7 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<DownloadAvailableCompletedEventArgs> DownloadAvailableCompleted
         {
             add {
-                System.EventHandler<DownloadAvailableCompletedEventArgs> handler = this.aq;
+                System.EventHandler<DownloadAvailableCompletedEventArgs> handler = this.downloadAvailableCompleted;
                 System.EventHandler<DownloadAvailableCompletedEventArgs> handler2;
                 do
                 {
@@ -183,18 +183,18 @@ namespace WebULMConfig.WebULMHost {
                     // Building a new list each time keeps enumeration during invocation free of
                     // locking. The cost is one allocation per subscription change.
                     System.EventHandler<DownloadAvailableCompletedEventArgs> handler3 = (System.EventHandler<DownloadAvailableCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DownloadAvailableCompletedEventArgs>>(ref this.aq, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DownloadAvailableCompletedEventArgs>>(ref this.downloadAvailableCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<DownloadAvailableCompletedEventArgs> handler = this.aq;
+                System.EventHandler<DownloadAvailableCompletedEventArgs> handler = this.downloadAvailableCompleted;
                 System.EventHandler<DownloadAvailableCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<DownloadAvailableCompletedEventArgs> handler3 = (System.EventHandler<DownloadAvailableCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DownloadAvailableCompletedEventArgs>>(ref this.aq, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DownloadAvailableCompletedEventArgs>>(ref this.downloadAvailableCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -206,7 +206,7 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<ConcatenateLicensesCompletedEventArgs> ConcatenateLicensesCompleted
         {
             add {
-                System.EventHandler<ConcatenateLicensesCompletedEventArgs> handler = this.ar;
+                System.EventHandler<ConcatenateLicensesCompletedEventArgs> handler = this.concatenateLicensesCompleted;
                 System.EventHandler<ConcatenateLicensesCompletedEventArgs> handler2;
                 do
                 {
@@ -215,18 +215,18 @@ namespace WebULMConfig.WebULMHost {
                     // current data.
                     handler2 = handler;
                     System.EventHandler<ConcatenateLicensesCompletedEventArgs> handler3 = (System.EventHandler<ConcatenateLicensesCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<ConcatenateLicensesCompletedEventArgs>>(ref this.ar, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<ConcatenateLicensesCompletedEventArgs>>(ref this.concatenateLicensesCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<ConcatenateLicensesCompletedEventArgs> handler = this.ar;
+                System.EventHandler<ConcatenateLicensesCompletedEventArgs> handler = this.concatenateLicensesCompleted;
                 System.EventHandler<ConcatenateLicensesCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<ConcatenateLicensesCompletedEventArgs> handler3 = (System.EventHandler<ConcatenateLicensesCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<ConcatenateLicensesCompletedEventArgs>>(ref this.ar, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<ConcatenateLicensesCompletedEventArgs>>(ref this.concatenateLicensesCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -238,24 +238,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> AddOrUpdateOrderAttachmentCompleted
         {
             add {
-                System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> handler = this.at;
+                System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> handler = this.addOrUpdateOrderAttachmentCompleted;
                 System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> handler3 = (System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs>>(ref this.at, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs>>(ref this.addOrUpdateOrderAttachmentCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> handler = this.at;
+                System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> handler = this.addOrUpdateOrderAttachmentCompleted;
                 System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs> handler3 = (System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs>>(ref this.at, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<AddOrUpdateOrderAttachmentCompletedEventArgs>>(ref this.addOrUpdateOrderAttachmentCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -267,24 +267,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> QueryAttachmentsForOrderCompleted
         {
             add {
-                System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> handler = this.au;
+                System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> handler = this.queryAttachmentsForOrderCompleted;
                 System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> handler3 = (System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs>>(ref this.au, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs>>(ref this.queryAttachmentsForOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> handler = this.au;
+                System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> handler = this.queryAttachmentsForOrderCompleted;
                 System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs> handler3 = (System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs>>(ref this.au, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryAttachmentsForOrderCompletedEventArgs>>(ref this.queryAttachmentsForOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -296,24 +296,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<QueryChildOrderInfosCompletedEventArgs> QueryChildOrderInfosCompleted
         {
             add {
-                System.EventHandler<QueryChildOrderInfosCompletedEventArgs> handler = this.av;
+                System.EventHandler<QueryChildOrderInfosCompletedEventArgs> handler = this.queryChildOrderInfosCompleted;
                 System.EventHandler<QueryChildOrderInfosCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<QueryChildOrderInfosCompletedEventArgs> handler3 = (System.EventHandler<QueryChildOrderInfosCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryChildOrderInfosCompletedEventArgs>>(ref this.av, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryChildOrderInfosCompletedEventArgs>>(ref this.queryChildOrderInfosCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<QueryChildOrderInfosCompletedEventArgs> handler = this.av;
+                System.EventHandler<QueryChildOrderInfosCompletedEventArgs> handler = this.queryChildOrderInfosCompleted;
                 System.EventHandler<QueryChildOrderInfosCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<QueryChildOrderInfosCompletedEventArgs> handler3 = (System.EventHandler<QueryChildOrderInfosCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryChildOrderInfosCompletedEventArgs>>(ref this.av, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryChildOrderInfosCompletedEventArgs>>(ref this.queryChildOrderInfosCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -325,24 +325,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<ActivateChildOrderCompletedEventArgs> ActivateChildOrderCompleted
         {
             add {
-                System.EventHandler<ActivateChildOrderCompletedEventArgs> handler = this.aw;
+                System.EventHandler<ActivateChildOrderCompletedEventArgs> handler = this.activateChildOrderCompleted;
                 System.EventHandler<ActivateChildOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<ActivateChildOrderCompletedEventArgs> handler3 = (System.EventHandler<ActivateChildOrderCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<ActivateChildOrderCompletedEventArgs>>(ref this.aw, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<ActivateChildOrderCompletedEventArgs>>(ref this.activateChildOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<ActivateChildOrderCompletedEventArgs> handler = this.aw;
+                System.EventHandler<ActivateChildOrderCompletedEventArgs> handler = this.activateChildOrderCompleted;
                 System.EventHandler<ActivateChildOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<ActivateChildOrderCompletedEventArgs> handler3 = (System.EventHandler<ActivateChildOrderCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<ActivateChildOrderCompletedEventArgs>>(ref this.aw, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<ActivateChildOrderCompletedEventArgs>>(ref this.activateChildOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -354,24 +354,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<EnableChildOrderCompletedEventArgs> EnableChildOrderCompleted
         {
             add {
-                System.EventHandler<EnableChildOrderCompletedEventArgs> handler = this.ax;
+                System.EventHandler<EnableChildOrderCompletedEventArgs> handler = this.enableChildOrderCompleted;
                 System.EventHandler<EnableChildOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<EnableChildOrderCompletedEventArgs> handler3 = (System.EventHandler<EnableChildOrderCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<EnableChildOrderCompletedEventArgs>>(ref this.ax, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<EnableChildOrderCompletedEventArgs>>(ref this.enableChildOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<EnableChildOrderCompletedEventArgs> handler = this.ax;
+                System.EventHandler<EnableChildOrderCompletedEventArgs> handler = this.enableChildOrderCompleted;
                 System.EventHandler<EnableChildOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<EnableChildOrderCompletedEventArgs> handler3 = (System.EventHandler<EnableChildOrderCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<EnableChildOrderCompletedEventArgs>>(ref this.ax, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<EnableChildOrderCompletedEventArgs>>(ref this.enableChildOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -383,24 +383,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<DeactivateChildOrderCompletedEventArgs> DeactivateChildOrderCompleted
         {
             add {
-                System.EventHandler<DeactivateChildOrderCompletedEventArgs> handler = this.ay;
+                System.EventHandler<DeactivateChildOrderCompletedEventArgs> handler = this.deactivateChildOrderCompleted;
                 System.EventHandler<DeactivateChildOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<DeactivateChildOrderCompletedEventArgs> handler3 = (System.EventHandler<DeactivateChildOrderCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DeactivateChildOrderCompletedEventArgs>>(ref this.ay, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DeactivateChildOrderCompletedEventArgs>>(ref this.deactivateChildOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<DeactivateChildOrderCompletedEventArgs> handler = this.ay;
+                System.EventHandler<DeactivateChildOrderCompletedEventArgs> handler = this.deactivateChildOrderCompleted;
                 System.EventHandler<DeactivateChildOrderCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<DeactivateChildOrderCompletedEventArgs> handler3 = (System.EventHandler<DeactivateChildOrderCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DeactivateChildOrderCompletedEventArgs>>(ref this.ay, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DeactivateChildOrderCompletedEventArgs>>(ref this.deactivateChildOrderCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -412,24 +412,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> DownloadOrderAttachmentCompleted
         {
             add {
-                System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> handler = this.az;
+                System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> handler = this.downloadOrderAttachmentCompleted;
                 System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> handler3 = (System.EventHandler<DownloadOrderAttachmentCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DownloadOrderAttachmentCompletedEventArgs>>(ref this.az, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DownloadOrderAttachmentCompletedEventArgs>>(ref this.downloadOrderAttachmentCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> handler = this.az;
+                System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> handler = this.downloadOrderAttachmentCompleted;
                 System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<DownloadOrderAttachmentCompletedEventArgs> handler3 = (System.EventHandler<DownloadOrderAttachmentCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DownloadOrderAttachmentCompletedEventArgs>>(ref this.az, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<DownloadOrderAttachmentCompletedEventArgs>>(ref this.downloadOrderAttachmentCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -441,24 +441,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<UpdateOrderInfoCompletedEventArgs> UpdateOrderInfoCompleted
         {
             add {
-                System.EventHandler<UpdateOrderInfoCompletedEventArgs> handler = this.ba;
+                System.EventHandler<UpdateOrderInfoCompletedEventArgs> handler = this.updateOrderInfoCompleted;
                 System.EventHandler<UpdateOrderInfoCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<UpdateOrderInfoCompletedEventArgs> handler3 = (System.EventHandler<UpdateOrderInfoCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<UpdateOrderInfoCompletedEventArgs>>(ref this.ba, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<UpdateOrderInfoCompletedEventArgs>>(ref this.updateOrderInfoCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<UpdateOrderInfoCompletedEventArgs> handler = this.ba;
+                System.EventHandler<UpdateOrderInfoCompletedEventArgs> handler = this.updateOrderInfoCompleted;
                 System.EventHandler<UpdateOrderInfoCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<UpdateOrderInfoCompletedEventArgs> handler3 = (System.EventHandler<UpdateOrderInfoCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<UpdateOrderInfoCompletedEventArgs>>(ref this.ba, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<UpdateOrderInfoCompletedEventArgs>>(ref this.updateOrderInfoCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -470,24 +470,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<GetMailRoutingInfosCompletedEventArgs> GetMailRoutingInfosCompleted
         {
             add {
-                System.EventHandler<GetMailRoutingInfosCompletedEventArgs> handler = this.bb;
+                System.EventHandler<GetMailRoutingInfosCompletedEventArgs> handler = this.getMailRoutingInfosCompleted;
                 System.EventHandler<GetMailRoutingInfosCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetMailRoutingInfosCompletedEventArgs> handler3 = (System.EventHandler<GetMailRoutingInfosCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetMailRoutingInfosCompletedEventArgs>>(ref this.bb, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetMailRoutingInfosCompletedEventArgs>>(ref this.getMailRoutingInfosCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<GetMailRoutingInfosCompletedEventArgs> handler = this.bb;
+                System.EventHandler<GetMailRoutingInfosCompletedEventArgs> handler = this.getMailRoutingInfosCompleted;
                 System.EventHandler<GetMailRoutingInfosCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetMailRoutingInfosCompletedEventArgs> handler3 = (System.EventHandler<GetMailRoutingInfosCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetMailRoutingInfosCompletedEventArgs>>(ref this.bb, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetMailRoutingInfosCompletedEventArgs>>(ref this.getMailRoutingInfosCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -499,24 +499,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<GetCountriesListCompletedEventArgs> GetCountriesListCompleted
         {
             add {
-                System.EventHandler<GetCountriesListCompletedEventArgs> handler = this.bc;
+                System.EventHandler<GetCountriesListCompletedEventArgs> handler = this.getCountriesListCompleted;
                 System.EventHandler<GetCountriesListCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetCountriesListCompletedEventArgs> handler3 = (System.EventHandler<GetCountriesListCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetCountriesListCompletedEventArgs>>(ref this.bc, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetCountriesListCompletedEventArgs>>(ref this.getCountriesListCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<GetCountriesListCompletedEventArgs> handler = this.bc;
+                System.EventHandler<GetCountriesListCompletedEventArgs> handler = this.getCountriesListCompleted;
                 System.EventHandler<GetCountriesListCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetCountriesListCompletedEventArgs> handler3 = (System.EventHandler<GetCountriesListCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetCountriesListCompletedEventArgs>>(ref this.bc, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetCountriesListCompletedEventArgs>>(ref this.getCountriesListCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -528,24 +528,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> GetDiagnosticLogContentsCompleted
         {
             add {
-                System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> handler = this.bd;
+                System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> handler = this.getDiagnosticLogContentsCompleted;
                 System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> handler3 = (System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs>>(ref this.bd, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs>>(ref this.getDiagnosticLogContentsCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> handler = this.bd;
+                System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> handler = this.getDiagnosticLogContentsCompleted;
                 System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs> handler3 = (System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs>>(ref this.bd, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetDiagnosticLogContentsCompletedEventArgs>>(ref this.getDiagnosticLogContentsCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -557,24 +557,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> EnumerateHelpAssetsCompleted
         {
             add {
-                System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> handler = this.be;
+                System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> handler = this.enumerateHelpAssetsCompleted;
                 System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> handler3 = (System.EventHandler<EnumerateHelpAssetsCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<EnumerateHelpAssetsCompletedEventArgs>>(ref this.be, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<EnumerateHelpAssetsCompletedEventArgs>>(ref this.enumerateHelpAssetsCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> handler = this.be;
+                System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> handler = this.enumerateHelpAssetsCompleted;
                 System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<EnumerateHelpAssetsCompletedEventArgs> handler3 = (System.EventHandler<EnumerateHelpAssetsCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<EnumerateHelpAssetsCompletedEventArgs>>(ref this.be, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<EnumerateHelpAssetsCompletedEventArgs>>(ref this.enumerateHelpAssetsCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -586,24 +586,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<AddDownloadEventCompletedEventArgs> AddDownloadEventCompleted
         {
             add {
-                System.EventHandler<AddDownloadEventCompletedEventArgs> handler = this.bf;
+                System.EventHandler<AddDownloadEventCompletedEventArgs> handler = this.addDownloadEventCompleted;
                 System.EventHandler<AddDownloadEventCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<AddDownloadEventCompletedEventArgs> handler3 = (System.EventHandler<AddDownloadEventCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<AddDownloadEventCompletedEventArgs>>(ref this.bf, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<AddDownloadEventCompletedEventArgs>>(ref this.addDownloadEventCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<AddDownloadEventCompletedEventArgs> handler = this.bf;
+                System.EventHandler<AddDownloadEventCompletedEventArgs> handler = this.addDownloadEventCompleted;
                 System.EventHandler<AddDownloadEventCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<AddDownloadEventCompletedEventArgs> handler3 = (System.EventHandler<AddDownloadEventCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<AddDownloadEventCompletedEventArgs>>(ref this.bf, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<AddDownloadEventCompletedEventArgs>>(ref this.addDownloadEventCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -615,24 +615,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<QueryDownloadEventsCompletedEventArgs> QueryDownloadEventsCompleted
         {
             add {
-                System.EventHandler<QueryDownloadEventsCompletedEventArgs> handler = this.bg;
+                System.EventHandler<QueryDownloadEventsCompletedEventArgs> handler = this.queryDownloadEventsCompleted;
                 System.EventHandler<QueryDownloadEventsCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<QueryDownloadEventsCompletedEventArgs> handler3 = (System.EventHandler<QueryDownloadEventsCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryDownloadEventsCompletedEventArgs>>(ref this.bg, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryDownloadEventsCompletedEventArgs>>(ref this.queryDownloadEventsCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<QueryDownloadEventsCompletedEventArgs> handler = this.bg;
+                System.EventHandler<QueryDownloadEventsCompletedEventArgs> handler = this.queryDownloadEventsCompleted;
                 System.EventHandler<QueryDownloadEventsCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<QueryDownloadEventsCompletedEventArgs> handler3 = (System.EventHandler<QueryDownloadEventsCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryDownloadEventsCompletedEventArgs>>(ref this.bg, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<QueryDownloadEventsCompletedEventArgs>>(ref this.queryDownloadEventsCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -644,24 +644,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<GetPluginAppInfosCompletedEventArgs> GetPluginAppInfosCompleted
         {
             add {
-                System.EventHandler<GetPluginAppInfosCompletedEventArgs> handler = this.bh;
+                System.EventHandler<GetPluginAppInfosCompletedEventArgs> handler = this.getPluginAppInfosCompleted;
                 System.EventHandler<GetPluginAppInfosCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetPluginAppInfosCompletedEventArgs> handler3 = (System.EventHandler<GetPluginAppInfosCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetPluginAppInfosCompletedEventArgs>>(ref this.bh, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetPluginAppInfosCompletedEventArgs>>(ref this.getPluginAppInfosCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<GetPluginAppInfosCompletedEventArgs> handler = this.bh;
+                System.EventHandler<GetPluginAppInfosCompletedEventArgs> handler = this.getPluginAppInfosCompleted;
                 System.EventHandler<GetPluginAppInfosCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetPluginAppInfosCompletedEventArgs> handler3 = (System.EventHandler<GetPluginAppInfosCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetPluginAppInfosCompletedEventArgs>>(ref this.bh, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetPluginAppInfosCompletedEventArgs>>(ref this.getPluginAppInfosCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -673,24 +673,24 @@ namespace WebULMConfig.WebULMHost {
         public event System.EventHandler<CheckComponentVersionCompletedEventArgs> CheckComponentVersionCompleted
         {
             add {
-                System.EventHandler<CheckComponentVersionCompletedEventArgs> handler = this.bi;
+                System.EventHandler<CheckComponentVersionCompletedEventArgs> handler = this.checkComponentVersionCompleted;
                 System.EventHandler<CheckComponentVersionCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<CheckComponentVersionCompletedEventArgs> handler3 = (System.EventHandler<CheckComponentVersionCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<CheckComponentVersionCompletedEventArgs>>(ref this.bi, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<CheckComponentVersionCompletedEventArgs>>(ref this.checkComponentVersionCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
-                System.EventHandler<CheckComponentVersionCompletedEventArgs> handler = this.bi;
+                System.EventHandler<CheckComponentVersionCompletedEventArgs> handler = this.checkComponentVersionCompleted;
                 System.EventHandler<CheckComponentVersionCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<CheckComponentVersionCompletedEventArgs> handler3 = (System.EventHandler<CheckComponentVersionCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<CheckComponentVersionCompletedEventArgs>>(ref this.bi, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<CheckComponentVersionCompletedEventArgs>>(ref this.checkComponentVersionCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
@@ -705,26 +705,26 @@ namespace WebULMConfig.WebULMHost {
             add {
                 // Under contention the loop may run several times, but each pass does only a
                 // combine and one exchange. No thread blocks another.
-                System.EventHandler<GetHIPCompletedEventArgs> handler = this.bj;
+                System.EventHandler<GetHIPCompletedEventArgs> handler = this.getHIPCompleted;
                 System.EventHandler<GetHIPCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetHIPCompletedEventArgs> handler3 = (System.EventHandler<GetHIPCompletedEventArgs>)System.Delegate.Combine(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetHIPCompletedEventArgs>>(ref this.bj, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetHIPCompletedEventArgs>>(ref this.getHIPCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }
             remove {
                 // A null snapshot is valid here. Delegate.Remove on null returns null, so the
                 // exchange stores null again and the loop ends on its first pass.
-                System.EventHandler<GetHIPCompletedEventArgs> handler = this.bj;
+                System.EventHandler<GetHIPCompletedEventArgs> handler = this.getHIPCompleted;
                 System.EventHandler<GetHIPCompletedEventArgs> handler2;
                 do
                 {
                     handler2 = handler;
                     System.EventHandler<GetHIPCompletedEventArgs> handler3 = (System.EventHandler<GetHIPCompletedEventArgs>)System.Delegate.Remove(handler2, value);
-                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetHIPCompletedEventArgs>>(ref this.bj, handler3, handler2);
+                    handler = System.Threading.Interlocked.CompareExchange<System.EventHandler<GetHIPCompletedEventArgs>>(ref this.getHIPCompleted, handler3, handler2);
                 }
                 while ((handler != handler2));
             }

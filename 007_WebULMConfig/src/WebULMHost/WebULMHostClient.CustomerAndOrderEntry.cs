@@ -65,9 +65,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnUpdateUserInfoOnBehalfCompleted(object state) {
-            if ((this.ev != null)) {
+            if ((this.updateUserInfoOnBehalfCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.ev(this, new UpdateUserInfoOnBehalfCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.updateUserInfoOnBehalfCompleted(this, new UpdateUserInfoOnBehalfCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -135,9 +135,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddCustomerCompleted(object state) {
-            if ((this.ew != null)) {
+            if ((this.addCustomerCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.ew(this, new AddCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.addCustomerCompleted(this, new AddCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -203,9 +203,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnUpdateCustomerInfoCompleted(object state) {
-            if ((this.ex != null)) {
+            if ((this.updateCustomerInfoCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.ex(this, new UpdateCustomerInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.updateCustomerInfoCompleted(this, new UpdateCustomerInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -274,9 +274,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddOrderCompleted(object state) {
-            if ((this.ey != null)) {
+            if ((this.addOrderCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.ey(this, new AddOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.addOrderCompleted(this, new AddOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -341,9 +341,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRenewOrderCompleted(object state) {
-            if ((this.ez != null)) {
+            if ((this.renewOrderCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.ez(this, new RenewOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.renewOrderCompleted(this, new RenewOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -399,9 +399,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRenewOrderExCompleted(object state) {
-            if ((this.fa != null)) {
+            if ((this.renewOrderExCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fa(this, new RenewOrderExCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.renewOrderExCompleted(this, new RenewOrderExCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -457,9 +457,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryCustomerOrdersCompleted(object state) {
-            if ((this.fb != null)) {
+            if ((this.queryCustomerOrdersCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fb(this, new QueryCustomerOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryCustomerOrdersCompleted(this, new QueryCustomerOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

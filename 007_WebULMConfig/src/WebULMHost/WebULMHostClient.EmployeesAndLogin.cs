@@ -40,9 +40,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnApprovePendingLicenseRequestForCustomerCompleted(object state) {
-            if ((this.du != null)) {
+            if ((this.approvePendingLicenseRequestForCustomerCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.du(this, new ApprovePendingLicenseRequestForCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.approvePendingLicenseRequestForCustomerCompleted(this, new ApprovePendingLicenseRequestForCustomerCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -101,9 +101,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnDownloadOutboxCompleted(object state) {
-            if ((this.dv != null)) {
+            if ((this.downloadOutboxCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.dv(this, new DownloadOutboxCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.downloadOutboxCompleted(this, new DownloadOutboxCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
 
@@ -168,9 +168,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddEmployeeCompleted(object state) {
-            if ((this.dw != null)) {
+            if ((this.addEmployeeCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.dw(this, new AddEmployeeCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.addEmployeeCompleted(this, new AddEmployeeCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -247,9 +247,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnUpdateEmployeeInfoCompleted(object state) {
-            if ((this.dx != null)) {
+            if ((this.updateEmployeeInfoCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.dx(this, new UpdateEmployeeInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.updateEmployeeInfoCompleted(this, new UpdateEmployeeInfoCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -11,73 +11,73 @@ namespace WebULMConfig.WebULMHost {
         /// sharing one field would fire each other's handlers with the wrong argument type.
         /// </summary>
         public event System.EventHandler<QueryProductUpgradesForUpgradableProductCompletedEventArgs> QueryProductUpgradesForUpgradableProductCompleted {
-            add { SubscribeCompletedHandler(ref this.dd, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dd, value); }
+            add { SubscribeCompletedHandler(ref this.queryProductUpgradesForUpgradableProductCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.queryProductUpgradesForUpgradableProductCompleted, value); }
         }
 
         public event System.EventHandler<QueryProductUpgradesCompletedEventArgs> QueryProductUpgradesCompleted {
-            add { SubscribeCompletedHandler(ref this.de, value); }
-            remove { UnsubscribeCompletedHandler(ref this.de, value); }
+            add { SubscribeCompletedHandler(ref this.queryProductUpgradesCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.queryProductUpgradesCompleted, value); }
         }
 
         public event System.EventHandler<QueryApprovableProductsCompletedEventArgs> QueryApprovableProductsCompleted {
-            add { SubscribeCompletedHandler(ref this.df, value); }
-            remove { UnsubscribeCompletedHandler(ref this.df, value); }
+            add { SubscribeCompletedHandler(ref this.queryApprovableProductsCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.queryApprovableProductsCompleted, value); }
         }
 
         public event System.EventHandler<AddLicenseTemplateCompletedEventArgs> AddLicenseTemplateCompleted {
-            add { SubscribeCompletedHandler(ref this.dg, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dg, value); }
+            add { SubscribeCompletedHandler(ref this.addLicenseTemplateCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.addLicenseTemplateCompleted, value); }
         }
 
         public event System.EventHandler<RemoveLicenseTemplateCompletedEventArgs> RemoveLicenseTemplateCompleted {
-            add { SubscribeCompletedHandler(ref this.dh, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dh, value); }
+            add { SubscribeCompletedHandler(ref this.removeLicenseTemplateCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.removeLicenseTemplateCompleted, value); }
         }
 
         public event System.EventHandler<QueryLicenseTemplatesForProductLineCompletedEventArgs> QueryLicenseTemplatesForProductLineCompleted {
-            add { SubscribeCompletedHandler(ref this.di, value); }
-            remove { UnsubscribeCompletedHandler(ref this.di, value); }
+            add { SubscribeCompletedHandler(ref this.queryLicenseTemplatesForProductLineCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.queryLicenseTemplatesForProductLineCompleted, value); }
         }
 
         public event System.EventHandler<AddEmployeeCanGenerateProductLineCompletedEventArgs> AddEmployeeCanGenerateProductLineCompleted {
-            add { SubscribeCompletedHandler(ref this.dj, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dj, value); }
+            add { SubscribeCompletedHandler(ref this.addEmployeeCanGenerateProductLineCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.addEmployeeCanGenerateProductLineCompleted, value); }
         }
 
         public event System.EventHandler<RemoveEmployeeCanGenerateProductLineCompletedEventArgs> RemoveEmployeeCanGenerateProductLineCompleted {
-            add { SubscribeCompletedHandler(ref this.dk, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dk, value); }
+            add { SubscribeCompletedHandler(ref this.removeEmployeeCanGenerateProductLineCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.removeEmployeeCanGenerateProductLineCompleted, value); }
         }
 
         public event System.EventHandler<QueryEmployeesCanGenerateProductLineCompletedEventArgs> QueryEmployeesCanGenerateProductLineCompleted {
-            add { SubscribeCompletedHandler(ref this.dl, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dl, value); }
+            add { SubscribeCompletedHandler(ref this.queryEmployeesCanGenerateProductLineCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.queryEmployeesCanGenerateProductLineCompleted, value); }
         }
 
         public event System.EventHandler<QueryProductLinesThatCanBeGeneratedByEmployeeCompletedEventArgs> QueryProductLinesThatCanBeGeneratedByEmployeeCompleted {
-            add { SubscribeCompletedHandler(ref this.dm, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dm, value); }
+            add { SubscribeCompletedHandler(ref this.queryProductLinesThatCanBeGeneratedByEmployeeCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.queryProductLinesThatCanBeGeneratedByEmployeeCompleted, value); }
         }
 
         public event System.EventHandler<AddEmployeeCanApproveProductLineCompletedEventArgs> AddEmployeeCanApproveProductLineCompleted {
-            add { SubscribeCompletedHandler(ref this.dn, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dn, value); }
+            add { SubscribeCompletedHandler(ref this.addEmployeeCanApproveProductLineCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.addEmployeeCanApproveProductLineCompleted, value); }
         }
 
         public event System.EventHandler<RemoveEmployeeCanApproveProductLineCompletedEventArgs> RemoveEmployeeCanApproveProductLineCompleted {
-            add { SubscribeCompletedHandler(ref this.dp, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dp, value); }
+            add { SubscribeCompletedHandler(ref this.removeEmployeeCanApproveProductLineCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.removeEmployeeCanApproveProductLineCompleted, value); }
         }
 
         public event System.EventHandler<QueryEmployeesCanApproveProductLineCompletedEventArgs> QueryEmployeesCanApproveProductLineCompleted {
-            add { SubscribeCompletedHandler(ref this.dq, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dq, value); }
+            add { SubscribeCompletedHandler(ref this.queryEmployeesCanApproveProductLineCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.queryEmployeesCanApproveProductLineCompleted, value); }
         }
 
         public event System.EventHandler<QueryProductLinesThatCanBeApprovedByEmployeeCompletedEventArgs> QueryProductLinesThatCanBeApprovedByEmployeeCompleted {
-            add { SubscribeCompletedHandler(ref this.dr, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dr, value); }
+            add { SubscribeCompletedHandler(ref this.queryProductLinesThatCanBeApprovedByEmployeeCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.queryProductLinesThatCanBeApprovedByEmployeeCompleted, value); }
         }
 
         /// <summary>
@@ -85,18 +85,18 @@ namespace WebULMConfig.WebULMHost {
         /// changes the subscribers of any other operation.
         /// </summary>
         public event System.EventHandler<SendOrderConfirmationCompletedEventArgs> SendOrderConfirmationCompleted {
-            add { SubscribeCompletedHandler(ref this.ds, value); }
-            remove { UnsubscribeCompletedHandler(ref this.ds, value); }
+            add { SubscribeCompletedHandler(ref this.sendOrderConfirmationCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.sendOrderConfirmationCompleted, value); }
         }
 
         public event System.EventHandler<ApprovePendingLicenseRequestCompletedEventArgs> ApprovePendingLicenseRequestCompleted {
-            add { SubscribeCompletedHandler(ref this.dt, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dt, value); }
+            add { SubscribeCompletedHandler(ref this.approvePendingLicenseRequestCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.approvePendingLicenseRequestCompleted, value); }
         }
 
         public event System.EventHandler<ApprovePendingLicenseRequestForCustomerCompletedEventArgs> ApprovePendingLicenseRequestForCustomerCompleted {
-            add { SubscribeCompletedHandler(ref this.du, value); }
-            remove { UnsubscribeCompletedHandler(ref this.du, value); }
+            add { SubscribeCompletedHandler(ref this.approvePendingLicenseRequestForCustomerCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.approvePendingLicenseRequestForCustomerCompleted, value); }
         }
 
         /// <summary>
@@ -104,18 +104,18 @@ namespace WebULMConfig.WebULMHost {
         /// twice, and each removal takes away only one copy.
         /// </summary>
         public event System.EventHandler<DownloadOutboxCompletedEventArgs> DownloadOutboxCompleted {
-            add { SubscribeCompletedHandler(ref this.dv, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dv, value); }
+            add { SubscribeCompletedHandler(ref this.downloadOutboxCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.downloadOutboxCompleted, value); }
         }
 
         public event System.EventHandler<AddEmployeeCompletedEventArgs> AddEmployeeCompleted {
-            add { SubscribeCompletedHandler(ref this.dw, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dw, value); }
+            add { SubscribeCompletedHandler(ref this.addEmployeeCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.addEmployeeCompleted, value); }
         }
 
         public event System.EventHandler<UpdateEmployeeInfoCompletedEventArgs> UpdateEmployeeInfoCompleted {
-            add { SubscribeCompletedHandler(ref this.dx, value); }
-            remove { UnsubscribeCompletedHandler(ref this.dx, value); }
+            add { SubscribeCompletedHandler(ref this.updateEmployeeInfoCompleted, value); }
+            remove { UnsubscribeCompletedHandler(ref this.updateEmployeeInfoCompleted, value); }
         }
 
         /// <summary>

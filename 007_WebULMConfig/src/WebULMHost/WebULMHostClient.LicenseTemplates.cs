@@ -29,11 +29,11 @@ namespace WebULMConfig.WebULMHost {
         /// the Async method.
         /// </summary>
         private void OnQueryProductUpgradesForUpgradableProductCompleted(object state) {
-            if ((this.dd != null)) {
+            if ((this.queryProductUpgradesForUpgradableProductCompleted != null)) {
                 // The state is always the InvokeAsyncCompletedEventArgs that ClientBase created
                 // for this call, so the cast cannot fail on this path.
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.dd(this, new QueryProductUpgradesForUpgradableProductCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryProductUpgradesForUpgradableProductCompleted(this, new QueryProductUpgradesForUpgradableProductCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -114,9 +114,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryProductUpgradesCompleted(object state) {
-            if ((this.de != null)) {
+            if ((this.queryProductUpgradesCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.de(this, new QueryProductUpgradesCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryProductUpgradesCompleted(this, new QueryProductUpgradesCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -181,9 +181,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryApprovableProductsCompleted(object state) {
-            if ((this.df != null)) {
+            if ((this.queryApprovableProductsCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.df(this, new QueryApprovableProductsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryApprovableProductsCompleted(this, new QueryApprovableProductsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -260,9 +260,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddLicenseTemplateCompleted(object state) {
-            if ((this.dg != null)) {
+            if ((this.addLicenseTemplateCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.dg(this, new AddLicenseTemplateCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.addLicenseTemplateCompleted(this, new AddLicenseTemplateCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -331,9 +331,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRemoveLicenseTemplateCompleted(object state) {
-            if ((this.dh != null)) {
+            if ((this.removeLicenseTemplateCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.dh(this, new RemoveLicenseTemplateCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.removeLicenseTemplateCompleted(this, new RemoveLicenseTemplateCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -406,9 +406,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryLicenseTemplatesForProductLineCompleted(object state) {
-            if ((this.di != null)) {
+            if ((this.queryLicenseTemplatesForProductLineCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.di(this, new QueryLicenseTemplatesForProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryLicenseTemplatesForProductLineCompleted(this, new QueryLicenseTemplatesForProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -472,9 +472,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddEmployeeCanGenerateProductLineCompleted(object state) {
-            if ((this.dj != null)) {
+            if ((this.addEmployeeCanGenerateProductLineCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.dj(this, new AddEmployeeCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.addEmployeeCanGenerateProductLineCompleted(this, new AddEmployeeCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -537,9 +537,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnRemoveEmployeeCanGenerateProductLineCompleted(object state) {
-            if ((this.dk != null)) {
+            if ((this.removeEmployeeCanGenerateProductLineCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.dk(this, new RemoveEmployeeCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.removeEmployeeCanGenerateProductLineCompleted(this, new RemoveEmployeeCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

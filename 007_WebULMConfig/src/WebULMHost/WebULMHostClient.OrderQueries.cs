@@ -28,12 +28,12 @@ namespace WebULMConfig.WebULMHost {
         /// is attached, the result is dropped and no exception is raised.
         /// </summary>
         private void OnQueryUserPersonalOrdersCompleted(object state) {
-            if ((this.fc != null)) {
+            if ((this.queryUserPersonalOrdersCompleted != null)) {
                 // The state passed to this callback is always the InvokeAsyncCompletedEventArgs
                 // built by ClientBase. If the call failed, e.Error is set, and reading the results
                 // from the derived args is expected to rethrow rather than return the defaults.
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fc(this, new QueryUserPersonalOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryUserPersonalOrdersCompleted(this, new QueryUserPersonalOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -124,9 +124,9 @@ namespace WebULMConfig.WebULMHost {
         /// QueryUserPendingProductRequestsAsync started, and skipped when no handler is attached.
         /// </summary>
         private void OnQueryUserPendingProductRequestsCompleted(object state) {
-            if ((this.fd != null)) {
+            if ((this.queryUserPendingProductRequestsCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fd(this, new QueryUserPendingProductRequestsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryUserPendingProductRequestsCompleted(this, new QueryUserPendingProductRequestsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -204,9 +204,9 @@ namespace WebULMConfig.WebULMHost {
         /// is not raised when no handler is attached.
         /// </summary>
         private void OnAddPendingLicenseRequestCompleted(object state) {
-            if ((this.fe != null)) {
+            if ((this.addPendingLicenseRequestCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fe(this, new AddPendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.addPendingLicenseRequestCompleted(this, new AddPendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -283,9 +283,9 @@ namespace WebULMConfig.WebULMHost {
         /// skipped when no handler is attached.
         /// </summary>
         private void OnUpdatePendingLicenseRequestCompleted(object state) {
-            if ((this.ff != null)) {
+            if ((this.updatePendingLicenseRequestCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.ff(this, new UpdatePendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.updatePendingLicenseRequestCompleted(this, new UpdatePendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -365,9 +365,9 @@ namespace WebULMConfig.WebULMHost {
         /// handler is attached.
         /// </summary>
         private void OnQueryOrdersCompleted(object state) {
-            if ((this.fg != null)) {
+            if ((this.queryOrdersCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fg(this, new QueryOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryOrdersCompleted(this, new QueryOrdersCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -472,9 +472,9 @@ namespace WebULMConfig.WebULMHost {
         /// when no handler is attached.
         /// </summary>
         private void OnQueryOrdersFullDetailsCompleted(object state) {
-            if ((this.fh != null)) {
+            if ((this.queryOrdersFullDetailsCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fh(this, new QueryOrdersFullDetailsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryOrdersFullDetailsCompleted(this, new QueryOrdersFullDetailsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -573,9 +573,9 @@ namespace WebULMConfig.WebULMHost {
         /// handler is attached.
         /// </summary>
         private void OnQueryOrdersForUserCompleted(object state) {
-            if ((this.fi != null)) {
+            if ((this.queryOrdersForUserCompleted != null)) {
                 System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs e = ((System.ServiceModel.ClientBase<WebULMConfig.WebULMHost.WebULMHost>.InvokeAsyncCompletedEventArgs)(state));
-                this.fi(this, new QueryOrdersForUserCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryOrdersForUserCompleted(this, new QueryOrdersForUserCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

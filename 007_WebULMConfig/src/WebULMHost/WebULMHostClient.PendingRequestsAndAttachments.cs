@@ -103,9 +103,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnDenyPendingLicenseRequestCompleted(object state) {
-            if ((this.an != null)) {
+            if ((this.denyPendingLicenseRequestCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.an(this, new DenyPendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.denyPendingLicenseRequestCompleted(this, new DenyPendingLicenseRequestCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -162,9 +162,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryPendingLicenseRequestsForApprovalCompleted(object state) {
-            if ((this.ao != null)) {
+            if ((this.queryPendingLicenseRequestsForApprovalCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ao(this, new QueryPendingLicenseRequestsForApprovalCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryPendingLicenseRequestsForApprovalCompleted(this, new QueryPendingLicenseRequestsForApprovalCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -221,9 +221,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnUserCanDownloadForOrderCompleted(object state) {
-            if ((this.ap != null)) {
+            if ((this.userCanDownloadForOrderCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ap(this, new UserCanDownloadForOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.userCanDownloadForOrderCompleted(this, new UserCanDownloadForOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -281,9 +281,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnDownloadAvailableCompleted(object state) {
-            if ((this.aq != null)) {
+            if ((this.downloadAvailableCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.aq(this, new DownloadAvailableCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.downloadAvailableCompleted(this, new DownloadAvailableCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -343,9 +343,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnConcatenateLicensesCompleted(object state) {
-            if ((this.ar != null)) {
+            if ((this.concatenateLicensesCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.ar(this, new ConcatenateLicensesCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.concatenateLicensesCompleted(this, new ConcatenateLicensesCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -406,9 +406,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnAddOrUpdateOrderAttachmentCompleted(object state) {
-            if ((this.at != null)) {
+            if ((this.addOrUpdateOrderAttachmentCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.at(this, new AddOrUpdateOrderAttachmentCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.addOrUpdateOrderAttachmentCompleted(this, new AddOrUpdateOrderAttachmentCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -466,9 +466,9 @@ namespace WebULMConfig.WebULMHost {
         }
         
         private void OnQueryAttachmentsForOrderCompleted(object state) {
-            if ((this.au != null)) {
+            if ((this.queryAttachmentsForOrderCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.au(this, new QueryAttachmentsForOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryAttachmentsForOrderCompleted(this, new QueryAttachmentsForOrderCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         

@@ -36,14 +36,14 @@ namespace WebULMConfig.WebULMHost
         {
             // When no handler is attached, the result is dropped. The End call has already
             // completed the operation, so nothing is left pending on the channel.
-            if (this.dl != null)
+            if (this.queryEmployeesCanGenerateProductLineCompleted != null)
             {
                 // InvokeAsync passes its completion data as an untyped state object, so it is cast
                 // back here. Results is the array built by
                 // OnEndQueryEmployeesCanGenerateProductLine. Error is set instead when the End
                 // call threw.
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                this.dl(this,
+                this.queryEmployeesCanGenerateProductLineCompleted(this,
                                                               new QueryEmployeesCanGenerateProductLineCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
@@ -153,10 +153,10 @@ namespace WebULMConfig.WebULMHost
         private void OnQueryProductLinesThatCanBeGeneratedByEmployeeCompleted(object state)
         {
             // With no subscriber, the completed result is discarded.
-            if (this.dm != null)
+            if (this.queryProductLinesThatCanBeGeneratedByEmployeeCompleted != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                this.dm(this,
+                this.queryProductLinesThatCanBeGeneratedByEmployeeCompleted(this,
                                                                        new QueryProductLinesThatCanBeGeneratedByEmployeeCompletedEventArgs
                                                                            (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -254,10 +254,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnAddEmployeeCanApproveProductLineCompleted(object state)
         {
-            if (this.dn != null)
+            if (this.addEmployeeCanApproveProductLineCompleted != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                this.dn(this,
+                this.addEmployeeCanApproveProductLineCompleted(this,
                                                           new AddEmployeeCanApproveProductLineCompletedEventArgs
                                                               (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -351,10 +351,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnRemoveEmployeeCanApproveProductLineCompleted(object state)
         {
-            if (this.dp != null)
+            if (this.removeEmployeeCanApproveProductLineCompleted != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                this.dp(this,
+                this.removeEmployeeCanApproveProductLineCompleted(this,
                                                              new RemoveEmployeeCanApproveProductLineCompletedEventArgs
                                                                  (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -445,10 +445,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnQueryEmployeesCanApproveProductLineCompleted(object state)
         {
-            if (this.dq != null)
+            if (this.queryEmployeesCanApproveProductLineCompleted != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                this.dq(this,
+                this.queryEmployeesCanApproveProductLineCompleted(this,
                                                              new QueryEmployeesCanApproveProductLineCompletedEventArgs
                                                                  (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -532,10 +532,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnQueryProductLinesThatCanBeApprovedByEmployeeCompleted(object state)
         {
-            if (this.dr != null)
+            if (this.queryProductLinesThatCanBeApprovedByEmployeeCompleted != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                this.dr(this,
+                this.queryProductLinesThatCanBeApprovedByEmployeeCompleted(this,
                                                                       new QueryProductLinesThatCanBeApprovedByEmployeeCompletedEventArgs
                                                                           (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -624,10 +624,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnSendOrderConfirmationCompleted(object state)
         {
-            if (this.ds != null)
+            if (this.sendOrderConfirmationCompleted != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                this.ds(this,
+                this.sendOrderConfirmationCompleted(this,
                                                new SendOrderConfirmationCompletedEventArgs
                                                    (e.Results, e.Error, e.Cancelled, e.UserState));
             }
@@ -723,10 +723,10 @@ namespace WebULMConfig.WebULMHost
 
         private void OnApprovePendingLicenseRequestCompleted(object state)
         {
-            if (this.dt != null)
+            if (this.approvePendingLicenseRequestCompleted != null)
             {
                 var e = (InvokeAsyncCompletedEventArgs) state;
-                this.dt(this,
+                this.approvePendingLicenseRequestCompleted(this,
                                                       new ApprovePendingLicenseRequestCompletedEventArgs
                                                           (e.Results, e.Error, e.Cancelled, e.UserState));
             }

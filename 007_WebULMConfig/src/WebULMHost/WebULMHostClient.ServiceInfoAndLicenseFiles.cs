@@ -48,12 +48,12 @@ namespace WebULMConfig.WebULMHost {
         /// when nobody has subscribed.
         /// </summary>
         private void OnEnumerateHelpAssetsCompleted(object state) {
-            if ((this.be != null)) {
+            if ((this.enumerateHelpAssetsCompleted != null)) {
                 // state is the InvokeAsyncCompletedEventArgs built by ClientBase. When the call
                 // failed, e.Error is set and reading the results from the typed args throws
                 // instead of returning them.
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.be(this, new EnumerateHelpAssetsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.enumerateHelpAssetsCompleted(this, new EnumerateHelpAssetsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -150,9 +150,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnAddDownloadEventCompleted(object state) {
-            if ((this.bf != null)) {
+            if ((this.addDownloadEventCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.bf(this, new AddDownloadEventCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.addDownloadEventCompleted(this, new AddDownloadEventCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -256,9 +256,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnQueryDownloadEventsCompleted(object state) {
-            if ((this.bg != null)) {
+            if ((this.queryDownloadEventsCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.bg(this, new QueryDownloadEventsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.queryDownloadEventsCompleted(this, new QueryDownloadEventsCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -365,9 +365,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnGetPluginAppInfosCompleted(object state) {
-            if ((this.bh != null)) {
+            if ((this.getPluginAppInfosCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.bh(this, new GetPluginAppInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.getPluginAppInfosCompleted(this, new GetPluginAppInfosCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -494,9 +494,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnCheckComponentVersionCompleted(object state) {
-            if ((this.bi != null)) {
+            if ((this.checkComponentVersionCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.bi(this, new CheckComponentVersionCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.checkComponentVersionCompleted(this, new CheckComponentVersionCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
@@ -635,9 +635,9 @@ namespace WebULMConfig.WebULMHost {
         /// any error, is dropped.
         /// </summary>
         private void OnGetHIPCompleted(object state) {
-            if ((this.bj != null)) {
+            if ((this.getHIPCompleted != null)) {
                 InvokeAsyncCompletedEventArgs e = ((InvokeAsyncCompletedEventArgs)(state));
-                this.bj(this, new GetHIPCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
+                this.getHIPCompleted(this, new GetHIPCompletedEventArgs(e.Results, e.Error, e.Cancelled, e.UserState));
             }
         }
         
