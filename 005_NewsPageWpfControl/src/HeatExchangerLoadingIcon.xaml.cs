@@ -195,7 +195,7 @@ namespace NewsPageWpfControl
         private static void GlareVisibility_Changed(DependencyObject d, DependencyPropertyChangedEventArgs e) { ((HeatExchangerLoadingIcon) d).CoerceValue(GlareRepeatBehaviorProperty); }
         private static void HalfCircleAnimationBeginTime_Changed(DependencyObject d, DependencyPropertyChangedEventArgs e) { ((HeatExchangerLoadingIcon) d).SetLineAnimationTimes(); }
         private static void HalfCircleAnimationDuration_Changed(DependencyObject d, DependencyPropertyChangedEventArgs e) { ((HeatExchangerLoadingIcon) d).SetLineAnimationTimes(); }
-        private static void StraightLineAnimationDuration_Changed(DependencyObject d, DependencyPropertyChangedEventArgs e) { var heatExchangerLoadingIcon = (HeatExchangerLoadingIcon) d; }
+        private static void StraightLineAnimationDuration_Changed(DependencyObject d, DependencyPropertyChangedEventArgs e) { }
         #endregion 
 
         #region Setter Methods
