@@ -70,7 +70,7 @@ namespace NewsPageWpfControl
         public static readonly DependencyProperty HalfCircleAnimationBeginTimeProperty = DependencyProperty.Register(
             nameof(HalfCircleAnimationBeginTime),
             typeof(TimeSpan), typeof(HeatExchangerLoadingIcon),
-            new PropertyMetadata(new TimeSpan(0), HalfCircleAnimationBeginTime_Changed)
+            new PropertyMetadata(TimeSpan.Zero, HalfCircleAnimationBeginTime_Changed)
         );
 
         public static readonly DependencyProperty HalfCircleAnimationDurationProperty = DependencyProperty.Register(
@@ -226,8 +226,8 @@ namespace NewsPageWpfControl
             glareAnimations.BeginTime = (line5Animation.BeginTime + line5Animation.Duration)?.TimeSpan;
             // The appear step has zero length at the group's start, so the glare shows as soon as
             // the group begins.
-            glareAppearAnimation.BeginTime = TimeSpan.FromTicks(0);
-            glareAppearAnimation.Duration = TimeSpan.FromTicks(0);
+            glareAppearAnimation.BeginTime = TimeSpan.Zero;
+            glareAppearAnimation.Duration = TimeSpan.Zero;
             glareAnimation1.Duration = TimeSpan.FromTicks((long) (GlareTravelAnimationDuration.TimeSpan.Ticks * 0.9/3d));
             // glareAnimation1 keeps its default begin time of zero, so the second step starts
             // exactly when the first ends.
