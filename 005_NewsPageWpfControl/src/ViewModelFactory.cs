@@ -104,7 +104,7 @@ namespace NewsPageWpfControl
         private string GetOriginalStartPageJson()
         {
             var assembly = Assembly.GetExecutingAssembly();
-            var resourceName = $"NewsPageWpfControl.Resources.OriginalStartPage.json";
+            var resourceName = "NewsPageWpfControl.Resources.OriginalStartPage.json";
             // Changing the resource name or namespace makes this stream null, and the StreamReader
             // constructor then throws.
             using (var stream = assembly.GetManifestResourceStream(resourceName))
