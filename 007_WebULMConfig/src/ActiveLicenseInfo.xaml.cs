@@ -39,7 +39,7 @@ namespace WebULMConfig
 
             this.Loaded += new RoutedEventHandler(ActiveLicensesInfo_Loaded);
             BankedTimeRun.Text = "N/A";
-            ClientKeyRun1.Text = App.Globals.LastUserClientKey;
+            ClientKeyRun.Text = App.Globals.LastUserClientKey;
         }
 
         private void ActiveLicensesInfo_Loaded(object sender, RoutedEventArgs e)

@@ -24,7 +24,7 @@ namespace WebULMConfig
         {
             InitializeComponent();
             EmailFailedBanner.Visibility = PrintEmailInstructionsButton.Visibility = EmailInstructionsRichText.Visibility = Visibility.Hidden;
-            ClientKeyRun1.Text = App.Globals.LastUserClientKey;
+            ClientKeyRun.Text = App.Globals.LastUserClientKey;
 
             string ClientType = App.GetRoutingCode();
             // Routing codes starting with "EV" need customer info. Without it the page goes back
