@@ -244,7 +244,7 @@ namespace WebULMConfig
         private void PrintEmailInstructionsButton_Click(object sender, RoutedEventArgs e)
         {
             System.Windows.Controls.PrintDialog tmpPrintDialog = new System.Windows.Controls.PrintDialog();
-            if ((bool)tmpPrintDialog.ShowDialog().GetValueOrDefault())
+            if (tmpPrintDialog.ShowDialog().GetValueOrDefault())
             {
                 PrintRichTextBox(tmpPrintDialog.PrintQueue);
             }
