@@ -106,16 +106,16 @@ namespace WebULMConfig
 
                 cm.PlacementTarget = sender as Button;
                 cm.Placement = System.Windows.Controls.Primitives.PlacementMode.Left;
-                System.Windows.Data.Binding vob = new System.Windows.Data.Binding("ActualHeight");
-                vob.Source = SystemMenuButton.ContextMenu;
-                vob.Converter = new ReturnParameterConverter();
-                vob.ConverterParameter = SystemMenuButton.ActualHeight;
-                cm.SetBinding(ContextMenu.VerticalOffsetProperty, vob);
-                System.Windows.Data.Binding hob = new System.Windows.Data.Binding("ActualWidth");
-                hob.Source = SystemMenuButton.ContextMenu;
-                hob.Converter = new ReturnParameterConverter();
-                hob.ConverterParameter = SystemMenuButton.ActualWidth;
-                cm.SetBinding(ContextMenu.HorizontalOffsetProperty, hob);
+                System.Windows.Data.Binding verticalOffsetBinding = new System.Windows.Data.Binding("ActualHeight");
+                verticalOffsetBinding.Source = SystemMenuButton.ContextMenu;
+                verticalOffsetBinding.Converter = new ReturnParameterConverter();
+                verticalOffsetBinding.ConverterParameter = SystemMenuButton.ActualHeight;
+                cm.SetBinding(ContextMenu.VerticalOffsetProperty, verticalOffsetBinding);
+                System.Windows.Data.Binding horizontalOffsetBinding = new System.Windows.Data.Binding("ActualWidth");
+                horizontalOffsetBinding.Source = SystemMenuButton.ContextMenu;
+                horizontalOffsetBinding.Converter = new ReturnParameterConverter();
+                horizontalOffsetBinding.ConverterParameter = SystemMenuButton.ActualWidth;
+                cm.SetBinding(ContextMenu.HorizontalOffsetProperty, horizontalOffsetBinding);
 
                 cm.IsOpen = mySystemMenuIsOpen = true;
             }
