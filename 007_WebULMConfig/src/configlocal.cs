@@ -425,18 +425,18 @@ namespace WebULMConfig {
         contextMenu.IsEnabled = true;
         contextMenu.PlacementTarget = sender as Button;
         contextMenu.Placement = System.Windows.Controls.Primitives.PlacementMode.Left;
-        Binding tempBinding = new Binding("ActualHeight");
-        tempBinding.Source = SystemMenuButton.ContextMenu;
-        tempBinding.Converter = new ReturnParameterConverter();
-        tempBinding.ConverterParameter = SystemMenuButton.ActualHeight;
+        Binding verticalOffsetBinding = new Binding("ActualHeight");
+        verticalOffsetBinding.Source = SystemMenuButton.ContextMenu;
+        verticalOffsetBinding.Converter = new ReturnParameterConverter();
+        verticalOffsetBinding.ConverterParameter = SystemMenuButton.ActualHeight;
         // Both offsets are bound to the menu's own size through the converter, and the button's
         // size is passed as the parameter.
-        contextMenu.SetBinding(ContextMenu.VerticalOffsetProperty, tempBinding);
-        Binding tempBinding2 = new Binding("ActualWidth");
-        tempBinding2.Source = SystemMenuButton.ContextMenu;
-        tempBinding2.Converter = new ReturnParameterConverter();
-        tempBinding2.ConverterParameter = SystemMenuButton.ActualWidth;
-        contextMenu.SetBinding(ContextMenu.HorizontalOffsetProperty, tempBinding2);
+        contextMenu.SetBinding(ContextMenu.VerticalOffsetProperty, verticalOffsetBinding);
+        Binding horizontalOffsetBinding = new Binding("ActualWidth");
+        horizontalOffsetBinding.Source = SystemMenuButton.ContextMenu;
+        horizontalOffsetBinding.Converter = new ReturnParameterConverter();
+        horizontalOffsetBinding.ConverterParameter = SystemMenuButton.ActualWidth;
+        contextMenu.SetBinding(ContextMenu.HorizontalOffsetProperty, horizontalOffsetBinding);
         contextMenu.IsOpen = mySystemMenuIsOpen = true;
       }
     }
