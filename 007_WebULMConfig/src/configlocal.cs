@@ -62,7 +62,6 @@ namespace WebULMConfig {
       if (App.Globals.UserIsLoggedIn) {
         if (e.Result) {
           if (e.retOrders.Length > 0) {
-            System.Action action = null;
             NoQueryResultsBanner.Visibility = System.Windows.Visibility.Collapsed;
             SearchBanner.Visibility = ResultsHint.Visibility = System.Windows.Visibility.Visible;
             SearchResults.Visibility = System.Windows.Visibility.Visible;
@@ -81,7 +80,7 @@ namespace WebULMConfig {
               SearchResults.SelectedItem = preselect;
               // Scrolling is deferred through the dispatcher so the grid can generate rows for the
               // new ItemsSource first.
-              Dispatcher.BeginInvoke(action ?? (action = () => SearchResults.ScrollIntoView(preselect, null)));
+              Dispatcher.BeginInvoke(new System.Action(() => SearchResults.ScrollIntoView(preselect, null)));
             }
           }
           else {
