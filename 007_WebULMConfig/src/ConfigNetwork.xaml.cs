@@ -59,9 +59,9 @@ namespace WebULMConfig
             }
             sArgs += "\"";
 
-            var addAlternateHostsExe = App.SimStationExecutablesDirectory + @"SetAlternateHosts.exe";
+            var setAlternateHostsExe = App.SimStationExecutablesDirectory + @"SetAlternateHosts.exe";
 
-            if (!File.Exists(addAlternateHostsExe))
+            if (!File.Exists(setAlternateHostsExe))
             {
                 MessageBox.Show("Unable to run SetAlternateHosts.exe. Please contact Support" + App.GetSupportEmailAddress(App.GetRoutingCode()) + ".",
                                 "AlternateHosts.lst", MessageBoxButton.OK, MessageBoxImage.Error);
@@ -71,7 +71,7 @@ namespace WebULMConfig
             Process p = null;
             try
             {
-                p = Process.Start(new ProcessStartInfo(addAlternateHostsExe, sArgs) { CreateNoWindow = true, WindowStyle = ProcessWindowStyle.Hidden, UseShellExecute = true, Verb = "runas" });
+                p = Process.Start(new ProcessStartInfo(setAlternateHostsExe, sArgs) { CreateNoWindow = true, WindowStyle = ProcessWindowStyle.Hidden, UseShellExecute = true, Verb = "runas" });
             }
             catch (Exception ex)
             {
