@@ -41,11 +41,11 @@ namespace WebULMConfig
 
             // The first entry of the back stack is the page the user just left. If that was the
             // sign-in page, it is removed so Back does not lead to it again.
-            System.Collections.IEnumerator i = (Application.Current.MainWindow as NavigationWindow).BackStack.GetEnumerator();
+            System.Collections.IEnumerator backStackEnumerator = (Application.Current.MainWindow as NavigationWindow).BackStack.GetEnumerator();
 
-            i.Reset();
-            i.MoveNext(); // go to current node
-            if ((i.Current as JournalEntry).Source.ToString().EndsWith("LogIn.xaml"))
+            backStackEnumerator.Reset();
+            backStackEnumerator.MoveNext(); // go to current node
+            if ((backStackEnumerator.Current as JournalEntry).Source.ToString().EndsWith("LogIn.xaml"))
             {
                 App.NavigationService.RemoveBackEntry();
             }
