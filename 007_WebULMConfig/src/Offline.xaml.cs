@@ -90,15 +90,15 @@ namespace WebULMConfig
                 {
                     DocumentPaginator _dp = ((IDocumentPaginatorSource)oToPrint).DocumentPaginator;
                     // Page size follows the user's chosen paper size in device-independent units.
-                    _dp.PageSize = new Size((double)_pt.PageMediaSize.Width.Value, (double)_pt.PageMediaSize.Height.Value);
+                    _dp.PageSize = new Size(_pt.PageMediaSize.Width.Value, _pt.PageMediaSize.Height.Value);
                     Thickness _padding = oToPrint.PagePadding;
                     // Each margin is at least the printer's non-printable border; for example, a
                     // 816-wide page with imageable origin 48 and extent 720 gives a right margin
                     // of at least 48.
                     oToPrint.PagePadding = new Thickness(Math.Max(ia.OriginWidth, _padding.Left),
                                                          Math.Max(ia.OriginHeight, _padding.Top),
-                                                         Math.Max((double)_pt.PageMediaSize.Width.Value - (ia.OriginWidth + ia.ExtentWidth), _padding.Right),
-                                                         Math.Max((double)_pt.PageMediaSize.Height.Value - (ia.OriginHeight + ia.ExtentHeight), _padding.Bottom));
+                                                         Math.Max(_pt.PageMediaSize.Width.Value - (ia.OriginWidth + ia.ExtentWidth), _padding.Right),
+                                                         Math.Max(_pt.PageMediaSize.Height.Value - (ia.OriginHeight + ia.ExtentHeight), _padding.Bottom));
                     // One column spanning the page; FlowDocument otherwise splits text into narrow
                     // columns.
                     oToPrint.ColumnWidth = double.PositiveInfinity;
