@@ -24,8 +24,7 @@ namespace WebULMConfig
                 InstallInstructionsStack.Visibility = Visibility.Collapsed;
 
                 FlowDocument flowDoc = new FlowDocument();
-                Paragraph _p = new Paragraph(new Run("From any computer with an internet connection navigate to"));
-                flowDoc.Blocks.Add(_p);
+                flowDoc.Blocks.Add(new Paragraph(new Run("From any computer with an internet connection navigate to")));
                 Hyperlink _hl = new Hyperlink(new Run(App.CustomerLoginWebsiteAddress));
                 // Throws UriFormatException if the configured address is not absolute.
                 _hl.NavigateUri = new Uri(App.CustomerLoginWebsiteAddress, UriKind.Absolute);
@@ -44,8 +43,7 @@ namespace WebULMConfig
                 InstallInstructionsStack.Visibility = Visibility.Visible;
 
                 FlowDocument flowDoc = new FlowDocument();
-                Paragraph _p = new Paragraph(new Run("From any computer with an internet connection navigate to"));
-                flowDoc.Blocks.Add(_p);
+                flowDoc.Blocks.Add(new Paragraph(new Run("From any computer with an internet connection navigate to")));
 
                 Hyperlink _hl = new Hyperlink(new Run(App.CustomerLoginWebsiteAddress));
                 _hl.NavigateUri = new Uri(App.CustomerLoginWebsiteAddress, UriKind.Absolute);
