@@ -56,7 +56,7 @@ namespace WebULMConfig
                 ((NavigationWindow)System.Windows.Application.Current.MainWindow).BackStack.GetEnumerator();
             backStackEnumerator.Reset();
             backStackEnumerator.MoveNext();
-            if ((backStackEnumerator.Current as JournalEntry).Source.ToString().EndsWith("LogIn.xaml") == true)
+            if ((backStackEnumerator.Current as JournalEntry).Source.ToString().EndsWith("LogIn.xaml"))
             {
                 App.NavigationService.RemoveBackEntry();
             }
