@@ -207,9 +207,9 @@ Partial Public NotInheritable Class DatabaseUtilites
 
         'Copy the user material group if necessary
         If bIsUserMatinfo Then
-            Dim BeefyArray As New List(Of Integer)(MatInfoCopy.MaterialGroupID)
-            BeefyArray.Add(IntegerUtilities.iGetMaterialGroupID(Database, "User Materials"))
-            MatInfoCopy.MaterialGroupID = BeefyArray.ToArray
+            Dim GroupIDs As New List(Of Integer)(MatInfoCopy.MaterialGroupID)
+            GroupIDs.Add(IntegerUtilities.iGetMaterialGroupID(Database, "User Materials"))
+            MatInfoCopy.MaterialGroupID = GroupIDs.ToArray
         End If
 
         lstMatInfo.Add(MatInfoCopy)

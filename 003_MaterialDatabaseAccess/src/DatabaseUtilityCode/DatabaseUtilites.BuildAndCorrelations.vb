@@ -452,7 +452,7 @@ Partial Public NotInheritable Class DatabaseUtilites
             For Each iID As Integer In MatInfoList
                 ' The link is made only through this constructor call; the object it returns is
                 ' not kept here.
-                Dim test = New PropertyDatabaseMaterialCorrelationLink(Database, iID, NewCorrelation.ID)
+                Dim NewMatCorrLink = New PropertyDatabaseMaterialCorrelationLink(Database, iID, NewCorrelation.ID)
             Next
 
         End If

@@ -99,10 +99,10 @@ Partial Public NotInheritable Class DatabaseUtilites
                 ' later saves reuse it.
                 If [Database].UserDatabasePath.Trim = "" Then
                     Dim exeDirectory As String = Path.GetDirectoryName(Assembly.GetExecutingAssembly.Location)
-                    Dim iniThing As New MaterialDatabaseAccess.IniFileAccess.IniFile
-                    iniThing.Load(Path.Combine(exeDirectory, "HXS.ini"), False)
+                    Dim Ini As New MaterialDatabaseAccess.IniFileAccess.IniFile
+                    Ini.Load(Path.Combine(exeDirectory, "HXS.ini"), False)
 
-                    [Database].UserDatabasePath = iniThing.GetKeyValue("HXS", "MatDBuserMaterials")
+                    [Database].UserDatabasePath = Ini.GetKeyValue("HXS", "MatDBuserMaterials")
                 End If
 
 

@@ -61,17 +61,17 @@ Public NotInheritable Class StringUtilities
 
 
         'We want the <Product Form> name to be the first entry.
-        Dim sFormatList As New MaterialNameBuilder(sFormat, False)
+        Dim NameBuilder As New MaterialNameBuilder(sFormat, False)
 
 
-        SecondName = sFormatList.sGetNameList(MatInfo, "")
+        SecondName = NameBuilder.sGetNameList(MatInfo, "")
 
         ' We should have at most one name, kill the rest.
         sFormat = "{EVVOTIX Name}{ASME}"
-        sFormatList.sMaterialNameFormat = sFormat
+        NameBuilder.sMaterialNameFormat = sFormat
         ' Only element 0 is read, so sGetNameList must return at least one entry for this format.
         ' The same requirement holds for SecondName(0) below.
-        firstName = sFormatList.sGetNameList(MatInfo, "")(0)
+        firstName = NameBuilder.sGetNameList(MatInfo, "")(0)
 
         ' The full format already contains {EVVOTIX Name} and {ASME}. When that short name
         ' exists, only SecondName(0) is shown. When it is blank, the first stored name is used,
@@ -521,21 +521,21 @@ Public NotInheritable Class StringUtilities
 
         'Create a new StringBuilder object to rebuild a comma-separated list of names
         'without running the risk of a leading comma (stemming from an empty EVVOTIX Name).
-        Dim sOldForm As New StringBuilder("")
+        Dim NamesBuilder As New StringBuilder("")
 
         For Each n In MatInfo.Names
 
             'Ignore empty names
-            If sOldForm.ToString <> "" And n.Trim <> "" Then
-                sOldForm.Append("," + n)
+            If NamesBuilder.ToString <> "" And n.Trim <> "" Then
+                NamesBuilder.Append("," + n)
             ElseIf n.Trim <> "" Then
-                sOldForm.Append(n)
+                NamesBuilder.Append(n)
             End If
 
 
         Next
 
-        Return sOldForm.ToString
+        Return NamesBuilder.ToString
 
     End Function
 

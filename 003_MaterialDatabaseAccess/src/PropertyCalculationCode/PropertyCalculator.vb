@@ -399,13 +399,13 @@ Namespace PropertyCalculationCode
 					FoundCorr = LowRangeLowLimitList.ToList.Item(0)
 				End If
 				Correlation = FoundCorr
-				Dim cachee As CorrelationCacheItem
-				With cachee
+				Dim CacheItem As CorrelationCacheItem
+				With CacheItem
 					.Correlation = FoundCorr
 					.MaterialID = MatId
 					.PhysicalProperty = Prop
 				End With
-				Database.CorrelationCacheList.Add(cachee)
+				Database.CorrelationCacheList.Add(CacheItem)
 				Return Correlation
 			End If
 		End Function

@@ -227,22 +227,22 @@ Public Module UOMAccess
 
     Public Function GetListOfUnits(sUOMTitle As String) As List(Of String)
         Dim s As New List(Of String)
-        Dim Uom_MechanicalStress As Object = FindUOMFromTitle(sUOMTitle.Trim)
+        Dim UnitGroup As Object = FindUOMFromTitle(sUOMTitle.Trim)
         Dim lU As Object
-        If Uom_MechanicalStress Is Nothing Then Return s
-        For lU = 0 To Uom_MechanicalStress.GetEnumDisplayCount - 1
-            s.Add(Uom_MechanicalStress.GetEnumDisplay(lU))
+        If UnitGroup Is Nothing Then Return s
+        For lU = 0 To UnitGroup.GetEnumDisplayCount - 1
+            s.Add(UnitGroup.GetEnumDisplay(lU))
         Next
         s.Sort()
         Return s
     End Function
     Public Function GetListOfUnits(iUOMIndex As Integer) As List(Of String)
         Dim s As New List(Of String)
-        Dim Uom_MechanicalStress As Object = UOM_data.GetUnit(iUOMIndex)
+        Dim UnitGroup As Object = UOM_data.GetUnit(iUOMIndex)
         Dim lU As Object
-        If Uom_MechanicalStress Is Nothing Then Return s
-        For lU = 0 To Uom_MechanicalStress.GetEnumDisplayCount - 1
-            s.Add(Uom_MechanicalStress.GetEnumDisplay(lU))
+        If UnitGroup Is Nothing Then Return s
+        For lU = 0 To UnitGroup.GetEnumDisplayCount - 1
+            s.Add(UnitGroup.GetEnumDisplay(lU))
         Next
         s.Sort()
         Return s
@@ -251,12 +251,12 @@ Public Module UOMAccess
     Public Function Convert(uomObjIndex As Integer, sFromUnits As String, sToUnits As String, dValueToConvert As Double) As Double
         Try
             GetUOMData()
-            Dim Uom_MechanicalStress = UOM_data.GetUnit(uomObjIndex)
+            Dim UnitGroup = UOM_data.GetUnit(uomObjIndex)
             ' The comparison is exact and case-sensitive. Equal names return the value unchanged
             ' without calling the component.
             If sFromUnits <> sToUnits Then
                 ' only attempt to convert units if they aren't the same units
-                Return Uom_MechanicalStress.Convert(sFromUnits, sToUnits, dValueToConvert)
+                Return UnitGroup.Convert(sFromUnits, sToUnits, dValueToConvert)
             End If
             Return dValueToConvert
         Catch ex As InvalidCastException

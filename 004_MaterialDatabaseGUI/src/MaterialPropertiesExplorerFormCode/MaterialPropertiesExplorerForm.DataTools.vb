@@ -242,12 +242,12 @@ Partial Public Class MaterialPropertiesExplorerForm
                 If sIndVarUnits.Trim = String.Empty OrElse UOMAccess.IsInvalidUnit(sIndVarUnits, pc.Correlation.IndependentVariables(0).UOMobjIndex) Then sIndVarUnits = pc.Correlation.IndependentVariables(0).Units
                 If sDepVarUnits.Trim = String.Empty OrElse UOMAccess.IsInvalidUnit(sDepVarUnits, pc.Correlation.DependentVariable.UOMobjIndex) Then sDepVarUnits = pc.Correlation.DependentVariable.Units
                 Dim x As Double = pc.CalculatePointValue(IndVar, sIndVarUnits, sDepVarUnits)
-                Dim sex As String = String.Empty
+                Dim sResult As String = String.Empty
                 If x <> -1.0E+24 Then
                     ' Written as " = value", so the result box reads as a continuation of the
                     ' input, for example " = 7.85".
-                    sex = " = " & x.ToString
-                    CalculatePointValueOnCorrGraphChart.Result = sex
+                    sResult = " = " & x.ToString
+                    CalculatePointValueOnCorrGraphChart.Result = sResult
                     CalculatePointValueOnCorrGraphChart.DepVarUnits = sDepVarUnits                 ' This is correct
                     CalculatePointValueOnCorrGraphChart.IndVarUnits = sIndVarUnits                 ' This is correct
                 End If
