@@ -89,7 +89,7 @@ Public Class EditMaterialCorrelationLinksForm
              RelatedLinks, MatInfo In
              Correlation.Parent.MaterialInfo
              Where Link.MaterialID = MatInfo.ID
-             Order By CInt(MatInfo.ID)).Select _
+             Order By MatInfo.ID).Select _
                 (Function(c) c.MatInfo)
 
         ' Clear all of the rows from the corr link view.

@@ -104,7 +104,7 @@ Public Class EditMaterialInfoForm
     Private Sub FillProductFormComboBox()
         FormComboBox.Items.Clear()
         For Each ProductForm In DatabaseUtilityCode.ProductFormsList.AvailableProductForms
-            FormComboBox.Items.Add(ProductForm.ToString)
+            FormComboBox.Items.Add(ProductForm)
         Next
     End Sub
     Private Sub FillNamesGrid()

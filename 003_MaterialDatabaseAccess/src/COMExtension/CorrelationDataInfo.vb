@@ -39,7 +39,7 @@ Public Class CorrelationDataInfo
   End Property
   Public ReadOnly Property SourceCount() As Integer Implements ICorrelationDataInfo.SourceCount
     Get
-      Return CInt(Aggregate itm In Me.Source Into Count())
+      Return Aggregate itm In Me.Source Into Count()
     End Get
   End Property
 

@@ -236,7 +236,7 @@ Namespace DatabaseUtilityCode
                 ' A single placeholder row with code 0 is added when MaterialInfo is Nothing. An
                 ' empty but present MaterialInfo gives no rows.
                 Dim CurrentRow As MaterialDataRow = MatList.AddRow(Cols.Count)
-                CurrentRow.ColumnValues(ColCode.ColumnIndex) = CType(0, String)
+                CurrentRow.ColumnValues(ColCode.ColumnIndex) = "0"
                 CurrentRow.ColumnValues(ColDisplayName.ColumnIndex) = "No material data were loaded."
             End If
 

@@ -218,7 +218,7 @@ Public NotInheritable Class StringUtilities
         Next
         ' The header starts with a blank line but ends without a line break, so one is added
         ' before the first row.
-        Dim sMatInfo As String = sMaterialInfoHeader.ToString + vbCrLf
+        Dim sMatInfo As String = sMaterialInfoHeader + vbCrLf
         For Each MatInfo In List
             Dim MatString As String = sGetMaterialInfo(MatInfo)
             sMatInfo = sMatInfo + MatString
@@ -296,7 +296,7 @@ Public NotInheritable Class StringUtilities
         ' becomes "| 42   ".
         info.Append("|" + MatInfo.ID.ToString.PadLeft(MatInfo.ID.ToString.Length + 1).PadRight(6))
         Dim sCurrentString As String = ""
-        sCurrentString = sNames.ToString
+        sCurrentString = sNames
         ' Each column is a bar, three spaces and the value, padded to the width given here.
         ' PadRight never truncates, so a value longer than width minus 3 pushes every later column
         ' to the right; a 90-character name list makes this column 94 wide instead of 86.
@@ -329,7 +329,7 @@ Public NotInheritable Class StringUtilities
         sCurrentString = MatInfo.MaxDimension.ToString
         info.Append("|" + sCurrentString.PadLeft(sCurrentString.Length + 3).PadRight(20))
 
-        sCurrentString = MatInfo.StrengthTable.ToString
+        sCurrentString = MatInfo.StrengthTable
         info.Append("|" + sCurrentString.PadLeft(sCurrentString.Length + 3).PadRight(20))
 
         sCurrentString = MatInfo.ExternalPressureChart.ToString
@@ -455,7 +455,7 @@ Public NotInheritable Class StringUtilities
 
         Dim sInfoString As String = sGetMaterialInfoHeader()
         ' AppendLine ends the header row so the first material row starts on its own line.
-        s.AppendLine(sInfoString.ToString())
+        s.AppendLine(sInfoString)
 
         'Select * from PropertyDatabaseMaterialInfo where matinfo.id in matgrp.ID
         Dim list = (From MatInfo In MatGrp.Parent.MaterialInfo

@@ -215,7 +215,7 @@ Public Class ObjectComparer
             If TypeOf (p(0)).GetValue(obj, Nothing) Is Array Then
                 strName = ""
             Else
-                strName = CStr((p(0)).GetValue(obj, Nothing).ToString())
+                strName = (p(0)).GetValue(obj, Nothing).ToString()
             End If
         End If
 
@@ -245,8 +245,8 @@ Public Class ObjectComparer
             If x.GetType().IsValueType OrElse (x.GetType() Is GetType(String)) Then
                 If (x <> y) Then
                     Dim strMessage As String
-                    strMessage = xName & " = " & Curlify(CStr(x.ToString)) & ";"
-                    strMessage = strMessage & yName & " = " & Curlify(CStr(y.ToString))
+                    strMessage = xName & " = " & Curlify(x.ToString) & ";"
+                    strMessage = strMessage & yName & " = " & Curlify(y.ToString)
                     vResults.Add(strMessage)
                     Return vResults
                 End If

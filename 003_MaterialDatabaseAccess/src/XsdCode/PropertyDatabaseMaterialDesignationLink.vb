@@ -22,7 +22,7 @@ Public Class PropertyDatabaseMaterialDesignationLink
     <System.Xml.Serialization.XmlIgnoreAttribute> _
     Public Property [Parent]() As PropertyDatabase
         Get
-            Return CType(Me._Parent,PropertyDatabase)
+            Return Me._Parent
         End Get
         Set
             Me._Parent = value
