@@ -102,19 +102,13 @@ Public Class DatabaseTypeConverter
   Public Overrides Function ConvertFrom(context As ITypeDescriptorContext, culture As CultureInfo, value As Object) As Object
     If TypeOf value Is XsdCode.PropertyDatabaseMaterialInfo Then
       Dim MatOfInterest As XsdCode.PropertyDatabaseMaterialInfo = CType(value, XsdCode.PropertyDatabaseMaterialInfo)
-      Dim retMaterial As New COMExtension.Material()
-      retMaterial = CType(TypeCopier.CopyObjectProperties(MatOfInterest, GetType(COMExtension.Material)), COMExtension.Material)
-      Return retMaterial
+      Return CType(TypeCopier.CopyObjectProperties(MatOfInterest, GetType(COMExtension.Material)), COMExtension.Material)
     ElseIf TypeOf value Is XsdCode.PropertyDatabaseCorrelation Then
       Dim CorrObj As XsdCode.PropertyDatabaseCorrelation = CType(value, XsdCode.PropertyDatabaseCorrelation)
-      Dim retCorrelation As New COMExtension.Correlation()
-      retCorrelation = CType(TypeCopier.CopyObjectProperties(CorrObj, GetType(COMExtension.Correlation)), COMExtension.Correlation)
-      Return retCorrelation
+      Return CType(TypeCopier.CopyObjectProperties(CorrObj, GetType(COMExtension.Correlation)), COMExtension.Correlation)
     ElseIf TypeOf value Is XsdCode.PropertyDatabaseDesignation Then
       Dim DsgObj As XsdCode.PropertyDatabaseDesignation = CType(value, XsdCode.PropertyDatabaseDesignation)
-      Dim retDesignation As New COMExtension.Designation()
-      retDesignation = CType(TypeCopier.CopyObjectProperties(DsgObj, GetType(COMExtension.Designation)), COMExtension.Designation)
-      Return retDesignation
+      Return CType(TypeCopier.CopyObjectProperties(DsgObj, GetType(COMExtension.Designation)), COMExtension.Designation)
     Else
       Return MyBase.ConvertFrom(context, culture, value)
     End If

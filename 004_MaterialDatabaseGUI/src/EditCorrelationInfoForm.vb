@@ -475,8 +475,7 @@ Public Class EditCorrelationInfoForm
     End Sub
     Private Sub FillUOMComboBoxes()
 
-        Dim UOMList As New List(Of String)
-        UOMList = UOMAccess.GetListOfUOM
+        Dim UOMList As List(Of String) = UOMAccess.GetListOfUOM
 
         DependentVariableUOMComboBox.Items.Clear()
         IndependentVariableUOMComboBox.Items.Clear()

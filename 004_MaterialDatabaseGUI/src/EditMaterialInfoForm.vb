@@ -190,11 +190,7 @@ Public Class EditMaterialInfoForm
         Return sList.ToArray
     End Function
     Private Function sGetMatGroups() As String()
-        Dim sGroupNameList As List(Of String) = New List(Of String)
-
-        Dim sGroupNames() As String = DatabaseUtilityCode.StringUtilities.sGetMaterialGroupNames(MainForm.Database).ToArray
-
-        Return sGroupNames
+        Return DatabaseUtilityCode.StringUtilities.sGetMaterialGroupNames(MainForm.Database).ToArray
     End Function
 
     Private Function sGetFormName() As String

@@ -72,8 +72,7 @@ Namespace COMExtension
         Public Shadows Property DataInfo() As CorrelationDataInfo Implements ICorrelation.DataInfo
             Get
                 '   Need this to convert to the Proper Type for COM.
-                Dim obj = CType(TypeCopier.CopyObjectProperties(MyBase.DataInfo, GetType(CorrelationDataInfo)), CorrelationDataInfo)
-                Return obj
+                Return CType(TypeCopier.CopyObjectProperties(MyBase.DataInfo, GetType(CorrelationDataInfo)), CorrelationDataInfo)
             End Get
             Set(value As CorrelationDataInfo)
                 ' The setter stores the value directly in the base property.
@@ -93,8 +92,7 @@ Namespace COMExtension
             Get
                 ' The getter returns the converted result of TypeCopier.CopyObjectProperties,
                 ' while the setter stores the value directly.
-                Dim obj = CType(TypeCopier.CopyObjectProperties(IndependentVariables(Index), GetType(CorrelationIndependentVariable)), CorrelationIndependentVariable)
-                Return obj
+                Return CType(TypeCopier.CopyObjectProperties(IndependentVariables(Index), GetType(CorrelationIndependentVariable)), CorrelationIndependentVariable)
             End Get
             Set(value As CorrelationIndependentVariable)
                 ' Index goes straight to IndependentVariables with no range check.
@@ -106,8 +104,7 @@ Namespace COMExtension
             Get
                 ' The getter converts through TypeCopier to the type ICorrelation declares, while
                 ' the setter stores the value as given.
-                Dim obj = CType(TypeCopier.CopyObjectProperties(MyBase.PropertyTable, GetType(CorrelationPropertyTable)), CorrelationPropertyTable)
-                Return obj
+                Return CType(TypeCopier.CopyObjectProperties(MyBase.PropertyTable, GetType(CorrelationPropertyTable)), CorrelationPropertyTable)
             End Get
             Set(value As CorrelationPropertyTable)
                 MyBase.PropertyTable = value

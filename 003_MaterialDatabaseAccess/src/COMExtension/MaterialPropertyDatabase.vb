@@ -43,9 +43,7 @@ Public Class MaterialPropertyDatabase
         Get
             ' The getter returns a COM Material that TypeCopier builds from the stored entry. The
             ' setter stores the passed object directly.
-            Dim MatCopy As COMExtension.Material
-            MatCopy = TypeCopier.CopyObjectProperties(MaterialInfo(iIndx), GetType(COMExtension.Material))
-            Return MatCopy
+            Return TypeCopier.CopyObjectProperties(MaterialInfo(iIndx), GetType(COMExtension.Material))
         End Get
         Set(ByVal value As COMExtension.Material)
             MaterialInfo(iIndx) = value
@@ -66,9 +64,7 @@ Public Class MaterialPropertyDatabase
     '''<remarks/>    
     Property Correlations(ByVal iIndx As Integer) As Correlation Implements IPropertyDatabase.Correlations
         Get
-            Dim RetCorr As New COMExtension.Correlation
-            RetCorr = TypeCopier.CopyObjectProperties(Me.Correlation(iIndx), GetType(COMExtension.Correlation))
-            Return RetCorr
+            Return TypeCopier.CopyObjectProperties(Me.Correlation(iIndx), GetType(COMExtension.Correlation))
         End Get
         Set(ByVal value As Correlation)
             Me.Correlation(iIndx) = value
@@ -88,9 +84,7 @@ Public Class MaterialPropertyDatabase
     '''<remarks/>    
     Property Designations(ByVal iIndx As Integer) As Designation Implements IPropertyDatabase.Designations
         Get
-            Dim RetDes As New COMExtension.Designation
-            RetDes = TypeCopier.CopyObjectProperties(Me.Designation(iIndx), GetType(COMExtension.Designation))
-            Return RetDes
+            Return TypeCopier.CopyObjectProperties(Me.Designation(iIndx), GetType(COMExtension.Designation))
         End Get
         Set(ByVal value As Designation)
             Me.Designation(iIndx) = value

@@ -220,9 +220,7 @@ Partial Public NotInheritable Class DatabaseUtilites
     Public Shared Function BuildPropertyCurve(ByRef Database As PropertyDatabase, ByVal iMatID As Integer, ByVal iProp As PhysicalProperty, ByVal dMin As Double, ByVal dMax As Double,
                                               ByVal dStep As Double, ByVal sIndVarUnits As String, ByVal sDepVarUnits As String) As PropertyCurve
 
-        Dim PropCurve As New PropertyCurve
-
-        PropCurve = PropertyCalculator.BuildPropertyCurve(Database, iMatID, iProp, dMin, dMax, dStep, sIndVarUnits, sDepVarUnits)
+        Dim PropCurve As PropertyCurve = PropertyCalculator.BuildPropertyCurve(Database, iMatID, iProp, dMin, dMax, dStep, sIndVarUnits, sDepVarUnits)
         ' Every call appends the curve, so repeated calls with the same arguments add duplicate
         ' curves.
         Database.PropertyCurves.Add(PropCurve)
@@ -244,9 +242,7 @@ Partial Public NotInheritable Class DatabaseUtilites
                         System.IO.FileMode.Open,
                         System.IO.FileAccess.Read)
         Dim xmlStream As XmlReader = XmlReader.Create(aFile)
-        Dim NewDatabase As New PropertyDatabase
-
-        NewDatabase = DirectCast(formatter.Deserialize(xmlStream), PropertyDatabase)
+        Dim NewDatabase As PropertyDatabase = DirectCast(formatter.Deserialize(xmlStream), PropertyDatabase)
 
         aFile.Close()
         Return NewDatabase
@@ -418,16 +414,13 @@ Partial Public NotInheritable Class DatabaseUtilites
     ''' ToList throws.
     ''' </summary>
     Public Shared Function AddCorrelationCopy(ByRef Database As PropertyDatabase, ByVal CorrelationToCopy As PropertyDatabaseCorrelation, ByVal bKeepMaterialInfoLinks As Boolean, Optional ByVal bIsUserCorrelation As Boolean = False) As PropertyDatabaseCorrelation
-        Dim AllCorrelations As New List(Of PropertyDatabaseCorrelation)
-        AllCorrelations = Database.Correlation.ToList
+        Dim AllCorrelations As List(Of PropertyDatabaseCorrelation) = Database.Correlation.ToList
         Dim NewCorrelation As PropertyDatabaseCorrelation = CType(CorrelationToCopy.Clone, PropertyDatabaseCorrelation)
 
-        Dim sNewSources As New List(Of String)
-        sNewSources = NewCorrelation.DataInfo.Source.ToList
+        Dim sNewSources As List(Of String) = NewCorrelation.DataInfo.Source.ToList
         sNewSources.Add("(Copy)")
 
-        Dim sNewNotes As New List(Of String)
-        sNewNotes = NewCorrelation.DataInfo.Note.ToList
+        Dim sNewNotes As List(Of String) = NewCorrelation.DataInfo.Note.ToList
         sNewNotes.Add("This correlation is a copy of an existing correlation. If you modify this correlation, please indicate the source/citation of the modified correlation by updating the Source and Notes fields.")
 
         NewCorrelation.DataInfo.Note = sNewNotes.ToArray

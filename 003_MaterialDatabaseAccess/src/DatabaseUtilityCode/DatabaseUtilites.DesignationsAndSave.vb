@@ -17,7 +17,6 @@ Partial Public NotInheritable Class DatabaseUtilites
         Dim DesignationIDs As IEnumerable(Of Integer)
         Dim DesignationList1 As IEnumerable(Of PropertyDatabaseDesignation)
         Dim DesignationList2 As IEnumerable(Of PropertyDatabaseDesignation)
-        Dim RetList As New List(Of PropertyDatabaseDesignation)
 
         ' Get the links for the specified material info
         DesignationLinks = From MatLink In Database.MaterialDesignationLink Where MatLink.MaterialID = MatInfo.ID
@@ -33,8 +32,7 @@ Partial Public NotInheritable Class DatabaseUtilites
 
         ' ToList runs the deferred queries here. A link whose DesignationID has no matching
         ' designation throws at this point.
-        RetList = DesignationList2.ToList
-        Return RetList.ToList
+        Return DesignationList2.ToList
     End Function
     ''' <summary>
     ''' Returns a list of designations of the specified designation type for the specified material database

@@ -214,7 +214,7 @@ Namespace PropertyCalculationCode
 						' A*x^B. With A=3, B=2 and x=4, that is 48.
 						Result = CoefA * dIndependentVariable ^ CoefB
 					Case CorrelationalForm.tableinterpolation
-						Dim TableRecords As New List(Of PropertyDatabaseCorrelationPropertyTableTableRecords)
+						Dim TableRecords As List(Of PropertyDatabaseCorrelationPropertyTableTableRecords)
 						If Correlation.PropertyTable Is Nothing Then
 							Result = RMISS
 						Else
@@ -478,8 +478,7 @@ Namespace PropertyCalculationCode
 			If Prop = PhysicalProperty.ModulusOfElasticity Then
 				Dim TabHighVal As Double = Corr.IndependentVariables(0).HighValue
 				If Corr.FunctionalForm = CorrelationalForm.tableinterpolation Then
-					Dim TabCur As New List(Of PropertyDatabaseCorrelationPropertyTableTableRecords)
-					TabCur = Correlation.PropertyTable.TableRecords.ToList
+					Dim TabCur As List(Of PropertyDatabaseCorrelationPropertyTableTableRecords) = Correlation.PropertyTable.TableRecords.ToList
 					' For a tabulated modulus, the limit is the largest x with a positive value.
 					' With records 100→200, 500→150 and 600→0, the limit is 500.
 					Dim FilteredList1 As IEnumerable(Of PropertyDatabaseCorrelationPropertyTableTableRecords) = From Rec As PropertyDatabaseCorrelationPropertyTableTableRecords In TabCur Where Rec.DependentVariableValue > 0 Select Rec

@@ -370,9 +370,7 @@ Namespace XsdCode
         Private tableInterpolationMethodField As InterpolationMethod
 
         Public Sub New()
-            Dim TR As New List(Of PropertyDatabaseCorrelationPropertyTableTableRecords)
-
-            Me.TableRecords = TR.ToArray()
+            Me.TableRecords = New PropertyDatabaseCorrelationPropertyTableTableRecords() {}
             Me.TableInterpolationMethod = InterpolationMethod.linear
         End Sub
 
