@@ -408,10 +408,10 @@ Public Class EditCorrelationInfoForm
         For Each TableRow As DataGridViewRow In CorrelationPropertyTableDataGridView.Rows
 
             Dim NewTableRecord As New PropertyDatabaseCorrelationPropertyTableTableRecords
-            ' The exponent binds tighter than unary minus, so this is -1E24. The preset never
-            ' reaches the table, since a record is kept only after both cells overwrite it.
-            NewTableRecord.IndependentVariableValues(0) = -10 ^ 24
-            NewTableRecord.DependentVariableValue = -10 ^ 24
+            ' RMISS is -1E24. The preset never reaches the table, since a record is kept only
+            ' after both cells overwrite it.
+            NewTableRecord.IndependentVariableValues(0) = PropertyCalculationCode.PropertyCalculator.RMISS
+            NewTableRecord.DependentVariableValue = PropertyCalculationCode.PropertyCalculator.RMISS
 
             Dim IndependentVariableValueString As String = ""
             Dim DependentVariableValueString As String = ""

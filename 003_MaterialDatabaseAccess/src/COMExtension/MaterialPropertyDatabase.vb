@@ -137,7 +137,7 @@ Public Class MaterialPropertyDatabase
     Public Function GetMaterialIDFromName(ByVal MaterialName As String) As Integer Implements IPropertyDatabase.GetMaterialIDFromName
         ' The reverse of GetMaterialNameByID: the first material whose joined names, or one of
         ' them, are MaterialName; -32000 when none is.
-        GetMaterialIDFromName = (From Mat In MaterialInfo Where StringUtilities.sGetMaterialInfoNames(Mat) = MaterialName OrElse Mat.Names.Contains(MaterialName) Select Mat.ID).DefaultIfEmpty(-32000).First
+        GetMaterialIDFromName = (From Mat In MaterialInfo Where StringUtilities.sGetMaterialInfoNames(Mat) = MaterialName OrElse Mat.Names.Contains(MaterialName) Select Mat.ID).DefaultIfEmpty(PropertyCalculator.IMISS).First
     End Function
 
     Public Function GetMaterialNameByID(ByVal MaterialID As Integer) As String Implements IPropertyDatabase.GetMaterialNameByID
@@ -148,7 +148,7 @@ Public Class MaterialPropertyDatabase
         ' The number of the material's first "Mechanical Design Code" designation; -32000 when it
         ' has none or the number is not an integer.
         Dim Codes = GetDesignationsByType(Me, GetMatInfo(Me, MaterialID), "Mechanical Design Code", Nothing)
-        If Codes.Count = 0 OrElse Not Integer.TryParse(Codes(0).Number, GetMechanicalDesignCode) Then GetMechanicalDesignCode = -32000
+        If Codes.Count = 0 OrElse Not Integer.TryParse(Codes(0).Number, GetMechanicalDesignCode) Then GetMechanicalDesignCode = PropertyCalculator.IMISS
     End Function
 
 #Region "Correlation Limit Functions"
@@ -215,8 +215,8 @@ Public Class MaterialPropertyDatabase
 
         Dim CurList = PropCurvesDistinct.ToList()
 
-        ' When no curve of the material and type exists, the result is -1 * 10^24, which is -1E+24.
-        Dim RetVal As Double = -1 * (10 ^ 24)
+        ' When no curve of the material and type exists, the result is RMISS, which is -1E+24.
+        Dim RetVal As Double = PropertyCalculator.RMISS
 
         If CurList.Count > 0 Then
             RetVal = CurList(0).Interpolate(dIndependentVariable, InterpolationMethod.linear)
@@ -248,7 +248,7 @@ Public Class MaterialPropertyDatabase
         Dim CurList = PropCurvesDistinct.ToList()
 
         ' The same -1E+24 result is returned when no curve of the material matches PropertyType.
-        Dim RetVal As Double = -1 * (10 ^ 24)
+        Dim RetVal As Double = PropertyCalculator.RMISS
 
         If CurList.Count > 0 Then
             ' bAllowExtrapolation is passed to the curve, which handles values outside its range.

@@ -84,7 +84,7 @@ Namespace DatabaseUtilityCode
         Public Shared Sub CompareAndReportProp(sCase As String, MaterialID As Integer, PropertyToCheck As PhysicalProperty, OrigVal As Double, DatabaseVal As Double)
             Dim myFile As New IO.FileInfo("C:\EVVOTIX\EVVOTIX Material Property Explorer\CompareReport.txt")
             Dim sw As IO.StreamWriter = myFile.AppendText()
-            Dim dThis As Double = -1.0E+24
+            Dim dThis As Double = PropertyCalculator.RMISS
             Dim sThis As String = ""
             ' A nonzero original gives a relative difference. A zero original gives the plain
             ' absolute difference, which is still printed with a "%" sign.

@@ -89,16 +89,16 @@ Public NotInheritable Class IntegerUtilities
                         Where Dsg.DesignationType.Trim.ToLower = "evvotix"
                         Select Dsg.Number).Distinct()
         Dim lEVVOTIXNumbers = ldDesigListWithoutDuplicates.ToList()
-        If lEVVOTIXNumbers.Count = 0 Then Return -32000
+        If lEVVOTIXNumbers.Count = 0 Then Return PropertyCalculationCode.PropertyCalculator.IMISS
         Dim sEVVOTIXNumber As String, iTempEVVOTIXNumber As Integer
-        iTempEVVOTIXNumber = -32000
+        iTempEVVOTIXNumber = PropertyCalculationCode.PropertyCalculator.IMISS
         ' Only the first distinct number is tried; if it is not an integer, -32000 is returned
         ' even when a later number would parse.
         sEVVOTIXNumber = lEVVOTIXNumbers(0)
         If Integer.TryParse(sEVVOTIXNumber, iTempEVVOTIXNumber) Then
             Return iTempEVVOTIXNumber
         Else
-            Return -32000
+            Return PropertyCalculationCode.PropertyCalculator.IMISS
         End If
     End Function
 
@@ -109,7 +109,7 @@ Public NotInheritable Class IntegerUtilities
         MatGrpColl = From MatGrp In Database.MaterialGroup
             Where MatGrp.Name.Trim.ToLower = sMaterialGroupName.Trim.ToLower()
             Select MatGrp.ID
-        Dim iID As Integer = -32000
+        Dim iID As Integer = PropertyCalculationCode.PropertyCalculator.IMISS
         If MatGrpColl.Count > 0 Then
             iID = (MatGrpColl.ToList())(0)
         End If
@@ -179,7 +179,7 @@ Public NotInheritable Class IntegerUtilities
 
     Public Shared Function iGetMaterialIDFromEVVOTIXCode(ByVal Database As PropertyDatabase, ByVal iHTRIcode As Integer) As Integer
         Dim iFinalMatID As Integer
-        iFinalMatID = -32000
+        iFinalMatID = PropertyCalculationCode.PropertyCalculator.IMISS
         Dim DesigColl As IEnumerable(Of Integer) = From Desig In Database.Designation
                 Where Desig.DesignationType.Trim.ToLower = "evvotix" AndAlso Desig.Number.Trim = "" & iHTRIcode.ToString() & ""
                 Select Desig.ID Distinct

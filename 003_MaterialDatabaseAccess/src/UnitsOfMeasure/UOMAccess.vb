@@ -207,7 +207,7 @@ Public Module UOMAccess
             Return UOMDictionary(sUOMTitle.ToLower)
         End If
         ' Callers must check for -32000, because it is not a valid index.
-        Return -32000 'arbitrary number
+        Return PropertyCalculationCode.PropertyCalculator.IMISS 'arbitrary number
     End Function
 
 

@@ -24,15 +24,14 @@ Namespace XsdCode
         Private independentVariableValuesField() As Double
 
         Public Sub New()
-            ' VB's ^ operator always works in Double, so 10 ^ 24 is 1E+24 and the default is
-            ' -1E+24 with no integer overflow. The same default is used for unset numbers in all
-            ' these classes.
-            Me.DependentVariableValue = -1 * (10 ^ 24)
+            ' The default is RMISS, the Double -1E+24. The same default is used for unset numbers
+            ' in all these classes.
+            Me.DependentVariableValue = PropertyCalculationCode.PropertyCalculator.RMISS
             Dim vD As New List(Of Double)
 
             ' A new row starts with one independent value, so the array is never empty until it is
             ' replaced.
-            vD.Add(-1 * (10 ^ 24))
+            vD.Add(PropertyCalculationCode.PropertyCalculator.RMISS)
 
             Me.IndependentVariableValues = vD.ToArray()
         End Sub
@@ -92,8 +91,8 @@ Namespace XsdCode
         Public Sub New()
             ' Both ends start at -1E+24, so a new variable has a zero-width range until both are
             ' set.
-            Me.HighValue = -1 * (10 ^ 24)
-            Me.LowValue = -1 * (10 ^ 24)
+            Me.HighValue = PropertyCalculationCode.PropertyCalculator.RMISS
+            Me.LowValue = PropertyCalculationCode.PropertyCalculator.RMISS
             ' Strings start as "" instead of Nothing, so the serializer writes empty elements for
             ' them rather than leaving them out.
             Me.Name = ""
@@ -170,8 +169,8 @@ Namespace XsdCode
         Private unitsField As String
 
         Public Sub New()
-            Me.Value = -1 * (10 ^ 24)
-            Me.SubscriptLabel = -32000
+            Me.Value = PropertyCalculationCode.PropertyCalculator.RMISS
+            Me.SubscriptLabel = PropertyCalculationCode.PropertyCalculator.IMISS
             Me.Units = ""
         End Sub
 
@@ -297,8 +296,8 @@ Namespace XsdCode
             Me.Name = "New Independent Variable"
             Me.Units = ""
             Me.UnitOfMeasure = ""
-            Me.HighValue = -1 * (10 ^ 24)
-            Me.LowValue = -1 * (10 ^ 24)
+            Me.HighValue = PropertyCalculationCode.PropertyCalculator.RMISS
+            Me.LowValue = PropertyCalculationCode.PropertyCalculator.RMISS
         End Sub
 
         ''' <remarks/>

@@ -30,8 +30,8 @@ Namespace XsdCode
         Public Sub New()
             MyBase.New
 
-            Me.MinDimension = -32000
-            Me.MaxDimension = -32000
+            Me.MinDimension = PropertyCalculationCode.PropertyCalculator.IMISS
+            Me.MaxDimension = PropertyCalculationCode.PropertyCalculator.IMISS
             Me.Names = New String(0) {""}
             Me.NominalComposition = ""
             Me.[Class] = ""

@@ -243,7 +243,7 @@ Partial Public Class MaterialPropertiesExplorerForm
                 If sDepVarUnits.Trim = String.Empty OrElse UOMAccess.IsInvalidUnit(sDepVarUnits, pc.Correlation.DependentVariable.UOMobjIndex) Then sDepVarUnits = pc.Correlation.DependentVariable.Units
                 Dim x As Double = pc.CalculatePointValue(IndVar, sIndVarUnits, sDepVarUnits)
                 Dim sResult As String = String.Empty
-                If x <> -1.0E+24 Then
+                If x <> PropertyCalculator.RMISS Then
                     ' Written as " = value", so the result box reads as a continuation of the
                     ' input, for example " = 7.85".
                     sResult = " = " & x.ToString
