@@ -40,12 +40,12 @@ Public NotInheritable Class DllExports
             lpDispatch = 0
 
             If IsNothing(lpszObjectName) OrElse lpszObjectName.Trim = "" Then
-                Return iHex 'E_NOINTERFACE
+                Return iHex 'CLASS_E_CLASSNOTAVAILABLE
             ElseIf lpszObjectName.ToLower.Trim = "materialdatabaseaccess.propertydatabase" Then
                 lpDispatch = Marshal.GetIDispatchForObject(New MaterialPropertyDatabase)
             Else
                 lpDispatch = 0
-                Return iHex 'E_NOINTERFACE
+                Return iHex 'CLASS_E_CLASSNOTAVAILABLE
             End If
             DllCreateObject = 0 'S_OK
         Catch ex As COMException
