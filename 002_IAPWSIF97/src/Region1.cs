@@ -411,13 +411,12 @@ namespace IAPWS_IF97
 
         internal static double GetThermalExpansionCoefficient(double pressure, double temperature)
         {
-            Double expansionCoefficient = Double.NaN;
-
             var pIn = pressure / Region1._pressureReference;
             var inverseIn = Region1._temperatureReference / temperature;
-            expansionCoefficient = FirstPressureDerivative(pIn, inverseIn) - inverseIn * FirstDerivative(pIn, inverseIn);
-            expansionCoefficient *= CommonParameters.GasConstant / Region1._pressureReference;
-            return expansionCoefficient / GetSpecificVolume(pressure, temperature);
+            var gammaP = FirstPressureDerivative(pIn, inverseIn);
+            // (gamma_pi - tau * gamma_pitau) / (T * gamma_pi): the temperature derivative of volume
+            // divided by volume.
+            return (gammaP - inverseIn * FirstDerivative(pIn, inverseIn)) / (temperature * gammaP);
         }
     }
 }

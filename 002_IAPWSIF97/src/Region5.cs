@@ -596,9 +596,10 @@ namespace IAPWS_IF97
       double idealFirstPressure = IdealFirstPressureDerivative(reducedPressure);
       double residualFirstPressure = ResidualFirstPressureDerivative(reducedPressure, inverseReducedTemperature);
       double residualFirst = ResidualFirstDerivative(reducedPressure, inverseReducedTemperature);
-      // 0.000461526 is R / 1e6, the same reference scaling as the specific volume.
-      return 0.000461526 * (idealFirstPressure + residualFirstPressure - (inverseReducedTemperature * residualFirst))
-        / GetSpecificVolume(pressure, temperature);
+      // (gamma_pi - tau * gammar_pitau) / (T * gamma_pi): the temperature derivative of volume
+      // divided by volume.
+      return (idealFirstPressure + residualFirstPressure - (inverseReducedTemperature * residualFirst))
+        / (temperature * (idealFirstPressure + residualFirstPressure));
     }
 
     #endregion
