@@ -74,6 +74,9 @@ Public Class PropertyTests
         Assert.Equal(7, Calc.FindCorrelation(Db, 2, PhysicalProperty.Density, 100).ID)
         Assert.Equal(8, Calc.FindCorrelation(Db, 2, PhysicalProperty.Density, 600).ID)
         Assert.Equal(8, Calc.FindCorrelation(Db, 2, PhysicalProperty.Density, 900).ID)
+        Dim CachedItems = Db.CorrelationCacheList.Count
+        Assert.Equal(8, Calc.FindCorrelation(Db, 2, PhysicalProperty.Density, 900).ID)
+        Assert.Equal(CachedItems, Db.CorrelationCacheList.Count)
         Assert.Null(Calc.FindCorrelation(Db, 3, PhysicalProperty.YieldStrength, 100))
         Assert.Null(Calc.FindCorrelation(Db, 1, PhysicalProperty.TensileStrength, 100))
         Assert.Equal(PhysicalProperty.TensileStrength, PropertyCalculator.iGetEnumFromPropertyName("Tensile Strength"))

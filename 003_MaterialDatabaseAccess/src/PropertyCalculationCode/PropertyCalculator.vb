@@ -405,7 +405,8 @@ Namespace PropertyCalculationCode
 					.MaterialID = MatId
 					.PhysicalProperty = Prop
 				End With
-				Database.CorrelationCacheList.Add(CacheItem)
+				' A value outside every range is searched again each time; its item is cached once.
+				If Not Database.CorrelationCacheList.Contains(CacheItem) Then Database.CorrelationCacheList.Add(CacheItem)
 				Return Correlation
 			End If
 		End Function
