@@ -2,7 +2,7 @@ Imports MaterialDatabaseAccess.XsdCode
 Imports System.Xml.Serialization
 Imports System.Runtime.InteropServices
 Namespace COMExtension
-<ClassInterface(ClassInterfaceType.None), ComVisible(True), ProgId("MaterialDatabaseAccess.CorrPropTabRec"), Guid("FF3566C4-FC4D-4841-A153-03314A73156E")>
+<ClassInterface(ClassInterfaceType.None), ComVisible(True), ProgId("MaterialDatabaseAccess.CorrPropTab"), Guid("FF3566C4-FC4D-4841-A153-03314A73156E")>
 Public Class CorrelationPropertyTable
     Inherits MaterialDatabaseAccess.XsdCode.PropertyDatabaseCorrelationPropertyTable
     Implements ICorrelationPropertyTable
