@@ -53,7 +53,7 @@ Public MustInherit Class CloneableObject
                                 Items = CType(CloneItem, Array)
                             End If
 
-                            Dim ParameterInfo() As Reflection.ParameterInfo = pInfo.GetSetMethod.GetParameters
+                            Dim ParameterInfo() As Reflection.ParameterInfo = pInfo.GetSetMethod(True).GetParameters
 
                             If ParameterInfo(0).ParameterType.IsArray Then
                                 ' Array properties with these names are not copied.
@@ -78,6 +78,8 @@ Public MustInherit Class CloneableObject
                     End If
                 Else
                     If (pInfo.CanWrite) Then
+                        ' Indexed properties cannot be read without an index.
+                        If pInfo.GetIndexParameters.Length > 0 Then Continue For
                         Dim CloneItem As Object
                         CloneItem = pInfo.GetValue(vObj, Nothing)
 
