@@ -110,10 +110,11 @@ Partial Public NotInheritable Class DatabaseUtilites
                     Try
                         ' If the key is missing, OpenSubKey returns Nothing and the next line
                         ' throws. The Catch below then supplies the fallback path.
-                        Dim regkeyInstallPath As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\EVVOTIX\\Shared Files", False)
-                        Dim sInstallPath As String = Path.Combine(CType(regkeyInstallPath.GetValue("Path"), String), "UserMaterials.xml")
-                        regkeyInstallPath.Close()
-                        [Database].UserDatabasePath = sInstallPath
+                        Using regkeyInstallPath As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\EVVOTIX\\Shared Files", False)
+                            Dim sInstallPath As String = Path.Combine(CType(regkeyInstallPath.GetValue("Path"), String), "UserMaterials.xml")
+                            regkeyInstallPath.Close()
+                            [Database].UserDatabasePath = sInstallPath
+                        End Using
                     Catch ex As Exception
                         ' A relative FileInfo resolves against the current working directory, not
                         ' the executable's directory.
