@@ -26,6 +26,7 @@ Partial Public NotInheritable Class DatabaseUtilites
     Public Shared Sub AddXMLFileToDatabase(ByRef Database As XsdCode.PropertyDatabase, ByVal sXMLDatabaseFilePath As String)
 
         'Attach event handler to current app domain
+        RemoveHandler System.AppDomain.CurrentDomain.AssemblyResolve, AddressOf LoadFromSameFolder
         AddHandler System.AppDomain.CurrentDomain.AssemblyResolve, AddressOf LoadFromSameFolder
 
         ' A blank path or a missing file returns here, before anything is merged or recorded in
