@@ -26,6 +26,7 @@ Namespace DatabaseUtilityCode
         sNewName = sMaterialNameFormat
         sName = Mat.ID
         sNewName = sNewName.Replace(sIDTag, sName)
+        sNewName = sNewName.Replace(sIDTagShort, sName)
 
         ' The EVVOTIX name goes in before the material name and fields. A later value equal to
         ' text already in the name is then dropped instead of repeated.
