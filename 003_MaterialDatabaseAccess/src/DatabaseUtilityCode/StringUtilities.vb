@@ -389,10 +389,11 @@ Public NotInheritable Class StringUtilities
 
             'Loop through nominal compositions
             sCurLine.Append("|   ")
+            Dim iCompStart As Integer = sCurLine.Length
             For iNum As Integer = 0 To DsgItem.NominalComposition.Count - 1
                 Dim CurString As String = DsgItem.NominalComposition(iNum)
                 If CurString.Trim <> "" Then
-                    If iNum > 0 Then
+                    If sCurLine.Length > iCompStart Then
                         sCurLine.Append(", ")
                     End If
                     sCurLine.Append(CurString.Trim)
@@ -421,13 +422,14 @@ Public NotInheritable Class StringUtilities
         s.Append(MatInfo.ID.ToString)
         s.Append(" belongs to the following groups: ")
 
+        Dim iGroupStart As Integer = s.Length
         For iGroup As Integer = 0 To MatInfo.MaterialGroupID.Count - 1
             Dim iGroupID As Integer = MatInfo.MaterialGroupID(iGroup)
             ' A group ID missing from MaterialGroup makes sGetMaterialGroupName throw, which
             ' aborts the whole string.
             Dim sGroupName As String = sGetMaterialGroupName(MatInfo.Parent, iGroupID)
             If sGroupName.Trim() <> "" Then
-                If iGroup > 0 Then
+                If s.Length > iGroupStart Then
                     s.Append(", ")
 
                 End If
