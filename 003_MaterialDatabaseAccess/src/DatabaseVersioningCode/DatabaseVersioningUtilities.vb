@@ -37,7 +37,9 @@ Namespace DatabaseVersioningCode
           Select Case NewConstant.SubscriptLabel
             Case 0
               ret &= NewDepVar.Units
-            Case CInt(IIf(NewConstant.SubscriptLabel Mod 2 = 0, 1, 0)) * -1
+            ' Odd labels multiply a logarithm and carry the dependent units; even labels scale x
+            ' inside it.
+            Case CInt(IIf(NewConstant.SubscriptLabel Mod 2 = 1, NewConstant.SubscriptLabel, 0))
               ret &= NewDepVar.Units
             Case Else
               ret &= "[" & NewIndVar.Units & "]"
