@@ -1,4 +1,5 @@
 Imports System.ComponentModel
+Imports System.Text.RegularExpressions
 Imports MaterialDatabaseAccess.XsdCode
 Imports MaterialDatabaseAccess.DatabaseUtilityCode
 
@@ -26,8 +27,8 @@ Namespace DatabaseViewCode
         Private Sub BuildMaterialGroupList(ByVal bGenerateNameForEveryAlias As Boolean)
             Dim gl As New List(Of MaterialGroupView)
             For Each grp As PropertyDatabaseMaterialGroup In Database.MaterialGroup
-                ' Any group whose name contains "all" anywhere, in any case, is left out.
-                If grp.Name.ToLower.Contains("all") = True Then
+                ' Any group whose name contains the word "all", in any case, is left out.
+                If Regex.IsMatch(grp.Name, "\ball\b", RegexOptions.IgnoreCase) = True Then
                     Continue For
                 End If
                 ' Must be set first, because BuildMatInfoList reaches the materials through
