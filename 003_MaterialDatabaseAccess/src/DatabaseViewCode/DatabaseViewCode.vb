@@ -165,11 +165,11 @@ Namespace DatabaseViewCode
         Private Sub BuildCorrelationInfoList()
             Dim CorrInfo As CorrelationInfoView
             Dim sList As New List(Of CorrelationInfoView)
-            ' Unlike BuildPropertyList, link rows are not deduplicated here, so a correlation
-            ' linked twice is listed twice.
+            ' As in BuildPropertyList, link rows are deduplicated here, so a correlation
+            ' linked twice is listed once.
             Dim CorrList = (From Link In MaterialInfo.Parent.MaterialCorrelationLink
                 Where Link.MaterialID = MaterialInfo.ID
-                Select Link.CorrelationID)
+                Select Link.CorrelationID).Distinct
             ' Ordering reads the first Source entry of every correlation, so each needs DataInfo
             ' with at least one source.
             Dim Result = (From Corr In MaterialInfo.Parent.Correlation
