@@ -26,7 +26,7 @@ Public Class TypeCopier
     Dim ToObjElement As New List(Of Object)
     Dim FromObjElement As New List(Of Object)
     ' A non-array target still needs one pass of the loop.
-    If ToArrayLength = 0 Then ToArrayLength = 1
+    If ToArrayLength = 0 AndAlso Not ToObjType.IsArray Then ToArrayLength = 1
     For i = 0 To ToArrayLength - 1
       If TypeOf ToCreatedObj Is Array Then
         Dim ToElementType As Type = ToObjType.GetElementType()
