@@ -183,10 +183,15 @@ Public Module UOMAccess
             'This has occurred sometimes if the dll does not exist in the same directory.
             ' All other exceptions are passed on to the calling procedure.
             ' This is a very basic check... if there is an exception, restart the UOM Access connection...
-            GetUOMData()
-            ' GetUOMData recreates the objects only if they were released or are Nothing. The
-            ' search is then repeated from the start.
-            Return FindUOMFromTitle(sUOMTitle)
+            InitializeUOMObjects(True)
+            ' The objects are recreated and the search is repeated once. A second failure is
+            ' passed on to the calling procedure.
+            For lGroup = 0 To UOM_data.GetUnitCount - 1
+                uomgroup = UOM_data.GetUnit(lGroup)
+                If uomgroup.title.ToLower.Trim = sUOMTitle.ToLower.Trim Then
+                    Return uomgroup
+                End If
+            Next
         End Try
         Return Nothing
     End Function
@@ -259,16 +264,17 @@ Public Module UOMAccess
                 Return UnitGroup.Convert(sFromUnits, sToUnits, dValueToConvert)
             End If
             Return dValueToConvert
-        Catch ex As InvalidCastException
+        Catch ex As Exception When TypeOf ex Is InvalidCastException OrElse TypeOf ex Is NullReferenceException
             ' try again to get a valid UOM object from the database
-            GetUOMData()
-            Return Convert(uomObjIndex, sFromUnits, sToUnits, dValueToConvert)
-        Catch ex As NullReferenceException
-            ' A NullReferenceException forces a full reload before retrying. An
-            ' InvalidCastException only calls GetUOMData.
+            ' Either exception forces a full reload and one retry. A second failure is passed on
+            ' to the calling procedure.
             InitializeUOMObjects(True)
             GetUOMData()
-            Return Convert(uomObjIndex, sFromUnits, sToUnits, dValueToConvert)
+            Dim retry_unit = UOM_data.GetUnit(uomObjIndex)
+            If sFromUnits <> sToUnits Then
+                Return retry_unit.Convert(sFromUnits, sToUnits, dValueToConvert)
+            End If
+            Return dValueToConvert
         End Try
     End Function
 
