@@ -14,9 +14,8 @@ Public Class AddNewGroupForm
             matTypeList = (From nd As TreeNode In MainForm.ExploreMaterialsTreeView.Nodes Select nd Select nd.Name).Distinct.ToList
             Dim addNew As Boolean = True
             For Each ty As String In matTypeList
-                ' Matching is by substring and ignores case, so "Steel" matches an existing
-                ' "Stainless Steel", and an empty name matches any node.
-                If (ty.ToLower.Trim.Contains(NewMaterialGroupTextBox.Text.Trim.ToLower)) Then
+                ' Matching is by whole name and ignores case.
+                If (ty.ToLower.Trim = NewMaterialGroupTextBox.Text.Trim.ToLower) Then
                     addNew = False
                 End If
             Next
