@@ -20,7 +20,7 @@ Public Module CoreModule
         Dim resourceName = executingAssembly.GetName.Name & "." & New AssemblyName(e.Name).Name & ".dll"
         Using stream = executingAssembly.GetManifestResourceStream(resourceName)
             If stream IsNot Nothing Then
-                Dim buffer = New Byte(CInt(stream.Length)) {}
+                Dim buffer = New Byte(CInt(stream.Length) - 1) {}
                 stream.Read(buffer, 0, buffer.Length)
                 Return Assembly.Load(buffer)
             End If
