@@ -281,16 +281,17 @@ Public Class EditCorrelationInfoForm
         ' FindIndex returns -1 and the assignment below throws before the tree is touched.
         Dim Index = Array.FindIndex(Of PropertyDatabaseCorrelation)(Correlation.Parent.Correlation, Function(Corr As PropertyDatabaseCorrelation) Comparer.Equals(Corr, Target))
         Correlation.Parent.Correlation(Index) = ModifiedCorrelation
-        ' From here on Correlation and ModifiedCorrelation are the same object, the one now stored
-        ' in the parent array. Later grid or text edits that rebuild ModifiedCorrelation therefore
-        ' write into that stored object.
+        ' Correlation is now the object stored in the parent array. Editing continues on a fresh
+        ' clone, so later grid or text edits stay out of the stored object until the next Apply.
         Correlation = ModifiedCorrelation
+        ModifiedCorrelation = Correlation.Clone
+        ModifiedCorrelation.Parent = Correlation.Parent
 
         If TreeNode IsNot Nothing Then
             ' Tag is an Object, so this is a late-bound call and the tag must expose a Correlation
             ' member. TreeNode.Parent is read below and must not be Nothing.
-            TreeNode.Tag.Correlation = ModifiedCorrelation
-            MainForm.FillCorrelationInfo(ModifiedCorrelation)
+            TreeNode.Tag.Correlation = Correlation
+            MainForm.FillCorrelationInfo(Correlation)
             MainForm.LastActionToolStripStatusLabel.Text = "Last Action: <" & Now.ToString & "> Correlation ID " & ModifiedCorrelation.ID & " (" & TreeNode.Parent.Text & ") modified."
         End If
         MainForm.RefreshTreeNodes()
