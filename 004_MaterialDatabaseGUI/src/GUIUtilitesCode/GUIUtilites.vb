@@ -437,26 +437,30 @@ Public Class GUIUtilites
                                            ByVal Pt As PointValuePair) As Integer
 
         'populate the grid and the series
-        ' check and see if the two independent variable are the same
-        If iRow > 0 AndAlso Pt.XValue = MyGrid(iIVColIndex, iRow - 1).Value Then
-            'in this case, do nothing
-            Return iRow
-
-        Else
-            ' Rows are shared by all compared curves and are paired by position, not by X value.
-            ' Only the first curve to reach a row writes its X; later curves add just their Y in
-            ' that row.
-            If MyGrid(iIVColIndex, iRow).Value Is Nothing Then
-                'fill both independent and dependent variables
-                MyGrid(iIVColIndex, iRow).Value = Pt.XValue
-                MyGrid(iPrpColIndex, iRow).Value = Pt.YValue
-            Else
-                'fill only the dependent variable
-                MyGrid(iPrpColIndex, iRow).Value = Pt.YValue
+        ' Rows are shared by all compared curves and are paired by X value. A row already holding
+        ' this X gets only the Y; if this curve already has a Y there, the point is skipped.
+        Dim iTarget As Integer = -1
+        For i As Integer = 0 To MyGrid.Rows.Count - 1
+            ' The empty row for user input stays last and is never filled here.
+            If MyGrid.Rows(i).IsNewRow Then Exit For
+            Dim XCell As Object = MyGrid(iIVColIndex, i).Value
+            If XCell Is Nothing Then
+                If iTarget < 0 Then iTarget = i
+            ElseIf Pt.XValue = CDbl(XCell) Then
+                If MyGrid(iPrpColIndex, i).Value Is Nothing Then
+                    'fill only the dependent variable
+                    MyGrid(iPrpColIndex, i).Value = Pt.YValue
+                End If
+                Return iRow
             End If
-            iRow += 1
-            Return iRow
-        End If
+        Next
+
+        'fill both independent and dependent variables in the first free row
+        If iTarget < 0 Then iTarget = MyGrid.Rows.Add()
+        MyGrid(iIVColIndex, iTarget).Value = Pt.XValue
+        MyGrid(iPrpColIndex, iTarget).Value = Pt.YValue
+        iRow += 1
+        Return iRow
 
 
     End Function
