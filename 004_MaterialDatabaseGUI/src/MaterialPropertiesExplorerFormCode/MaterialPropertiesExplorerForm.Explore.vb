@@ -12,6 +12,7 @@ Partial Public Class MaterialPropertiesExplorerForm
     Inherits System.Windows.Forms.Form
 
     Private WithEvents TreeNodeBuilder As BackgroundWorker
+    Private ReadOnly TreeNodeBuilderLock As New Object()
     Private bAreEventsActive As Boolean = False
     Private WithEvents editBox As New System.Windows.Forms.TextBox()
 
@@ -150,13 +151,21 @@ Partial Public Class MaterialPropertiesExplorerForm
     ''' worker finishes.
     ''' </summary>
     Private Sub TreeNodeBuilder_DoWork(ByVal sender As Object, ByVal e As DoWorkEventArgs) Handles TreeNodeBuilder.DoWork
-        If Database.MaterialInfo IsNot Nothing Then
+        Dim Worker As BackgroundWorker = CType(sender, BackgroundWorker)
+        Dim SourceDatabase As PropertyDatabase = Database
+        If SourceDatabase.MaterialInfo IsNot Nothing Then
             Dim StartTime As DateTime = DateTime.Now
             Dim View As DatabaseView
             Dim EndTime As DateTime
             ' The worker is passed in so DatabaseView can report progress through it.
-            View = New DatabaseView(Database, MaterialNameFormatTextBox.Text, TreeNodeBuilder, False)
-            DBView = View
+            View = New DatabaseView(SourceDatabase, MaterialNameFormatTextBox.Text, Worker, False)
+            SyncLock TreeNodeBuilderLock
+                If Worker.CancellationPending Then
+                    e.Cancel = True
+                    Exit Sub
+                End If
+                DBView = View
+            End SyncLock
             EndTime = DateTime.Now
             TreeNodeBuildDuration = EndTime.Subtract(StartTime)
         End If
@@ -178,6 +187,11 @@ Partial Public Class MaterialPropertiesExplorerForm
     Private Sub UpdateTreeNodes()
         ' Assigning the WithEvents field moves the Handles bindings to this new worker. An earlier
         ' worker's events no longer reach these handlers.
+        If TreeNodeBuilder IsNot Nothing AndAlso TreeNodeBuilder.IsBusy Then
+            SyncLock TreeNodeBuilderLock
+                TreeNodeBuilder.CancelAsync()
+            End SyncLock
+        End If
         TreeNodeBuilder = New BackgroundWorker()
         TreeNodeBuilder.WorkerReportsProgress = True
         TreeNodeBuilder.WorkerSupportsCancellation = True
