@@ -201,6 +201,7 @@ Partial Public Class MaterialPropertiesExplorerForm
         sz = gr.MeasureString(CalcPointValueDepVarUnitsComboBox.Text, CalcPointValueDepVarUnitsComboBox.Font)
         CalcPointValueDepVarUnitsComboBox.Width = 20 + sz.Width
         CalcPointValueDepVarUnitsComboBox.DropDownWidth = szeGetDropdownListSize(CalcPointValueDepVarUnitsComboBox).Width
+        gr.Dispose()
     End Sub
 
     ''' <summary>
@@ -221,6 +222,7 @@ Partial Public Class MaterialPropertiesExplorerForm
                 szeMaxSize = pTemp
             End If
         Next
+        gr.Dispose()
         Return (szeMaxSize)
     End Function
 
@@ -274,11 +276,11 @@ Partial Public Class MaterialPropertiesExplorerForm
             EVVOTIXEditModeToolStripMenuItem.Text = "EVVOTIX Edit Mode is ON"
             ' A Font cannot be modified in place, so a new one is built with the same family and
             ' size.
-            EVVOTIXEditModeToolStripMenuItem.Font = New System.Drawing.Font(EVVOTIXEditModeToolStripMenuItem.Font.FontFamily.ToString, EVVOTIXEditModeToolStripMenuItem.Font.Size, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic Or System.Drawing.FontStyle.Underline)
+            EVVOTIXEditModeToolStripMenuItem.Font = New System.Drawing.Font(EVVOTIXEditModeToolStripMenuItem.Font.FontFamily.Name, EVVOTIXEditModeToolStripMenuItem.Font.Size, System.Drawing.FontStyle.Bold Or System.Drawing.FontStyle.Italic Or System.Drawing.FontStyle.Underline)
         Else
             EVVOTIXEditModeToolStripMenuItem.Image = OnOrOffImageList.Images.Item(0)
             EVVOTIXEditModeToolStripMenuItem.Text = "EVVOTIX Edit Mode is OFF"
-            EVVOTIXEditModeToolStripMenuItem.Font = New System.Drawing.Font(EVVOTIXEditModeToolStripMenuItem.Font.FontFamily.ToString, EVVOTIXEditModeToolStripMenuItem.Font.Size)
+            EVVOTIXEditModeToolStripMenuItem.Font = New System.Drawing.Font(EVVOTIXEditModeToolStripMenuItem.Font.FontFamily.Name, EVVOTIXEditModeToolStripMenuItem.Font.Size)
         End If
     End Sub
 
