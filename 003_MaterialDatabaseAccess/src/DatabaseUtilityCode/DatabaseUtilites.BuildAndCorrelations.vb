@@ -128,54 +128,55 @@ Partial Public NotInheritable Class DatabaseUtilites
                                 DatabaseAccessLog.Add(sMsg)
                                 sMsg = String.Format("Checking the registry for location of user material data")
                                 DatabaseAccessLog.Add(sMsg)
-                                Dim shellFolderKey As RegistryKey =
+                                Using shellFolderKey As RegistryKey =
                                 Registry.LocalMachine.OpenSubKey("SOFTWARE\\EVVOTIX\\Shared Files", False)
 
-                                If Not shellFolderKey Is Nothing Then
-                                    ' If the key has no Path value, Path.Combine receives Nothing
-                                    ' and throws, which ends the whole build in the outer Catch.
-                                    Dim RegDBfile As New FileInfo(IO.Path.Combine(CStr(shellFolderKey.GetValue("Path")), "UserMaterials.xml"))
-                                    If RegDBfile.Exists Then
-                                        sMsg = String.Format("The application will load the user material data file from '{0}'.'", RegDBfile.FullName)
-                                        DatabaseAccessLog.Add(sMsg)
-                                        FilesToAdd.Add(RegDBfile.FullName)
-                                    Else
-                                        ' If this file is also missing, nothing is added and no
-                                        ' further message is logged for the user data.
-                                        Dim AppDatadir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-                                        Dim RegDb2file As String
-                                        RegDb2file = Path.Combine(AppDatadir, "EVVOTIX\UserMaterials.xml")
-                                        sMsg = String.Format("A registry entry for the location of user material data exists, but the file '{1}' does not exist. Checking user application data path for '{0}'", RegDb2file, RegDBfile.FullName)
-                                        DatabaseAccessLog.Add(sMsg)
-                                        Dim RegDB2fileInfo As New FileInfo(RegDb2file)
-
-                                        If RegDB2fileInfo.Exists Then
-                                            sMsg = String.Format("The application will load the user material data file from '{0}'.'", RegDb2file)
+                                    If Not shellFolderKey Is Nothing Then
+                                        ' If the key has no Path value, Path.Combine receives Nothing
+                                        ' and throws, which ends the whole build in the outer Catch.
+                                        Dim RegDBfile As New FileInfo(IO.Path.Combine(CStr(shellFolderKey.GetValue("Path")), "UserMaterials.xml"))
+                                        If RegDBfile.Exists Then
+                                            sMsg = String.Format("The application will load the user material data file from '{0}'.'", RegDBfile.FullName)
                                             DatabaseAccessLog.Add(sMsg)
+                                            FilesToAdd.Add(RegDBfile.FullName)
+                                        Else
+                                            ' If this file is also missing, nothing is added and no
+                                            ' further message is logged for the user data.
+                                            Dim AppDatadir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+                                            Dim RegDb2file As String
+                                            RegDb2file = Path.Combine(AppDatadir, "EVVOTIX\UserMaterials.xml")
+                                            sMsg = String.Format("A registry entry for the location of user material data exists, but the file '{1}' does not exist. Checking user application data path for '{0}'", RegDb2file, RegDBfile.FullName)
+                                            DatabaseAccessLog.Add(sMsg)
+                                            Dim RegDB2fileInfo As New FileInfo(RegDb2file)
 
-                                            FilesToAdd.Add(RegDB2fileInfo.FullName)
+                                            If RegDB2fileInfo.Exists Then
+                                                sMsg = String.Format("The application will load the user material data file from '{0}'.'", RegDb2file)
+                                                DatabaseAccessLog.Add(sMsg)
+
+                                                FilesToAdd.Add(RegDB2fileInfo.FullName)
+                                            End If
                                         End If
-                                    End If
-                                    shellFolderKey.Close()
+                                        shellFolderKey.Close()
 
-                                Else
-                                    Dim AppDatadir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
-                                    Dim RegDB2file As String
-                                    RegDB2file = Path.Combine(AppDatadir, "EVVOTIX\UserMaterials.xml")
-                                    sMsg = String.Format("A registry entry for the location of user material data does not exist. Checking user application data path for '{0}'", RegDB2file)
-                                    DatabaseAccessLog.Add(sMsg)
-                                    Dim RegDB2fileInfo As New FileInfo(RegDB2file)
-                                    If RegDB2fileInfo.Exists Then
-                                        sMsg = String.Format("The application will load the user material data file from '{0}'.'", RegDB2fileInfo.FullName)
-                                        DatabaseAccessLog.Add(sMsg)
-                                        FilesToAdd.Add(RegDB2fileInfo.FullName)
                                     Else
-                                        sMsg = String.Format("No user specified material data files were found.")
+                                        Dim AppDatadir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)
+                                        Dim RegDB2file As String
+                                        RegDB2file = Path.Combine(AppDatadir, "EVVOTIX\UserMaterials.xml")
+                                        sMsg = String.Format("A registry entry for the location of user material data does not exist. Checking user application data path for '{0}'", RegDB2file)
                                         DatabaseAccessLog.Add(sMsg)
+                                        Dim RegDB2fileInfo As New FileInfo(RegDB2file)
+                                        If RegDB2fileInfo.Exists Then
+                                            sMsg = String.Format("The application will load the user material data file from '{0}'.'", RegDB2fileInfo.FullName)
+                                            DatabaseAccessLog.Add(sMsg)
+                                            FilesToAdd.Add(RegDB2fileInfo.FullName)
+                                        Else
+                                            sMsg = String.Format("No user specified material data files were found.")
+                                            DatabaseAccessLog.Add(sMsg)
+                                        End If
+
+
                                     End If
-
-
-                                End If
+                                End Using
                             End If
                     End Select
                 End If
