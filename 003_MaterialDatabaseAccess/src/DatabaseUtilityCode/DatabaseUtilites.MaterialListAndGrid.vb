@@ -26,14 +26,15 @@ Namespace DatabaseUtilityCode
                     ' The registry is read only when the ini file gave no path. A missing key
                     ' falls back to the bare file name, which then resolves against the current
                     ' working directory.
-                    Dim RegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\EVVOTIX\\Shared Files", False)
-                    If RegKey IsNot Nothing Then
-                        Dim sPath As String = IO.Path.Combine(CStr(RegKey.GetValue("Path")), sFileName)
-                        RegKey.Close()
-                        Database.UserDatabasePath = sPath
-                    Else
-                        Database.UserDatabasePath = sFileName
-                    End If
+                    Using RegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\EVVOTIX\\Shared Files", False)
+                        If RegKey IsNot Nothing Then
+                            Dim sPath As String = IO.Path.Combine(CStr(RegKey.GetValue("Path")), sFileName)
+                            RegKey.Close()
+                            Database.UserDatabasePath = sPath
+                        Else
+                            Database.UserDatabasePath = sFileName
+                        End If
+                    End Using
                 Catch ex As Exception
                 End Try
             End If
