@@ -214,10 +214,11 @@ Namespace DatabaseUtilityCode
                                     ' their number, without composition.
                                     If Not ThisDsg.DesignationType.ToLower().Trim() = "mechanical design code" Then
                                         Dim iLast As Integer = ThisDsg.NominalComposition.Count() - 1
+                                        Dim iCompStart As Integer = sDsg.Length
                                         For iComp As Integer = 0 To iLast
                                             Dim sComp As String = ThisDsg.NominalComposition(iComp)
                                             If sComp.Trim() <> "" AndAlso Not sComp.ToLower().Contains("unspec.") Then
-                                                If iComp > 0 Then
+                                                If sDsg.Length > iCompStart Then
                                                     sDsg.Append(", ")
                                                 End If
                                                 sDsg.Append(sComp.Trim())
