@@ -19,6 +19,7 @@ Public Class PropertyTests
         Assert.Equal("", StringUtilities.sCheckForUnspec("Unspec."))
         Dim Builder As New MaterialNameBuilder("{ID} {Name} <UNS> {ASTM} {Grade}", True)
         Assert.Equal(New String() {"1 Carbon Steel K01807 A214", "1 SA-214 K01807 A214"}, Builder.sGetNameList(Steel).ToArray())
+        Assert.Equal("#1", New MaterialNameBuilder("#<ID>", False).sGetNameList(Steel)(0))
         Assert.Equal(1, IntegerUtilities.iGetEVVOTIXCodeFromMaterialID(Db, 1))
         Assert.Equal(2, IntegerUtilities.iGetMaterialIDFromEVVOTIXCode(Db, 2))
         Assert.Equal(77, IntegerUtilities.iGetMaterialIDFromEVVOTIXCode(Db, 77))
@@ -39,6 +40,14 @@ Public Class PropertyTests
         Dim SteelNode = Carbon.MaterialInfoList.First(Function(m) m.ID = 1)
         SteelNode.BuildPropertyList()
         Assert.Contains(SteelNode.PropertyInfoList, Function(p) p.NodeName = "Density" AndAlso p.CorrelationInfoList.Count = 1)
+        ' A group whose name holds "all" inside a word is shown, and a link row stored twice lists its correlation once.
+        DatabaseUtilites.AddMaterialGroup(Db, "Nickel Alloys", True)
+        Db.MaterialCorrelationLink = Db.MaterialCorrelationLink.Concat(Db.MaterialCorrelationLink).ToArray()
+        View = New DatabaseView(Db, "{Name}", Nothing, True)
+        Assert.Contains(View.MaterialGroupList, Function(g) g.MaterialGroup.Name = "Nickel Alloys")
+        SteelNode = View.MaterialGroupList.First(Function(g) g.MaterialGroup.ID = 1).MaterialInfoList.First(Function(m) m.ID = 1)
+        SteelNode.BuildPropertyList()
+        Assert.All(SteelNode.PropertyInfoList, Sub(p) Assert.Equal(p.CorrelationInfoList.Count, p.CorrelationInfoList.Select(Function(c) c.Correlation.ID).Distinct().Count()))
 
         Dim List = DatabaseUtilites.BuildMaterialList(Db)
         Assert.Equal(4, List.RowCount)
@@ -197,6 +206,7 @@ Public Class PropertyTests
         Assert.Equal(Stored.Length, Table.RecordCount)
         Assert.Equal(Stored(1).DependentVariableValue, Table(1).DependentVariable)
         Assert.Equal(5, CType(Db.Designations(4), IDesignation).ID)
+        Assert.IsType(Of CorrelationPropertyTableRecord)(CreateObject("MaterialDatabaseAccess.CorrPropTabRec"))
         Db.ReleaseUOMobjects()
     End Sub
 

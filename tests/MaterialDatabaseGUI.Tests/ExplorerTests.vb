@@ -167,6 +167,10 @@ Public Class EditingTests
         Edit.ApplyModificationsButton.PerformClick()
         WaitTree(f)
         Assert.Equal("Test Property", f.Database.Correlation.Single(Function(c) c.ID = CorrID).DependentVariable.Name)
+        ' After Apply, edits stay in the dialog until the next Apply.
+        Edit.CorrelationFunctionalFormComboBox.Text = "exponential"
+        Assert.Equal(MaterialDatabaseAccess.XsdCode.CorrelationalForm.polynomial, f.Database.Correlation.Single(Function(c) c.ID = CorrID).FunctionalForm)
+        Edit.CorrelationFunctionalFormComboBox.Text = "polynomial"
 
         Edit.EditMaterialCorrelationLinksButton.PerformClick()
         Dim Links = Shown(Of EditMaterialCorrelationLinksForm)("Edit Material Links")
@@ -286,6 +290,15 @@ Public Class EditingTests
         Assert.Equal(20.0, Xs.Min(), 6)
         Dim InRange = f.CorrelationCompareChart.Series.Where(Function(s) Not s.Name.Contains("extrap.")).SelectMany(Function(s) s.Points)
         Assert.All(InRange, Sub(p) Assert.InRange(p.XValue, 20.0, 120.0))
+        ' Each grid row holds one X and, for each material, the Y drawn at that X, also where the materials' ranges end apart.
+        f.CorrCompareMaxXNumericUpDown.Value = 900
+        For Each Row In f.CorrelationCompareGridView.Rows.Cast(Of DataGridViewRow).Where(Function(r) r.Cells(0).Value IsNot Nothing)
+            For c = 1 To n
+                If Row.Cells(c).Value Is Nothing Then Continue For
+                Dim Drawn = f.CorrelationCompareChart.Series.Where(Function(s) s.Name.StartsWith(f.CorrelationCompareGridView.Columns(c).Name)).SelectMany(Function(s) s.Points)
+                Assert.Contains(Drawn, Function(p) p.XValue = CDbl(Row.Cells(0).Value) AndAlso p.YValues(0) = CDbl(Row.Cells(c).Value))
+            Next
+        Next
 
         Dim Other = f.CorrCompareXaxisUnitsComboBox.Items.Cast(Of String).First(Function(u) u <> f.CorrCompareXaxisUnitsComboBox.Text)
         f.CorrCompareXaxisUnitsComboBox.Text = Other
