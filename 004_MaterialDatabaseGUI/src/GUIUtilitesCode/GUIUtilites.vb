@@ -381,27 +381,25 @@ Public Class GUIUtilites
         End If
 
         'populate the grid and the series
-        Dim iRow As Integer = 0
-
         Dim iIVColIndex As Integer = MyGrid.Columns.Item("IndependentVariableColumn").Index
         ' The Y column is found by the unique series name given to it above.
         Dim iPrpColIndex As Integer = MyGrid.Columns.Item(sSeriesName).Index
 
         For Each Pt As PointValuePair In PointsPrev
             SerItemPrev.Points.Add(Pt.YValue).XValue = Pt.XValue
-            iRow = AddPointToGrid(MyGrid, iIVColIndex, iPrpColIndex, iRow, Pt)
+            AddPointToGrid(MyGrid, iIVColIndex, iPrpColIndex, Pt)
         Next
 
         For Each Pt As PointValuePair In Points
             ser.Points.Add(Pt.YValue).XValue = Pt.XValue
 
-            iRow = AddPointToGrid(MyGrid, iIVColIndex, iPrpColIndex, iRow, Pt)
+            AddPointToGrid(MyGrid, iIVColIndex, iPrpColIndex, Pt)
         Next
 
         For Each Pt As PointValuePair In PointsNext
             SerItmPost.Points.Add(Pt.YValue).XValue = Pt.XValue
 
-            iRow = AddPointToGrid(MyGrid, iIVColIndex, iPrpColIndex, iRow, Pt)
+            AddPointToGrid(MyGrid, iIVColIndex, iPrpColIndex, Pt)
 
         Next
 
@@ -430,11 +428,10 @@ Public Class GUIUtilites
     ''' </summary>
     ''' <param name="MyGrid">The grid to which point points will be added</param>
     ''' <param name="Pt">Point value pair to add</param>
-    Private Shared Function AddPointToGrid(ByVal MyGrid As DataGridView, _
-                                           ByVal iIVColIndex As Integer, _
-                                           ByVal iPrpColIndex As Integer, _
-                                           ByVal iRow As Integer, _
-                                           ByVal Pt As PointValuePair) As Integer
+    Private Shared Sub AddPointToGrid(ByVal MyGrid As DataGridView, _
+                                      ByVal iIVColIndex As Integer, _
+                                      ByVal iPrpColIndex As Integer, _
+                                      ByVal Pt As PointValuePair)
 
         'populate the grid and the series
         ' Rows are shared by all compared curves and are paired by X value. A row already holding
@@ -451,7 +448,7 @@ Public Class GUIUtilites
                     'fill only the dependent variable
                     MyGrid(iPrpColIndex, i).Value = Pt.YValue
                 End If
-                Return iRow
+                Return
             End If
         Next
 
@@ -459,11 +456,9 @@ Public Class GUIUtilites
         If iTarget < 0 Then iTarget = MyGrid.Rows.Add()
         MyGrid(iIVColIndex, iTarget).Value = Pt.XValue
         MyGrid(iPrpColIndex, iTarget).Value = Pt.YValue
-        iRow += 1
-        Return iRow
 
 
-    End Function
+    End Sub
 
     ''' <summary>
     ''' Assigns units combo box items for the correlation compare section
