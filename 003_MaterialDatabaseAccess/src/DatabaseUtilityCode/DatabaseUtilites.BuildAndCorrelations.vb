@@ -156,7 +156,6 @@ Partial Public NotInheritable Class DatabaseUtilites
                                                 FilesToAdd.Add(RegDB2fileInfo.FullName)
                                             End If
                                         End If
-                                        shellFolderKey.Close()
 
                                     Else
                                         Dim AppDatadir As String = Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData)

@@ -29,7 +29,6 @@ Namespace DatabaseUtilityCode
                     Using RegKey As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\EVVOTIX\\Shared Files", False)
                         If RegKey IsNot Nothing Then
                             Dim sPath As String = IO.Path.Combine(CStr(RegKey.GetValue("Path")), sFileName)
-                            RegKey.Close()
                             Database.UserDatabasePath = sPath
                         Else
                             Database.UserDatabasePath = sFileName

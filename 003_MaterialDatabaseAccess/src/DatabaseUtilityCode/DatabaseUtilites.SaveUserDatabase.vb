@@ -112,7 +112,6 @@ Partial Public NotInheritable Class DatabaseUtilites
                         ' throws. The Catch below then supplies the fallback path.
                         Using regkeyInstallPath As RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("SOFTWARE\\EVVOTIX\\Shared Files", False)
                             Dim sInstallPath As String = Path.Combine(CType(regkeyInstallPath.GetValue("Path"), String), "UserMaterials.xml")
-                            regkeyInstallPath.Close()
                             [Database].UserDatabasePath = sInstallPath
                         End Using
                     Catch ex As Exception
