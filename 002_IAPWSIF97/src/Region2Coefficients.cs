@@ -10,7 +10,7 @@ namespace IAPWS_IF97
         /// Boundary coefficients n1..n5 at indices 0..4. Indices 0-2 form the pressure quadratic,
         /// and indices 3-4 are used in its inverse.
         /// </summary>
-        public static double[] B2bc = { 0.90578514723E03, -0.67986399241E00, 0.12802730136E-3, 0.26571908428E04, 0.45278905948E01 };
+        public static double[] B2bc = { 0.90584278514723E03, -0.67955786399241E00, 0.12809002730136E-3, 0.26526571908428E04, 0.45257578905948E01 };
         /// <summary>
         /// Nine ideal-gas terms, matching the loop bound of 9 in Region2. The negative exponents
         /// require tau to be nonzero.

@@ -48,6 +48,7 @@ namespace IAPWSIF97.Tests
         [InlineData(3e6, 500, true, 307.842258, 1e-8)]
         [InlineData(3e6, 3000e3, false, 575.373370, 1e-8)]       // region 2
         [InlineData(0.1e6, 7500, true, 399.517097, 1e-8)]
+        [InlineData(19.2e6, 2999532.98337005, false, 704, 1.4e-5)]    // region 2b near the 2b/2c boundary: within 10 mK of the forward equation
         [InlineData(20e6, 1700e3, false, 629.3083892, 1e-8)]     // region 3
         [InlineData(20e6, 3800, true, 628.2959869, 1e-8)]
         [InlineData(0.5e6, 5219768.55, false, 1500, 1e-8)]       // region 5, solved on the forward equation
