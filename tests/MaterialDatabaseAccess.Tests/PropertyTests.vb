@@ -155,6 +155,19 @@ Public Class PropertyTests
         Copy.DependentVariable.Units = "kg/m3"
         Assert.True(Comparer.Equals(Original, Copy))
         Assert.Equal({"One of the compared objects is Null. A comparison is not defined."}, Comparer.GetComparisonMessages(Original, Nothing))
+        Assert.Single(New Object() {Original, Original.Clone()}.Distinct(Comparer))
+        ' An array or a string that is Nothing on one side only is a difference, not a failure.
+        Copy.DataInfo.Source = Nothing
+        Assert.False(Comparer.Equals(Original, Copy))
+        Assert.Contains("One of the compared objects is Null. A comparison is not defined.", Comparer.GetComparisonMessages(Original, Copy))
+        Copy.DependentVariable.Units = Nothing
+        Assert.Contains(Comparer.GetComparisonMessages(Copy, Original), Function(m) m.Contains("Units = {};") AndAlso m.EndsWith("Units = {kg/m3}"))
+        ' Lists are compared element by element, however many elements they hold.
+        Assert.True(Comparer.Equals(New List(Of Double) From {1.0}, New List(Of Double) From {1.0}))
+        Assert.Equal({".Item[0] = {1};.Item[0] = {2};"}, Comparer.GetComparisonMessages(New List(Of Double) From {1.0}, New List(Of Double) From {2.0}))
+        Assert.Equal({".Item[2] = {3};.Item[2] = {4};"}, Comparer.GetComparisonMessages(New List(Of Double) From {1.0, 2.0, 3.0}, New List(Of Double) From {1.0, 2.0, 4.0}))
+        ' The debug dump ends on a date and on an empty array.
+        ObjectComparer.RecurseProperties(Tuple.Create(Date.Today, New String() {}), 0)
     End Sub
 
     <Fact>
@@ -193,6 +206,12 @@ Public Class PropertyTests
         Db.UpdatePropertyGrid(3, PhysicalProperty.ThermalConductivity, 100, 300, 100, "C", "W/m-K")
         Assert.Equal(116.5, Db.InterpolatePointFromGrid(3, PhysicalProperty.ThermalConductivity, 150), 6)
         Assert.Equal(121.5, Db.CalculatePointFromCorrelation(3, PhysicalProperty.ThermalConductivity, 250, True, "C", "W/m-K"), 6)
+        ' Brass has no yield strength: the lookups answer RMISS, and no grid is kept for it.
+        Assert.Equal(PropertyCalculator.RMISS, Db.CalculatePointProperty(3, PhysicalProperty.YieldStrength, 100.0, "C", "MPa"))
+        Assert.Equal(PropertyCalculator.RMISS, Db.GetCorrelationHighLimit(3, PhysicalProperty.YieldStrength, "C"))
+        Assert.Equal(PropertyCalculator.RMISS, Db.GetCorrelationLowLimit(3, PhysicalProperty.YieldStrength, "C"))
+        Db.UpdatePropertyGrid(3, PhysicalProperty.YieldStrength, 100, 300, 100, "C", "MPa")
+        Assert.Equal(PropertyCalculator.RMISS, Db.InterpolatePointFromGrid(3, PhysicalProperty.YieldStrength, 150))
         Dim Mat As IMaterial = Db.Materials(0)
         Assert.Equal(1, Mat.ID)
         Assert.Equal(2, Mat.NameCount)

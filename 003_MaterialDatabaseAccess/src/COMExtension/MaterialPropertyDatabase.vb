@@ -121,6 +121,7 @@ Public Class MaterialPropertyDatabase
         ' correlations' own units, so the value is converted into those of the first one found
         ' (a property's correlations share them) and the correlation is found again.
         PropCalc.FindCorrelation(Me, MaterialID, PropertyToCalc, dIndependentVariable)
+        If PropCalc.Correlation Is Nothing Then Return PropertyCalculator.RMISS
         Dim IndVar = PropCalc.Correlation.IndependentVariables(0)
         If IndVar.UOMobjIndex <> PropertyCalculator.IMISS Then PropCalc.FindCorrelation(Me, MaterialID, PropertyToCalc, UOMAccess.Convert(IndVar.UOMobjIndex, sIndVarUnits.Trim, IndVar.Units.Trim, dIndependentVariable))
         CalculatePointProperty = PropCalc.CalculatePointValue(dIndependentVariable, sIndVarUnits, sDepVarUnits)
@@ -164,6 +165,7 @@ Public Class MaterialPropertyDatabase
         ' The limit comes from the matching correlation for this material and property, in its
         ' units, and is returned in sIndVarUnits.
         GetCorrelationHighLimit = PropCalc.FindCorrelationHighLimit(Me, MaterialID, PropertyToCalc)
+        If PropCalc.Correlation Is Nothing Then Return GetCorrelationHighLimit
         Dim IndVar = PropCalc.Correlation.IndependentVariables(0)
         If IndVar.UOMobjIndex <> PropertyCalculator.IMISS Then GetCorrelationHighLimit = UOMAccess.Convert(IndVar.UOMobjIndex, IndVar.Units.Trim, sIndVarUnits.Trim, GetCorrelationHighLimit)
 
@@ -178,6 +180,7 @@ Public Class MaterialPropertyDatabase
         Dim PropCalc As New PropertyCalculator
 
         GetCorrelationLowLimit = PropCalc.FindCorrelationLowLimit(Me, MaterialID, PropertyToCalc)
+        If PropCalc.Correlation Is Nothing Then Return GetCorrelationLowLimit
         Dim IndVar = PropCalc.Correlation.IndependentVariables(0)
         If IndVar.UOMobjIndex <> PropertyCalculator.IMISS Then GetCorrelationLowLimit = UOMAccess.Convert(IndVar.UOMobjIndex, IndVar.Units.Trim, sIndVarUnits.Trim, GetCorrelationLowLimit)
     End Function

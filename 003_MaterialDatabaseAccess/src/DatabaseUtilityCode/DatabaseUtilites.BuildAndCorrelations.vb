@@ -223,7 +223,7 @@ Partial Public NotInheritable Class DatabaseUtilites
         Dim PropCurve As PropertyCurve = PropertyCalculator.BuildPropertyCurve(Database, iMatID, iProp, dMin, dMax, dStep, sIndVarUnits, sDepVarUnits)
         ' Every call appends the curve, so repeated calls with the same arguments add duplicate
         ' curves.
-        Database.PropertyCurves.Add(PropCurve)
+        If PropCurve IsNot Nothing Then Database.PropertyCurves.Add(PropCurve)
 
         Return PropCurve
     End Function

@@ -119,12 +119,12 @@ Namespace DatabaseUtilityCode
                 Dim ListOfProps As List(Of PropertyCurve)
                 ' Only curves of other materials are carried over. Every stored curve for this
                 ' material, including curves of other properties, is replaced by the single
-                ' rebuilt curve.
+                ' rebuilt curve, or by none when the material has no correlation for the property.
                 ThisCurveList = (From Curve As PropertyCurve In Database.PropertyCurves Where Curve.MaterialID <> MaterialID Select Curve).Distinct()
                 ListOfProps = New List(Of PropertyCurve)
                 ListOfProps.AddRange(ThisCurveList.ToArray())
                 Cur = BuildPropertyCurve(Database, MaterialID, PropertyToGrid, dMin, dMax, dStep, sIndVarUnits, sDepVarUnits)
-                ListOfProps.Add(Cur)
+                If Cur IsNot Nothing Then ListOfProps.Add(Cur)
                 Database.PropertyCurves = ListOfProps
             End If
         End Sub

@@ -104,7 +104,8 @@ Public Class ObjectComparer
 
                         ' compare arrays of values
                         If (pt.GetIndexParameters().Length > 0) Then
-                            Dim z As Integer = pt.GetIndexParameters().Length
+                            ' A collection's elements run from 0 to Count - 1.
+                            Dim z As Integer = If(TypeOf x Is ICollection, DirectCast(x, ICollection).Count - 1, pt.GetIndexParameters().Length)
 
                             For index As Integer = 0 To z
 
@@ -144,9 +145,9 @@ Public Class ObjectComparer
                             ' evaluate single objects
                             Dim valuept As Object = pt.GetValue(x, Nothing)
                             Dim valuepu As Object = pu.GetValue(y, Nothing)
-                            ' A null value on x fails this TypeOf test and goes to Equals, which
-                            ' handles nulls.
-                            If TypeOf (valuept) Is Array Then
+                            ' A null value on either side skips the array comparison and goes to
+                            ' Equals, which handles nulls.
+                            If TypeOf (valuept) Is Array AndAlso valuepu IsNot Nothing Then
                                 ' do array comparison
                                 Dim valueArray As Array = DirectCast(valuept, Array)
                                 Dim parameterArray As Array = DirectCast(valuepu, Array)
@@ -184,11 +185,11 @@ Public Class ObjectComparer
     End Function
 
     ''' <summary>
-    ''' The hash comes from the object itself rather than from its properties, and obj must not be
-    ''' Nothing.
+    ''' The hash is the number of public properties, which Equals requires to match, so objects
+    ''' that Equals finds equal share it. obj must not be Nothing.
     ''' </summary>
     Public Shadows Function GetHashCode(ByVal obj As Object) As Integer Implements IEqualityComparer(Of Object).GetHashCode
-        Return obj.GetHashCode()
+        Return obj.GetType().GetProperties().Count
     End Function
     ''' <summary>
     ''' Gives the label used in message paths, or "" when no usable name property is found.
@@ -349,6 +350,11 @@ Public Class ObjectComparer
                                 Dim intMax As Integer = Math.Max(pt.GetIndexParameters().Length, pu.GetIndexParameters().Length)
                                 Dim intMin As Integer = Math.Min(pt.GetIndexParameters().Length, pu.GetIndexParameters().Length)
                                 If (intMax > 0) Then
+                                    ' For a collection the bounds are the last element indices of x and y.
+                                    Dim xLast As Integer = If(TypeOf x Is ICollection, DirectCast(x, ICollection).Count - 1, pt.GetIndexParameters().Length)
+                                    Dim yLast As Integer = If(TypeOf y Is ICollection, DirectCast(y, ICollection).Count - 1, pu.GetIndexParameters().Length)
+                                    intMax = Math.Max(xLast, yLast)
+                                    intMin = Math.Min(xLast, yLast)
                                     Dim index As Integer
 
                                     ' this is treated as an array, so try to step through it.
@@ -370,7 +376,7 @@ Public Class ObjectComparer
 
                                         ' figure out which array has the more values remaining
                                         Dim UnpairedObject = Nothing
-                                        If (intMax = pt.GetIndexParameters().Length) Then
+                                        If (intMax = xLast) Then
                                             UnpairedObject = x
                                         Else
                                             UnpairedObject = y
@@ -397,8 +403,8 @@ Public Class ObjectComparer
                                     '  compare single values
                                     If (pt.GetValue(x, Nothing) <> pu.GetValue(y, Nothing)) Then
                                         Dim strMessage As String
-                                        strMessage = xName & "." & pt.Name & " = " & Curlify( pt.GetValue(x, Nothing).ToString) & ";"
-                                        strMessage = strMessage & yName & "." & pu.Name & " = " & Curlify( pu.GetValue(y, Nothing).ToString)
+                                        strMessage = xName & "." & pt.Name & " = " & Curlify(Convert.ToString(pt.GetValue(x, Nothing))) & ";"
+                                        strMessage = strMessage & yName & "." & pu.Name & " = " & Curlify(Convert.ToString(pu.GetValue(y, Nothing)))
                                         vResults.Add(strMessage)
                                     End If
                                 End If
@@ -428,7 +434,7 @@ Public Class ObjectComparer
                                     ' evaluate single objects
                                     Dim valuept As Object = pt.GetValue(x, Nothing)
                                     Dim valuepu As Object = pu.GetValue(y, Nothing)
-                                    If TypeOf (valuept) Is Array Then
+                                    If TypeOf (valuept) Is Array AndAlso valuepu IsNot Nothing Then
                                         ' do array comparison
                                         Dim valueArray As Array = DirectCast(valuept, Array)
                                         Dim parameterArray As Array = DirectCast(valuepu, Array)
@@ -564,9 +570,9 @@ Public Class ObjectComparer
                         Debug.WriteLine("<Array is Nothing>")
                     Else
                         Dim ie As System.Collections.IEnumerator = CType(oValue, Array).GetEnumerator()
-                        ie.MoveNext()
-                        ' The element type printed is taken from the first element only.
-                        Debug.WriteLine("<Array of " & ie.Current.GetType().ToString() & ">")
+                        ' The element type printed is taken from the first element only, or from
+                        ' the array's own type when it is empty.
+                        Debug.WriteLine("<Array of " & If(ie.MoveNext(), ie.Current.GetType(), oValue.GetType().GetElementType()).ToString() & ">")
                         ' Reset is needed because the MoveNext above, used to read the element
                         ' type, already moved past the first element.
                         ie.Reset()
@@ -585,8 +591,9 @@ Public Class ObjectComparer
                     ' <value is not null and is not an array>
                     Debug.WriteLine("<" & oValue.ToString() & ">")
                     ' Strings and other values are recursed into as well, so a String value prints
-                    ' its own Length line one level deeper.
-                    RecurseProperties(oValue, level + 1)
+                    ' its own Length line one level deeper. A value of the object's own type, such
+                    ' as a date's Date, is not, as it would recurse without end.
+                    If oValue.GetType() IsNot o.GetType() Then RecurseProperties(oValue, level + 1)
                 End If
             End If
         Next

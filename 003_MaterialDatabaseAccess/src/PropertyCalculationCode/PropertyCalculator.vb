@@ -32,6 +32,7 @@ Namespace PropertyCalculationCode
 				Dim CorrInList As List(Of PropertyDatabaseCorrelation)
 
 				CorrInList = DepVarMatch.ToList
+				If CorrInList.Count = 0 Then Return Nothing
 				Dim i As Double = dMin
 				While i <= dMax
 					' Every x is converted with the first matching correlation's units. Points are
@@ -476,6 +477,7 @@ Namespace PropertyCalculationCode
 			Dim dbase As PropertyDatabase = Database
 			' The lookup uses x = 0, or the cached correlation of this material and property that covers 0.
 			Dim Corr As PropertyDatabaseCorrelation = FindCorrelation(dbase, MatID, Prop, 0)
+			If Corr Is Nothing Then Return RMISS
 			If Prop = PhysicalProperty.ModulusOfElasticity Then
 				Dim TabHighVal As Double = Corr.IndependentVariables(0).HighValue
 				If Corr.FunctionalForm = CorrelationalForm.tableinterpolation Then
@@ -495,6 +497,7 @@ Namespace PropertyCalculationCode
 		Public Function FindCorrelationLowLimit(ByVal Database As MaterialPropertyDatabase, ByVal MatID As Integer, ByVal Prop As PhysicalProperty) As Double
 			Dim dbase As PropertyDatabase = Database
 			Dim Corr As PropertyDatabaseCorrelation = FindCorrelation(dbase, MatID, Prop, 0)
+			If Corr Is Nothing Then Return RMISS
 			Return Corr.IndependentVariables(0).LowValue
 		End Function
 
