@@ -104,8 +104,7 @@ Public Class ObjectComparer
 
                         ' compare arrays of values
                         If (pt.GetIndexParameters().Length > 0) Then
-                            ' A collection's elements run from 0 to Count - 1.
-                            Dim z As Integer = If(TypeOf x Is ICollection, DirectCast(x, ICollection).Count - 1, pt.GetIndexParameters().Length)
+                            Dim z As Integer = iLastIndex(x, pt)
 
                             For index As Integer = 0 To z
 
@@ -190,6 +189,14 @@ Public Class ObjectComparer
     ''' </summary>
     Public Shadows Function GetHashCode(ByVal obj As Object) As Integer Implements IEqualityComparer(Of Object).GetHashCode
         Return obj.GetType().GetProperties().Count
+    End Function
+    ''' <summary>
+    ''' The last index to read from an indexed property of obj: Count - 1 for a collection. Other
+    ''' owners give no count, so their bound is the number of index parameters.
+    ''' </summary>
+    Private Shared Function iLastIndex(obj As Object, pi As Reflection.PropertyInfo) As Integer
+        If TypeOf obj Is ICollection Then Return DirectCast(obj, ICollection).Count - 1
+        Return pi.GetIndexParameters().Length
     End Function
     ''' <summary>
     ''' Gives the label used in message paths, or "" when no usable name property is found.
@@ -350,9 +357,9 @@ Public Class ObjectComparer
                                 Dim intMax As Integer = Math.Max(pt.GetIndexParameters().Length, pu.GetIndexParameters().Length)
                                 Dim intMin As Integer = Math.Min(pt.GetIndexParameters().Length, pu.GetIndexParameters().Length)
                                 If (intMax > 0) Then
-                                    ' For a collection the bounds are the last element indices of x and y.
-                                    Dim xLast As Integer = If(TypeOf x Is ICollection, DirectCast(x, ICollection).Count - 1, pt.GetIndexParameters().Length)
-                                    Dim yLast As Integer = If(TypeOf y Is ICollection, DirectCast(y, ICollection).Count - 1, pu.GetIndexParameters().Length)
+                                    ' The bounds are the last element indices of x and y.
+                                    Dim xLast As Integer = iLastIndex(x, pt)
+                                    Dim yLast As Integer = iLastIndex(y, pu)
                                     intMax = Math.Max(xLast, yLast)
                                     intMin = Math.Min(xLast, yLast)
                                     Dim index As Integer
